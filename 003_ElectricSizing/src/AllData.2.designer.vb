@@ -1,0 +1,54 @@
+Partial Class AllData
+	Inherits System.Windows.Forms.Form
+	
+    Public WithEvents Engineerlbl As System.Windows.Forms.Label
+    Public WithEvents AppDescriptlbl As System.Windows.Forms.Label
+    Public WithEvents _MomentUnit_3 As System.Windows.Forms.Label
+    Public WithEvents RotateUnit As System.Windows.Forms.Label
+    Public WithEvents _LengthUnit_3 As System.Windows.Forms.Label
+    Public WithEvents _LengthUnit_2 As System.Windows.Forms.Label
+    Public WithEvents spr As System.Windows.Forms.Label
+    Public WithEvents PowerUnit As System.Windows.Forms.Label
+    Public WithEvents _MomentUnit_2 As System.Windows.Forms.Label
+    Public WithEvents _MomentUnit_1 As System.Windows.Forms.Label
+    Public WithEvents InertiaUnit As System.Windows.Forms.Label
+    Public WithEvents _ForceUnit_1 As System.Windows.Forms.Label
+    Public WithEvents _LoadUnit_1 As System.Windows.Forms.Label
+    Public WithEvents BackDrive As System.Windows.Forms.Label
+    Public WithEvents BackDriveLbl As System.Windows.Forms.Label
+    Public WithEvents TM As System.Windows.Forms.Label
+    Public WithEvents PeakTM As System.Windows.Forms.Label
+    Public WithEvents Reductionlbl As System.Windows.Forms.Label
+    Public WithEvents Weightlbl As System.Windows.Forms.Label
+    Public WithEvents Deflection As System.Windows.Forms.Label
+    Public WithEvents Deflectionlbl As System.Windows.Forms.Label
+    Public WithEvents Resolution As System.Windows.Forms.Label
+    Public WithEvents Resolutionlbl As System.Windows.Forms.Label
+    Public WithEvents StepPerRev As System.Windows.Forms.Label
+    Public WithEvents StepPerRevlbl As System.Windows.Forms.Label
+    Public WithEvents MotorHP As System.Windows.Forms.Label
+    Public WithEvents MotorHPlbl As System.Windows.Forms.Label
+    Public WithEvents RMSTorque As System.Windows.Forms.Label
+    Public WithEvents RMSTorquelbl As System.Windows.Forms.Label
+    Public WithEvents PeakTorque As System.Windows.Forms.Label
+    Public WithEvents PeakTorquelbl As System.Windows.Forms.Label
+    Public WithEvents Ratio As System.Windows.Forms.Label
+    Public WithEvents Ratiolbl As System.Windows.Forms.Label
+    Public WithEvents MotorSpeed As System.Windows.Forms.Label
+    Public WithEvents MotorSpeedlbl As System.Windows.Forms.Label
+    Public WithEvents NutLoad As System.Windows.Forms.Label
+    Public WithEvents PeakNut As System.Windows.Forms.Label
+    Public WithEvents Reduction As System.Windows.Forms.Label
+    Public WithEvents Weight As System.Windows.Forms.Label
+    Public WithEvents Header As System.Windows.Forms.Label
+    Public WithEvents txtRef As System.Windows.Forms.Label
+    Public WithEvents Filelbl As System.Windows.Forms.Label
+    Public WithEvents Versionlbl As System.Windows.Forms.Label
+    Public WithEvents Picture1 As System.Windows.Forms.Panel
+    Public WithEvents ForceUnit As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents LengthUnit As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents Line1 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents LoadUnit As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents MomentUnit As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents title As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+End Class

@@ -1,0 +1,173 @@
+Option Strict Off
+Option Explicit On
+Imports VB = Microsoft.VisualBasic
+Imports Microsoft.VisualBasic.Compatibility
+Friend Class AllTestPrf
+	Inherits System.Windows.Forms.Form
+	Private holdit As Boolean
+	Private Stroke As Single
+	
+	Private Sub RodlessSim()
+        Try
+            Dim j As Short 'The Pass on the Do Loop
+            Dim savevelocity As Single, savedistance As Single, savetime As Single 'past values
+            Dim presentdistance As Single, timediff As Single 'present values
+            Dim truevtime As Single
+            Dim tempvel As Single,  tempdis As Single
+            Dim basedistance As Single 'min ratio used to convert data
+            ' Clears any earlier Stop so a new run does not end after its first point.
+            holdit = False
+            ' Hides the rod panel, which overlaps the rodless panel.
+            RodFrame.Visible = False
+            Rodless.Refresh()
+
+            savevelocity = 0
+            savedistance = 0
+            savetime = 0
+            tempvel = 0 'velocity on the plot
+
+            truevtime = Microsoft.VisualBasic.Timer
+            timediff = 0
+
+            For j = 1 To PD.Numpoints
+
+                basedistance = PD.Timedata(j) 'set min ratio to the real time of plot
+                presentdistance = PD.Velocitydata(j)
+
+                ' Busy-waits on the wall clock until this segment's duration (this point's time
+                ' minus the previous point's time) has passed. Nothing is pumped here, so Stop is
+                ' only seen between points.
+                Do While timediff <= basedistance - savetime ' reverse loop if necessary
+                    timediff = Microsoft.VisualBasic.Timer - truevtime
+                    'code for everything after time 0...
+                    If presentdistance >= 0 And savevelocity >= 0 Then
+                        ' This is the trapezoid rule over the elapsed part of the segment. For
+                        ' example, starting velocities 0 and 2 at 0.5 s give 0 + 0.5 * 0.5 * 2 =
+                        ' 0.5.
+                        tempdis = savedistance + 0.5 * timediff * (savevelocity + presentdistance)
+                    ElseIf presentdistance <= 0 And savevelocity >= 0 Then
+                        tempdis = savedistance - 0.5 * timediff * Math.Abs(savevelocity - presentdistance)
+                    ElseIf presentdistance <= 0 And savevelocity <= 0 Then
+                        tempdis = savedistance - Math.Abs(0.5 * timediff * (savevelocity + presentdistance))
+                    ElseIf savevelocity < 0 And presentdistance > 0 Then
+                        tempdis = savedistance + 0.5 * timediff * Math.Abs(savevelocity - presentdistance)
+                    End If
+
+                    ' English distances are scaled by ten before rounding, so 1.23 goes to slider
+                    ' value 12. Metric distances round to whole units.
+                    If UserSettings.Units = "English" Then
+                        Rodless.Value = CInt((tempdis * 10))
+                    Else
+                        Rodless.Value = CInt(tempdis)
+                    End If
+                    tempvel = timediff + savetime
+                    Label2.Text = VB6.Format(tempvel, "0.00") & " s"
+                    Label2.Refresh()
+                Loop 'while
+
+                ' The segment end is recomputed from the stored duration rather than the measured
+                ' time, so busy-wait overshoot does not carry into the next segment.
+                If presentdistance >= 0 And savevelocity >= 0 Then
+                    tempdis = savedistance + 0.5 * (basedistance - savetime) * (savevelocity + presentdistance)
+                ElseIf presentdistance <= 0 And savevelocity >= 0 Then
+                    tempdis = savedistance - 0.5 * (basedistance - savetime) * Math.Abs(savevelocity - presentdistance)
+                ElseIf presentdistance < 0 And savevelocity < 0 Then 'velocity always down
+                    tempdis = savedistance - Math.Abs(0.5 * (basedistance - savetime) * (savevelocity + presentdistance))
+                ElseIf savevelocity < 0 And presentdistance > 0 Then
+                    tempdis = savedistance + 0.5 * (basedistance - savetime) * Math.Abs(savevelocity - presentdistance)
+                End If
+
+                ' Restarts the clock at each point, so timediff always runs from the start of the
+                ' current segment.
+                truevtime = Microsoft.VisualBasic.Timer
+                timediff = 0
+                savevelocity = presentdistance
+                savedistance = tempdis
+                savetime = PD.Timedata(j)
+                ' Lets a Stop click set holdit before the next segment begins.
+                Application.DoEvents()
+                If holdit Then
+
+                    Exit For
+                End If
+            Next j
+
+            ' After a full run, j is Numpoints + 1, so j - 1 is the last point.
+            If UserSettings.Units = "English" Then
+                Rodless.Value = CInt((PD.DistanceData(j - 1) * 10))
+            Else
+                Rodless.Value = CInt(PD.DistanceData(j - 1))
+            End If
+            Label2.Text = VB6.Format(PD.Timedata(j - 1), "0.00") & " s"
+
+           
+        Catch ex As Exception
+            report_error("AllTstPrf.RodlessSim", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+
+
+    Private Sub Begin_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Begin.Click
+        Try
+            holdit = False
+            Done.Focus()
+            If FromWhat = 0 Then
+                RodlessSim()
+            Else
+                RodSim()
+            End If
+        Catch ex As Exception
+            report_error("AllTstPrf.Begin_Click", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+    Private Sub Done_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Done.Click
+        Try
+            ' Resets the slider so the next opening starts at zero.
+            Rodless.Value = 0
+            Me.Close()
+        Catch ex As Exception
+            report_error("AllTstPrf.Done_Click", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+	
+    Private Sub AllTestPrf_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Try
+            ' Stops the 5 ms ticks once the form is gone.
+            Timer1.Enabled = False
+
+        Catch ex As Exception
+            report_error("AllTstPrf.AllTestPrf_FormClosed", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+	Private Sub Stopit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Stopit.Click
+        Try
+            holdit = True
+        Catch ex As Exception
+            report_error("AllTstPrf.Stopit_Click", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+
+
+    Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
+        Try
+            Application.DoEvents()
+        Catch ex As Exception
+            report_error("AllTstPrf.Timer1_Tick", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+
+
+    Private Sub AllTestPrf_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles Me.HelpRequested
+        Try
+            HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
+            HelpProviderFenlenex.HelpNamespace = AppPath & "\" & "ElectricHelp.chm"
+            HelpProviderFenlenex.SetHelpNavigator(Me, Windows.Forms.HelpNavigator.KeywordIndex)
+            ' The form title is used as the index keyword looked up in ElectricHelp.chm.
+            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+
+        Catch ex As Exception
+            report_error("AllTstPrf.AllTestPrf_HelpRequested", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+
+End Class

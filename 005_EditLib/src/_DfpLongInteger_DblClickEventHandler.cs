@@ -1,0 +1,10 @@
+using System.Runtime.InteropServices;
+
+namespace EditLib
+{
+	/// <summary>
+	/// Button is by reference, exactly as in the interface signature.
+	/// </summary>
+	[ComVisible(false)]
+	public delegate void _DfpLongInteger_DblClickEventHandler(ref short Button);
+}

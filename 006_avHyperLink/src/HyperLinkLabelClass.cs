@@ -1,0 +1,29 @@
+namespace avHyperLink
+{
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+
+    [ComImport]
+    [ClassInterface(ClassInterfaceType.None)]
+    [ComSourceInterfaces("avHyperLink.__HyperLinkLabel\0\0")]
+    [Guid("D1098D87-3ADB-11D4-99CB-E0E24AC10000")]
+    [TypeLibType(TypeLibTypeFlags.FControl)]
+    public class HyperLinkLabelClass : _HyperLinkLabel, HyperLinkLabel, __HyperLinkLabel_Event
+    {
+        /// <summary>
+        /// DispId -552 is the standard OLE Automation dispatch id for About; hosts find the method
+        /// by this id.
+        /// </summary>
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        [DispId(-552)]
+        public virtual extern void About();
+
+        /// <summary>
+        /// Dispatch ids here must equal those declared on _HyperLinkLabel or calls reach the wrong
+        /// member.
+        /// </summary>
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        [DispId(0x6003000B)]
+        public virtual extern void Refresh();
+    }
+}
