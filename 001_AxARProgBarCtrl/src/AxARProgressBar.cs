@@ -45,8 +45,18 @@ namespace AxARProgBarCtrl
                     // call was made before the control was ready.
                     throw new AxHost.InvalidActiveXStateException("get_Value", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                int p = ocx.Value;
+                int p = ocx.get_Value();
                 return p;
+            }
+            set
+            {
+                if ((ocx == null))
+                {
+                    throw new AxHost.InvalidActiveXStateException("set_Value", AxHost.ActiveXInvokeKind.MethodInvoke);
+                }
+                // The control takes the value by ref.
+                int p = value;
+                ocx.set_Value(ref p);
             }
         }
         
@@ -60,7 +70,7 @@ namespace AxARProgBarCtrl
                 }
                 // The control returns colours as OLE colour values, which must be converted before
                 // use as a Color.
-                uint argc = ocx.ForeColor;
+                uint argc = ocx.get_ForeColor();
                 return GetColorFromOleColor(argc);
             }
         }
@@ -73,8 +83,18 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_Min", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                int p = ocx.Min;
+                int p = ocx.get_Min();
                 return p;
+            }
+            set
+            {
+                if ((ocx == null))
+                {
+                    throw new AxHost.InvalidActiveXStateException("set_Min", AxHost.ActiveXInvokeKind.MethodInvoke);
+                }
+                // The control takes the value by ref.
+                int p = value;
+                ocx.set_Min(ref p);
             }
         }
         
@@ -86,8 +106,18 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_Max", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                int p = ocx.Max;
+                int p = ocx.get_Max();
                 return p;
+            }
+            set
+            {
+                if ((ocx == null))
+                {
+                    throw new AxHost.InvalidActiveXStateException("set_Max", AxHost.ActiveXInvokeKind.MethodInvoke);
+                }
+                // The control takes the value by ref.
+                int p = value;
+                ocx.set_Max(ref p);
             }
         }
         
@@ -99,7 +129,7 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_BackColor", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                uint argc = ocx.BackColor;
+                uint argc = ocx.get_BackColor();
                 return GetColorFromOleColor(argc);
             }
         }
@@ -113,7 +143,7 @@ namespace AxARProgBarCtrl
                     throw new AxHost.InvalidActiveXStateException("get_Font", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
                 // Converts the control's OLE font to a managed Font.
-                stdole.StdFont argf = ocx.Font;
+                stdole.StdFont argf = ocx.get_Font();
                 return GetFontFromIFont(argf);
             }
         }
@@ -126,7 +156,7 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_ShowCaption", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                bool p = ocx.ShowCaption;
+                bool p = ocx.get_ShowCaption();
                 return p;
             }
         }
@@ -139,7 +169,7 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_CaptionForeColor", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                uint argc = ocx.CaptionForeColor;
+                uint argc = ocx.get_CaptionForeColor();
                 return GetColorFromOleColor(argc);
             }
         }
@@ -152,7 +182,7 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_Border", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                ARProgBarCtrl.enumBorder p = ocx.Border;
+                ARProgBarCtrl.enumBorder p = ocx.get_Border();
                 return p;
             }
         }
@@ -177,7 +207,7 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_UseGradient", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                bool p = ocx.UseGradient;
+                bool p = ocx.get_UseGradient();
                 return p;
             }
         }
@@ -190,7 +220,7 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_IniColor", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                uint argc = ocx.IniColor;
+                uint argc = ocx.get_IniColor();
                 return GetColorFromOleColor(argc);
             }
         }
@@ -203,7 +233,7 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_EndColor", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                uint argc = ocx.EndColor;
+                uint argc = ocx.get_EndColor();
                 return GetColorFromOleColor(argc);
             }
         }

@@ -139,6 +139,31 @@ namespace HHCTRLLib
 		}
 	
 		/// <summary>
+		/// Cleanup that Dispose runs: unadvises every sink still attached and releases the
+		/// connection point.
+		/// </summary>
+		private void Finalize()
+		{
+			System.Threading.Monitor.Enter( this );
+			try{
+				if( m_ConnectionPoint != null ) 
+				{
+					foreach( _HHCtrlEvents_SinkHelper helper in m_aEventSinkHelpers ) 
+					{
+						m_ConnectionPoint.Unadvise( helper.m_dwCookie );
+					}
+					System.Runtime.InteropServices.Marshal.ReleaseComObject( m_ConnectionPoint );
+					m_ConnectionPoint = null;
+					m_aEventSinkHelpers = null;
+				}
+			}
+			finally
+			{
+				System.Threading.Monitor.Exit( this );
+			}
+		}
+
+		/// <summary>
 		/// see <see cref="_HHCtrlEvents_EventProvider" />
 		/// </summary>
 		public _HHCtrlEvents_EventProvider( System.Object container ) 
@@ -233,7 +258,7 @@ namespace HHCTRLLib
     [TypeLibType((short) 2)]
     [CoClass(typeof(HHCtrlClass))]
     [Guid("52a2aaae-085d-4187-97ea-8c30db990436")]
-    [ComSourceInterfaces("HHCTRLLib._HHCtrlEvents\0\0")]
+    [ComImport]
     public interface HHCtrl : IHHCtrl, _HHCtrlEvents_Event
     {
     }
@@ -272,6 +297,16 @@ namespace HHCTRLLib
         [DispId(8)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         public virtual extern void TextPopup([MarshalAs(UnmanagedType.BStr)] string pszText, [MarshalAs(UnmanagedType.BStr)] string pszFont, int horzMargins, int vertMargins, uint clrForeground, uint clrBackground);
+
+        /// <summary>
+        /// The runtime hands these to _HHCtrlEvents_EventProvider, which connects the handler to
+        /// the control's _HHCtrlEvents connection point.
+        /// </summary>
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern void add_Click(_HHCtrlEvents_ClickEventHandler handler);
+
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern void remove_Click(_HHCtrlEvents_ClickEventHandler handler);
     }
 
     /// <summary>
@@ -308,6 +343,16 @@ namespace HHCTRLLib
         [DispId(8)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         public virtual extern void TextPopup([MarshalAs(UnmanagedType.BStr)] string pszText, [MarshalAs(UnmanagedType.BStr)] string pszFont, int horzMargins, int vertMargins, uint clrForeground, uint clrBackground);
+
+        /// <summary>
+        /// The runtime hands these to _HHCtrlEvents_EventProvider, which connects the handler to
+        /// the control's _HHCtrlEvents connection point.
+        /// </summary>
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern void add_Click(_HHCtrlEvents_ClickEventHandler handler);
+
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern void remove_Click(_HHCtrlEvents_ClickEventHandler handler);
     }
 
     /// <summary>
@@ -343,6 +388,16 @@ namespace HHCTRLLib
         [DispId(8)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         public virtual extern void TextPopup([MarshalAs(UnmanagedType.BStr)] string pszText, [MarshalAs(UnmanagedType.BStr)] string pszFont, int horzMargins, int vertMargins, uint clrForeground, uint clrBackground);
+
+        /// <summary>
+        /// The runtime hands these to _HHCtrlEvents_EventProvider, which connects the handler to
+        /// the control's _HHCtrlEvents connection point.
+        /// </summary>
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern void add_Click(_HHCtrlEvents_ClickEventHandler handler);
+
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern void remove_Click(_HHCtrlEvents_ClickEventHandler handler);
     }
 
     [TypeLibType((short) 4160)]

@@ -25,5 +25,26 @@ namespace avHyperLink
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(0x6003000B)]
         public virtual extern void Refresh();
+
+        /// <summary>
+        /// The runtime hands these to __HyperLinkLabel_EventProvider (see __HyperLinkLabel_Event).
+        /// </summary>
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern void add_Click(__HyperLinkLabel_ClickEventHandler handler);
+
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern void remove_Click(__HyperLinkLabel_ClickEventHandler handler);
+
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern void add_Error(__HyperLinkLabel_ErrorEventHandler handler);
+
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern void remove_Error(__HyperLinkLabel_ErrorEventHandler handler);
+
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern void add_Hover(__HyperLinkLabel_HoverEventHandler handler);
+
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern void remove_Hover(__HyperLinkLabel_HoverEventHandler handler);
     }
 }
