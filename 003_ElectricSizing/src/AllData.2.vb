@@ -814,7 +814,7 @@ Partial Friend Class AllData
 
             ED = Nothing
 
-            Versionlbl.Text = Common.LORLAREN_VERSION
+            Versionlbl.Text = Common.TOLOSIZE_VERSION
 
             ElMDIForm.UpdateMenus()
             ' Loading is cleared only after every control has been set.

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Imports VB6 = Microsoft.VisualBasic.Compatibility
+Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 
 ''' <summary>
 ''' Dialog that edits one force entry, MD(WhichSegment).LFD(EditWhichLoad). Every handler writes its

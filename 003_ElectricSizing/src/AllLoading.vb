@@ -179,25 +179,25 @@ Friend Class AllLoading
             If UserSettings.Units = "English" Then
                 ' Widths are given in twips and converted to pixels. Any Units value other than
                 ' "English" gives the metric headings.
-                Loads.Columns.Add("LoadNumber", "#", VB6.TwipsToPixelsX(700))
-                Loads.Columns.Add("Load", "Loads (lbs)", VB6.TwipsToPixelsX(1100))
-                Loads.Columns.Add("ForceX", "Fx (lbf)", VB6.TwipsToPixelsX(950))
-                Loads.Columns.Add("ForceY", "Fy (lbf)", VB6.TwipsToPixelsX(950))
-                Loads.Columns.Add("ForceZ", "Fz (lbf)", VB6.TwipsToPixelsX(950))
-                Loads.Columns.Add("CGX", "CA X (in)", VB6.TwipsToPixelsX(1000))
-                Loads.Columns.Add("CGY", "CA Y (in)", VB6.TwipsToPixelsX(1000))
-                Loads.Columns.Add("CGZ", "CA Z (in)", VB6.TwipsToPixelsX(1000))
+                Loads.Columns.Add("LoadNumber", "#", CInt(VB6.TwipsToPixelsX(700)))
+                Loads.Columns.Add("Load", "Loads (lbs)", CInt(VB6.TwipsToPixelsX(1100)))
+                Loads.Columns.Add("ForceX", "Fx (lbf)", CInt(VB6.TwipsToPixelsX(950)))
+                Loads.Columns.Add("ForceY", "Fy (lbf)", CInt(VB6.TwipsToPixelsX(950)))
+                Loads.Columns.Add("ForceZ", "Fz (lbf)", CInt(VB6.TwipsToPixelsX(950)))
+                Loads.Columns.Add("CGX", "CA X (in)", CInt(VB6.TwipsToPixelsX(1000)))
+                Loads.Columns.Add("CGY", "CA Y (in)", CInt(VB6.TwipsToPixelsX(1000)))
+                Loads.Columns.Add("CGZ", "CA Z (in)", CInt(VB6.TwipsToPixelsX(1000)))
             Else
-                Loads.Columns.Add("LoadNumber", "#", VB6.TwipsToPixelsX(700))
-                Loads.Columns.Add("Load", "Loads (kg)", VB6.TwipsToPixelsX(1100))
-                Loads.Columns.Add("ForceX", "Fx (N)", VB6.TwipsToPixelsX(950))
-                Loads.Columns.Add("ForceY", "Fy (N)", VB6.TwipsToPixelsX(950))
-                Loads.Columns.Add("ForceZ", "Fz (N)", VB6.TwipsToPixelsX(950))
-                Loads.Columns.Add("CGX", "CA X (mm)", VB6.TwipsToPixelsX(1000))
-                Loads.Columns.Add("CGY", "CA Y (mm)", VB6.TwipsToPixelsX(1000))
-                Loads.Columns.Add("CGZ", "CA Z (mm)", VB6.TwipsToPixelsX(1000))
+                Loads.Columns.Add("LoadNumber", "#", CInt(VB6.TwipsToPixelsX(700)))
+                Loads.Columns.Add("Load", "Loads (kg)", CInt(VB6.TwipsToPixelsX(1100)))
+                Loads.Columns.Add("ForceX", "Fx (N)", CInt(VB6.TwipsToPixelsX(950)))
+                Loads.Columns.Add("ForceY", "Fy (N)", CInt(VB6.TwipsToPixelsX(950)))
+                Loads.Columns.Add("ForceZ", "Fz (N)", CInt(VB6.TwipsToPixelsX(950)))
+                Loads.Columns.Add("CGX", "CA X (mm)", CInt(VB6.TwipsToPixelsX(1000)))
+                Loads.Columns.Add("CGY", "CA Y (mm)", CInt(VB6.TwipsToPixelsX(1000)))
+                Loads.Columns.Add("CGZ", "CA Z (mm)", CInt(VB6.TwipsToPixelsX(1000)))
             End If
-			Loads.Columns.Add("Descr", "Description", VB6.TwipsToPixelsX(1400))
+			Loads.Columns.Add("Descr", "Description", CInt(VB6.TwipsToPixelsX(1400)))
 			ED = New ElectricData
 			' Only orientation 4 shows an angle panel, and both group boxes sit at the same place,
 			' so one must be hidden. FromWhat 1 shows the rod incline with the motor-up or

@@ -106,6 +106,138 @@ Friend Class AllTestPrf
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Rod twin of RodlessSim: plays PD on the rod picture, moving the Rod bar and RodSlider
+    ''' together, with the elapsed time in Label2.
+    ''' </summary>
+    Private Sub RodSim()
+        Try
+            Dim j As Short 'The Pass on the Do Loop
+            Dim savevelocity As Single, savedistance As Single, savetime As Single 'past values
+            Dim presentdistance As Single, timediff As Single 'present values
+            Dim truevtime As Single
+            Dim tempvel As Single, tempdis As Single
+            Dim basedistance As Single 'min ratio used to convert data
+            holdit = False
+            ' Hides the rodless panel, so only the rod panel shows.
+            RodlessFrame.Visible = False
+            RodFrame.Visible = True
+            Rod.Refresh()
+
+            savevelocity = 0
+            savedistance = 0
+            savetime = 0
+            tempvel = 0 'velocity on the plot
+
+            truevtime = Microsoft.VisualBasic.Timer
+            timediff = 0
+
+            For j = 1 To PD.Numpoints
+
+                basedistance = PD.Timedata(j) 'set min ratio to the real time of plot
+                presentdistance = PD.Velocitydata(j)
+
+                ' Busy-waits on the wall clock until this segment's duration has passed, as
+                ' RodlessSim does.
+                Do While timediff <= basedistance - savetime
+                    timediff = Microsoft.VisualBasic.Timer - truevtime
+                    If presentdistance >= 0 And savevelocity >= 0 Then
+                        tempdis = savedistance + 0.5 * timediff * (savevelocity + presentdistance)
+                    ElseIf presentdistance <= 0 And savevelocity >= 0 Then
+                        tempdis = savedistance - 0.5 * timediff * Math.Abs(savevelocity - presentdistance)
+                    ElseIf presentdistance <= 0 And savevelocity <= 0 Then
+                        tempdis = savedistance - Math.Abs(0.5 * timediff * (savevelocity + presentdistance))
+                    ElseIf savevelocity < 0 And presentdistance > 0 Then
+                        tempdis = savedistance + 0.5 * timediff * Math.Abs(savevelocity - presentdistance)
+                    End If
+
+                    ' Same scale as the rodless slider: tenths of an inch, or whole millimetres.
+                    If UserSettings.Units = "English" Then
+                        Rod.Value = CInt((tempdis * 10))
+                        RodSlider.Value = CInt((tempdis * 10))
+                    Else
+                        Rod.Value = CInt(tempdis)
+                        RodSlider.Value = CInt(tempdis)
+                    End If
+                    tempvel = timediff + savetime
+                    Label2.Text = VB6.Format(tempvel, "0.00") & " s"
+                    Label2.Refresh()
+                Loop 'while
+
+                If presentdistance >= 0 And savevelocity >= 0 Then
+                    tempdis = savedistance + 0.5 * (basedistance - savetime) * (savevelocity + presentdistance)
+                ElseIf presentdistance <= 0 And savevelocity >= 0 Then
+                    tempdis = savedistance - 0.5 * (basedistance - savetime) * Math.Abs(savevelocity - presentdistance)
+                ElseIf presentdistance < 0 And savevelocity < 0 Then 'velocity always down
+                    tempdis = savedistance - Math.Abs(0.5 * (basedistance - savetime) * (savevelocity + presentdistance))
+                ElseIf savevelocity < 0 And presentdistance > 0 Then
+                    tempdis = savedistance + 0.5 * (basedistance - savetime) * Math.Abs(savevelocity - presentdistance)
+                End If
+
+                truevtime = Microsoft.VisualBasic.Timer
+                timediff = 0
+                savevelocity = presentdistance
+                savedistance = tempdis
+                savetime = PD.Timedata(j)
+                ' Lets a Stop click set holdit before the next segment begins.
+                Application.DoEvents()
+                If holdit Then
+                    Exit For
+                End If
+            Next j
+
+            ' After a full run, j is Numpoints + 1, so j - 1 is the last point.
+            If UserSettings.Units = "English" Then
+                Rod.Value = CInt((PD.DistanceData(j - 1) * 10))
+                RodSlider.Value = CInt((PD.DistanceData(j - 1) * 10))
+            Else
+                Rod.Value = CInt(PD.DistanceData(j - 1))
+                RodSlider.Value = CInt(PD.DistanceData(j - 1))
+            End If
+            Label2.Text = VB6.Format(PD.Timedata(j - 1), "0.00") & " s"
+
+        Catch ex As Exception
+            report_error("AllTstPrf.RodSim", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sets the form up for the job: FromWhat 0 (rodless) shows the rodless panel, any other
+    ''' value the rod panel. The bar and sliders run from 0 to the stroke on the scale the sims
+    ''' use: tenths of an inch for English units, millimetres for Metric.
+    ''' </summary>
+    Private Sub AllTestPrf_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        Try
+            Dim StrokeTicks As Integer
+            Stroke = ER.Stroke
+            If UserSettings.Units = "English" Then
+                StrokeTicks = CInt(Stroke * 10)
+            Else
+                StrokeTicks = CInt(Stroke)
+            End If
+
+            If FromWhat = 0 Then
+                RodFrame.Visible = False
+                RodlessFrame.Visible = True
+                RodDrawing.Visible = False
+                Rodless.Min = 0
+                Rodless.Max = StrokeTicks
+            Else
+                RodlessFrame.Visible = False
+                RodFrame.Visible = True
+                RodDrawing.Visible = True
+                Rod.Min = 0
+                Rod.Max = StrokeTicks
+                Rod.Value = 0
+                RodSlider.Min = 0
+                RodSlider.Max = StrokeTicks
+                RodSlider.Value = 0
+            End If
+        Catch ex As Exception
+            report_error("AllTstPrf.AllTestPrf_Load", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+
 
     Private Sub Begin_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Begin.Click
         Try

@@ -313,4 +313,52 @@ Module DataLookup
         End Try
 
     End Sub
+    ''' <summary>
+    ''' Fills FailedMessages(ID) with the message texts of UserSettings.Language from MultiLang.mdb.
+    ''' An ID outside 0 to 66 stops the load at that row, as in the loaders above.
+    ''' </summary>
+    Public Sub GetFailedMessages()
+
+        Dim Sql As String = String.Empty
+
+        Sql = "SELECT ID,Message FROM FailedMessages WHERE Language = ?"
+
+        Dim TheDBComp As dbComp
+
+        Dim datareader As OleDbDataReader
+
+        TheDBComp = New dbComp
+
+        TheDBComp.openDBConnectionSizing()
+
+        TheDBComp.setQuery(Sql, False)
+
+        TheDBComp.addParameter("Language", OleDbType.VarChar, ParameterDirection.Input, UserSettings.Language)
+
+        datareader = TheDBComp.executeQuery()
+
+        Try
+            If Not datareader Is Nothing Then
+                If datareader.IsClosed = False Then
+                    Try
+                        Do While datareader.Read
+                            FailedMessages(CInt(datareader.Item("ID"))) = CheckNull(datareader.Item("Message"), "System.String")
+                        Loop
+                    Catch ex As Exception
+                        datareader.Close()
+                    End Try
+                End If
+            End If
+
+        Catch ex As Exception
+            report_error("DataLookup.GetFailedMessages", "Exception", "Exception: " & ex.ToString)
+            datareader.Close()
+        Finally
+            If TheDBComp IsNot Nothing Then
+                If datareader IsNot Nothing Then datareader.Close()
+                TheDBComp.closeDBConnection()
+            End If
+        End Try
+
+    End Sub
 End Module

@@ -15,12 +15,12 @@ Friend Class ElAbout
     Private Sub ElAbout_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Try
             ' get the version from the application
-            Vers.Text = LORLAREN_VERSION
+            Vers.Text = TOLOSIZE_VERSION
             'display version release date if it can be found
-            If lorlarenReleasedDate <> String.Empty Then
+            If tolosizeReleasedDate <> String.Empty Then
                 ' Only a known date replaces the label text; an empty date leaves the designer's
                 ' text showing.
-                lblDate.Text = "Version Date: " & lorlarenReleasedDate
+                lblDate.Text = "Version Date: " & tolosizeReleasedDate
             End If
             'hide the link to the home page because the customer does not have an open internet connection.
             ToProduct.Visible = False

@@ -931,7 +931,7 @@ Friend Class ElMount
             ' A new HelpProvider is made on each request. It opens ElectricHelp.chm from the
             ' application folder at the keyword index entry "Tube Support Option".
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
-            HelpProviderFenlenex.HelpNamespace = AppPath() & "\ElectricHelp.chm"
+            HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
             HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
             HelpProviderFenlenex.SetHelpKeyword(Me, "Tube Support Option")
 

@@ -810,7 +810,7 @@ Friend Class ElRodless
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             ' Help opens ElectricHelp.chm in the application folder, keyed on the form caption.
             ' Changing Text changes the index entry looked up.
-            HelpProviderFenlenex.HelpNamespace = AppPath() & "\ElectricHelp.chm"
+            HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
             HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
             HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
 

@@ -160,6 +160,98 @@ Partial Friend Class ElSwandOpt
     End Sub
 
     ''' <summary>
+    ''' Adds the chosen switch and lead as the next ER.SD entry and lists it. As Load reads it
+    ''' back, Switches is the SwitchSelection index and Lead is the Leads() index: list index 0 is
+    ''' Leads(0), list index 1 is Leads(2).
+    ''' </summary>
+    Private Sub AddSwitch_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AddSwitch.Click
+        Try
+            If SwitchSelection.SelectedIndex <> -1 And LeadTypes.SelectedIndex <> -1 Then
+                ' NumberSwitches is the highest used index into ER.SD, -1 when there are none.
+                ER.NumberSwitches = ER.NumberSwitches + 1
+                ReDim Preserve ER.SD(ER.NumberSwitches)
+                ER.SD(ER.NumberSwitches).Switches = SwitchSelection.SelectedIndex
+                If LeadTypes.SelectedIndex = 1 Then
+                    ER.SD(ER.NumberSwitches).Lead = 2
+                Else
+                    ER.SD(ER.NumberSwitches).Lead = 0
+                End If
+                SwitchesAdded.Items.Add((SwitchSelection.Text & " " & LanguageWith & " " & LeadTypes.Text))
+            End If
+        Catch ex As Exception
+            report_error("ElSwOpt.AddSwitch_Click", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub axisCfg_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles axisCfg.SelectedIndexChanged
+        Try
+            Dim Index As Short = axisCfg.GetIndex(eventSender)
+
+            ' Rows are numbered 1 to 3 and SSC.Axis is zero-based, as Load reads it back.
+            ER.SSC.Axis(Index - 1) = axisCfg(Index).SelectedIndex
+        Catch ex As Exception
+            report_error("ElSwOpt.axisCfg_SelectedIndexChanged", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub BreakOut_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BreakOut.CheckStateChanged
+        Try
+            ER.SSC.BreakOut = BreakOut.CheckState
+        Catch ex As Exception
+            report_error("ElSwOpt.BreakOut_CheckStateChanged", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub btnLen_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnLen.CheckedChanged
+        Try
+            If eventSender.Checked Then
+                Dim Index As Short = btnLen.GetIndex(eventSender)
+
+                ER.SSC.CableLength = Index
+            End If
+        Catch ex As Exception
+            report_error("ElSwOpt.btnLen_CheckedChanged", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub chkAPF_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkAPF.CheckStateChanged
+        Try
+            ER.APF = chkAPF.CheckState
+        Catch ex As Exception
+            report_error("ElSwOpt.chkAPF_CheckStateChanged", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub chkAPFCable_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkAPFCable.CheckStateChanged
+        Try
+            ER.APFCable = chkAPFCable.CheckState
+        Catch ex As Exception
+            report_error("ElSwOpt.chkAPFCable_CheckStateChanged", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the chosen controller in ER.Controller. A stepper's choice is read back by Load from
+    ''' the step flags, which Next copies into ER: 1 is HUB with DS, 2 is SI, 3 is DS alone.
+    ''' </summary>
+    Private Sub Controller_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Controller.CheckedChanged
+        Try
+            If eventSender.Checked Then
+                Dim Index As Short = Controller.GetIndex(eventSender)
+
+                ER.Controller = Index
+                If (FromWhat = 0 And SelectedEl.MotorType = "Stepper") Or (FromWhat <> 0 And SelectedRod.MotorType = "Stepper") Then
+                    temp_StepHUB = (Index = 1)
+                    temp_StepSI = (Index = 2)
+                    temp_StepDS = (Index <> 2)
+                End If
+            End If
+        Catch ex As Exception
+            report_error("ElSwOpt.Controller_CheckedChanged", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The temp_Step flags are copied into ER only here; leaving with Previous does not copy them.
     ''' </summary>
     Sub btnNext_Click()

@@ -318,7 +318,7 @@ Partial Friend Class ElSwandOpt
         End Try
     End Sub
 
-    Private Sub chkACSIOCable3m_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkACSIOCable3m_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkACSIOCable3m.CheckedChanged
         Try
             If chkACSIOCable3m.Checked = True Then
                 ER.ACSIOCable3m = True

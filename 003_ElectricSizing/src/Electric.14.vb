@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports VB = Microsoft.VisualBasic
 Imports Microsoft.VisualBasic.Compatibility
-Module Electric
+Partial Module Electric
 	Public SelectedRod As ElectricStructures.ElSizedRod
 	Public SelectedEl As ElectricStructures.ElSizedActuators
 	

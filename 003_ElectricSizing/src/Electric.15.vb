@@ -1052,4 +1052,270 @@ Partial Module Electric
         Return TextString
 	End Function
 
+	''' <summary>
+	''' Prices one part of the order code. It finds the PRD row whose option is Code and whose
+	''' actuator is Key; "ANY" on either side matches any actuator, and an exact actuator row wins.
+	''' The row's price is multiplied by Quantity: a stroke length (inches for SK, millimetres for
+	''' SM) or a count such as 2. The part is added to ER.CBD (ER.NumberOptions is its last index)
+	''' and to ER.TotalPrice, and the total becomes the candidate's IndividualPrice (SelectedEl when
+	''' FromWhat is 0, else SelectedRod). The configurators set ER.NumberOptions to -1 before the
+	''' first part, which starts a new total. A part missing from the price list is listed at 0.
+	''' </summary>
+	Public Sub QueryPrice(ByVal Code As String, ByVal Key As String, Optional ByVal Quantity As Single = 1)
+		Dim I As Short
+		Dim Found As Short
+		Try
+			If ER.NumberOptions < 0 Then
+				ER.NumberOptions = -1
+				ER.TotalPrice = 0
+			End If
+			Found = -1
+			If PRD IsNot Nothing Then
+				For I = 0 To NoPRD
+					If PRD(I).Option_Renamed = Code And (PRD(I).Actuator = Key Or (Found < 0 And (PRD(I).Actuator = "ANY" Or Key = "ANY"))) Then
+						Found = I
+						If PRD(I).Actuator = Key Then Exit For
+					End If
+				Next I
+			End If
+
+			ER.NumberOptions = ER.NumberOptions + 1
+			ReDim Preserve ER.CBD(ER.NumberOptions)
+			ER.CBD(ER.NumberOptions).Abbrev = Code
+			If Found >= 0 Then
+				ER.CBD(ER.NumberOptions).Price = PRD(Found).Price * Quantity
+				ER.CBD(ER.NumberOptions).Description = PRD(Found).Description
+			Else
+				ER.CBD(ER.NumberOptions).Price = 0
+				ER.CBD(ER.NumberOptions).Description = Code
+			End If
+			ER.TotalPrice = ER.TotalPrice + ER.CBD(ER.NumberOptions).Price
+
+			If FromWhat = 0 Then
+				SelectedEl.IndividualPrice = CDec(ER.TotalPrice)
+			Else
+				SelectedRod.IndividualPrice = CDec(ER.TotalPrice)
+			End If
+		Catch ex As Exception
+			report_error("Electric.QueryPrice", "Exception", "Exception: " & ex.ToString())
+		End Try
+	End Sub
+
+	''' <summary>
+	''' The switch part of the order code: one token per switch in ER.SD(0 to NumberSwitches), "SW"
+	''' and the switch's place in the ElSwandOpt list (1 based), then "Q" for a quick-disconnect
+	''' lead. Each token ends in a space and is priced through QueryPrice. With no switches the
+	''' result is empty.
+	''' </summary>
+	Public Function SwitchString() As String
+		Dim i As Short
+		Dim Token As String
+		Dim Switches As String = String.Empty
+		Try
+			For i = 0 To ER.NumberSwitches
+				Token = "SW" & CStr(ER.SD(i).Switches + 1)
+				' A stored lead other than 0 is the quick-disconnect lead.
+				If ER.SD(i).Lead <> 0 Then Token = Token & "Q"
+				Switches = Switches & Token & " "
+				Call QueryPrice(Token, "ANY")
+			Next i
+		Catch ex As Exception
+			report_error("Electric.SwitchString", "Exception", "Exception: " & ex.ToString())
+		End Try
+		Return Switches
+	End Function
+
+	''' <summary>
+	''' The rodless twin of GetRodConfigurator: builds SelectedEl's order code by appending one token
+	''' per chosen part, each ending in a space, and prices each part through QueryPrice. LMX, BON,
+	''' SPL and the SSC axis digit carry no price; the base and screw lines have no token of their
+	''' own. The result is returned only if every step succeeds; on any exception it is empty.
+	''' </summary>
+	Public Function GetConfigurator() As String
+
+		Dim TextString As String = String.Empty
+		Dim Size As String
+		Dim Trial As String
+		Dim Length As Single
+		Dim Digit As Short
+		Dim i As Short
+		Dim StepFlags() As Boolean
+		Dim StepCodes() As String = {"DS", "SI", "ENC", "HUB", "MMI", "BOB1", "BOB2"}
+
+		Try
+			Trial = SelectedEl.Actuator
+			Size = SelectedEl.Actuator & " " & SelectedEl.ScrewNut & " "
+
+			' Reset here, ahead of every QueryPrice call in this function.
+			ER.NumberOptions = -1
+			Call QueryPrice("BASE", Trial & SelectedEl.ScrewNut)
+			Call QueryPrice(SelectedEl.ScrewNut, Trial)
+
+			' Metric models state the stroke in millimetres (SM), the others in inches (SK). The
+			' stroke line is priced per unit of that length.
+			If SelectedEl.Metric Then
+				If UserSettings.Units = "English" Then Length = InchtoMM(ER.Stroke) Else Length = ER.Stroke
+				Size = Size & "SM" & VB6.Format(Length, "#####0.0##") & " "
+				Call QueryPrice("SM", Trial & SelectedEl.ScrewNut, Length)
+			Else
+				If UserSettings.Units = "English" Then Length = ER.Stroke Else Length = MMtoInch(ER.Stroke)
+				Size = Size & "SK" & VB6.Format(Length, "#####0.000") & " "
+				Call QueryPrice("SK", Trial & SelectedEl.ScrewNut, Length)
+			End If
+
+			If SelectedEl.Carrier = 1 Then
+				Size = Size & SelectedEl.AuxCarUsed & " "
+				Call QueryPrice("DC", Trial)
+			End If
+
+			' Mounting parts chosen in ElMount. An Allow flag of 2 means the part is offered (T-nuts
+			' also with 0), and counts are priced per piece.
+			If SelectedEl.AllowTS = 2 And ER.TubeSupport > 0 Then
+				Size = Size & "TS" & ER.TubeSupport & " "
+				Call QueryPrice("TS", Trial, ER.TubeSupport)
+			End If
+			If SelectedEl.AllowMP = 2 And ER.MP > 0 Then
+				Size = Size & "MP" & ER.MP & " "
+				Call QueryPrice("MP", Trial, ER.MP)
+			End If
+			If SelectedEl.AllowFloat = 2 And ER.FloatMount <> 0 Then
+				Size = Size & "FM "
+				Call QueryPrice("FM", Trial)
+			End If
+			If (SelectedEl.AllowTNuts = 0 Or SelectedEl.AllowTNuts = 2) And ER.TNuts > 0 Then
+				Size = Size & "TN" & ER.TNuts & " "
+				Call QueryPrice("TN", "ANY", ER.TNuts)
+			End If
+			If ER.DualStub <> 0 Then
+				Size = Size & "DSS "
+				Call QueryPrice("DSS", Trial)
+			End If
+			If ER.Grease <> 0 Then
+				Size = Size & "GR "
+				Call QueryPrice("GR", "ANY")
+			End If
+			If ER.Bellows <> 0 Then
+				Size = Size & "BL "
+				Call QueryPrice("BL", Trial)
+			End If
+			If ER.SensorPack <> 0 Then
+				Size = Size & "SP "
+				Call QueryPrice("SP", Trial)
+			End If
+
+			' SwitchString carries its own trailing space.
+			Size = Size & SwitchString()
+
+			' "Not Requested" adds no token. LMX (no motor: reverse-parallel mount or extended shaft)
+			' has no price line. RP units are priced per actuator, other reductions for any.
+			If SelectedEl.Reduction = "LMX" Or (SelectedEl.Reduction = "Not Requested" And ER.Extended <> 0) Then
+				Size = Size & "LMX "
+			ElseIf SelectedEl.Reduction <> "Not Requested" And SelectedEl.Reduction <> "" Then
+				Size = Size & SelectedEl.Reduction & " "
+				If InStr(SelectedEl.Reduction, "RP") > 0 Then
+					Call QueryPrice(SelectedEl.Reduction, Trial)
+				Else
+					Call QueryPrice(SelectedEl.Reduction, "ANY")
+				End If
+			End If
+
+			If ER.IncludeMotor Then
+				' As for rods: ER.Drive 0 is a motor without drive, and the drive is not priced for
+				' controller 4 or for MRS motors.
+				If ER.Drive = 0 Then
+					Size = Size & SelectedEl.MotorChosen & " XX "
+					Call QueryPrice(SelectedEl.MotorChosen, "ANY")
+				Else
+					Size = Size & SelectedEl.MotorDrive & " "
+					Call QueryPrice(SelectedEl.MotorChosen, "ANY")
+					If ER.Controller <> 4 And InStr(SelectedEl.MotorChosen, "MRS") = 0 Then
+						Call QueryPrice(SelectedEl.DriveChosen, "ANY")
+					End If
+				End If
+				If SelectedEl.MotorType = "Stepper" Then
+					StepFlags = New Boolean() {ER.StepDS, ER.StepSI, ER.StepENC, ER.StepHUB, ER.StepMMI, ER.StepBOB1, ER.StepBOB2}
+					For i = 0 To 6
+						If StepFlags(i) Then
+							Size = Size & StepCodes(i) & " "
+							Call QueryPrice(StepCodes(i), "ANY")
+						End If
+					Next i
+				End If
+				If ER.StepXX Then
+					Size = Size & "XX "
+					Call QueryPrice("XX", "ANY")
+				End If
+			End If
+
+			' The same brake rule as CalculateTorque: internal use, or a TK screw with an inline motor.
+			If ER.Brake And (forInternalUseOnly Or (InStr(SelectedEl.Family, "TK") > 0 And SelectedEl.Mounting = "Inline" And SelectedEl.Movement = "Screw")) Then
+				Size = Size & "BRK "
+				If SelectedEl.MotorType = "Stepper" Then
+					Call QueryPrice("BRK" & SelectedEl.Nema & "ST", "ANY")
+				Else
+					Call QueryPrice("BRK" & SelectedEl.Nema & "SV", "ANY")
+				End If
+			End If
+
+			If ER.Controller = 1 And CBool(ER.Drive) Then
+				Call QueryPrice("SSC" & ER.SSC.HowMany + 1, "ANY")
+				' The digit after the axis count is the axis pattern read as a binary number, plus
+				' one, as in GetRodConfigurator; with no extra axes it is 0.
+				Digit = 0
+				For i = 0 To Min(ER.SSC.HowMany, 3) - 1
+					Digit = Digit * 2 + ER.SSC.Axis(i)
+				Next i
+				If ER.SSC.HowMany > 0 Then Digit = Digit + 1
+				Size = Size & "SSC" & ER.SSC.HowMany + 1 & Digit & " "
+				If ER.SSC.SIT Then
+					Size = Size & "SIT "
+					Call QueryPrice("SIT", "ANY")
+				End If
+				If ER.SSC.BreakOut Then
+					Size = Size & "BOY "
+					Call QueryPrice("BOY", "ANY")
+				Else
+					Size = Size & "BON "
+				End If
+				If ER.SSC.Joystick Then
+					Size = Size & "JS "
+					Call QueryPrice("JS", "ANY")
+				End If
+			End If
+
+			If ER.Controller = 2 And CBool(ER.Drive) Then
+				Size = Size & "MS "
+				If Mid(SelectedEl.MotorChosen, 1, 3) = "MRS" Then
+					Call QueryPrice("MSS", "ANY")
+				Else
+					Call QueryPrice("MSC", "ANY")
+				End If
+				If ER.MSCPIT Then
+					Size = Size & "PIT "
+					Call QueryPrice("PIT", "ANY")
+				End If
+			End If
+
+			If ER.Controller = 4 And CBool(ER.Drive) Then
+				Size = Size & "PV "
+				Call QueryPrice("PV" & Right(SelectedEl.DriveChosen, 2), "ANY")
+			End If
+
+			If ER.SSC.RS232 = 1 And SelectedEl.MotorType <> "Stepper" Then
+				Size = Size & "CRZ "
+				Call QueryPrice("CRZ", "ANY")
+			End If
+			If ER.Special Then
+				Size = Size & "SPL "
+			End If
+
+			TextString = Size
+
+		Catch ex As Exception
+			report_error("Electric.GetConfigurator", "Exception", "Exception: " & ex.ToString())
+		End Try
+
+		Return TextString
+	End Function
+
 End Module

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
-Module Electric
+Partial Module Electric
 
     Public Sub LoadElApp(ByRef fname As String)
         Try

@@ -367,7 +367,7 @@ Partial Module Electric
                 ' nonzero.
                 If SelectedEl.BackDrive > 0 AndAlso (Abs(SelectedEl.BackDrive) > SelectedEl.BrakeTorque) Then
                     SelectedEl.Passed = False
-                    SelectedEl.BrakeFailure = FailedMessages(64) + " " + VB6.Format(Abs(SelectedEl.BackDrive), "0.00") + " " + UserSettings.Moment + " > " + VB6.Format(SelectedEl.BrakeTorque, "0.00") + " " + UserSettings.Moment
+                    SelectedEl.BrakeFailure = FailedMessages(64) + " " + VB6.Format(Abs(SelectedEl.BackDrive), "0.00") + " " + User.Moment + " > " + VB6.Format(SelectedEl.BrakeTorque, "0.00") + " " + User.Moment
                 End If
             End If
 

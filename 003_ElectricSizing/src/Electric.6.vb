@@ -100,6 +100,167 @@ Partial Module Electric
 
 
 	End Function
+    ''' <summary>
+    ''' Checks motor MDA(HM) on drive DMD(HD) against what the current candidate needs (SelectedEl
+    ''' when FromWhat is 0, else SelectedRod), using the segment torques and speeds the torque
+    ''' routine has just left in CD. The drive curves are read as MotorGraph draws them.
+    ''' TorqueMargin(0) is the lowest ratio of available peak torque to required torque over the
+    ''' cycle, (1) the motor speed where it occurs and (2) the continuous torque available at the RMS
+    ''' speed. A motor that is too slow, too weak at some point or too weak in RMS fails with
+    ''' MotorFailure; one that manages but below the margin set in ElMotors fails with MarginFailure.
+    ''' Only the first failure found is reported.
+    ''' </summary>
+    Private Sub CheckMotor(ByVal HM As Short, ByVal HD As Short)
+        Dim Curve() As Single
+        Dim I As Short
+        Dim Speed, Required, Margin As Single
+        Dim LowMargin, LowSpeed, LowRequired As Single
+        Dim ContAvailable, NeededMargin As Single
+        Dim TorqueRMS, VelRMS, MaxSpeed As Single
+        Dim MotorType As String
+        Dim Failure As String = String.Empty
+        Dim MarginText As String = String.Empty
+
+        Try
+            MotorType = MDA(HM).MotorType
+            If FromWhat = 0 Then
+                TorqueRMS = SelectedEl.TorqueRMS
+                VelRMS = SelectedEl.VelRMS
+                MaxSpeed = SelectedEl.MaxSpeed(0)
+            Else
+                TorqueRMS = SelectedRod.TorqueRMS
+                VelRMS = SelectedRod.VelRMS
+                MaxSpeed = SelectedRod.MaxSpeed(0)
+            End If
+            Curve = DriveCurve(HD, MotorType)
+
+            ' A segment needs its torque up to the higher of its start and end speeds.
+            LowMargin = 1000
+            For I = 0 To UBound(CD.TorqueSegs)
+                Required = System.Math.Abs(CD.TorqueSegs(I))
+                Speed = System.Math.Abs(CD.SpeedSegs(I))
+                If I > 0 AndAlso System.Math.Abs(CD.SpeedSegs(I - 1)) > Speed Then Speed = System.Math.Abs(CD.SpeedSegs(I - 1))
+                If Required > 0 Then
+                    Margin = MotorTorque(HM, HD, Curve, Speed, True) / Required
+                    If Margin < LowMargin Then
+                        LowMargin = Margin
+                        LowSpeed = Speed
+                        LowRequired = Required
+                    End If
+                End If
+            Next I
+            ContAvailable = MotorTorque(HM, HD, Curve, VelRMS, False)
+
+            ' ElMotors keeps one margin per kind of motor: 0 brushless, 1 stepper (ACS included),
+            ' 2 brushed, 3 the integrated ICR, ICM and IMA motors.
+            If MotorType = "Stepper" Or InStr(MotorType, "ACS") > 0 Then
+                NeededMargin = ER.TorqueMargins(1)
+            ElseIf MotorType = "Brushed" Then
+                NeededMargin = ER.TorqueMargins(2)
+            ElseIf MotorType = "ICR" Or MotorType = "ICM" Or MotorType = "IMA" Then
+                NeededMargin = ER.TorqueMargins(3)
+            Else
+                NeededMargin = ER.TorqueMargins(0)
+            End If
+
+            If MaxSpeed > MDA(HM).MaxSpeed Then
+                Failure = "Failed. Speed required is higher than the motor's maximum speed. " & VB6.Format(MaxSpeed, "0") & " rpm > " & VB6.Format(MDA(HM).MaxSpeed, "0") & " rpm"
+            ElseIf LowMargin < 1 Then
+                Failure = "Failed. Torque output too low to move actuator. " & TorqueText(LowRequired) & " > " & TorqueText(LowRequired * LowMargin) & " at " & VB6.Format(LowSpeed, "0") & " rpm"
+            ElseIf TorqueRMS > ContAvailable Then
+                Failure = "Failed. RMS torque is higher than the motor's continuous torque. " & TorqueText(TorqueRMS) & " > " & TorqueText(ContAvailable)
+            ElseIf LowMargin < NeededMargin Then
+                MarginText = "Failed. Torque Margin is less than required in cycle. " & VB6.Format(LowMargin, "0.00") & " < " & VB6.Format(NeededMargin, "0.00")
+            End If
+
+            ' A new array, because the candidate's arrays are shared with the carriage entry it
+            ' was copied from.
+            If FromWhat = 0 Then
+                SelectedEl.TorqueMargin = New Single() {LowMargin, LowSpeed, ContAvailable}
+                If Failure <> "" Then
+                    SelectedEl.Passed = False
+                    SelectedEl.MotorFailure = Failure
+                ElseIf MarginText <> "" Then
+                    SelectedEl.Passed = False
+                    SelectedEl.MarginFailure = MarginText
+                End If
+            Else
+                SelectedRod.TorqueMargin = New Single() {LowMargin, LowSpeed, ContAvailable}
+                If Failure <> "" Then
+                    SelectedRod.Passed = False
+                    SelectedRod.MotorFailure = Failure
+                ElseIf MarginText <> "" Then
+                    SelectedRod.Passed = False
+                    SelectedRod.MarginFailure = MarginText
+                End If
+            End If
+
+        Catch ex As Exception
+            Call report_error("Electric.CheckMotor", "Exception", "Exception: " & ex.ToString)
+        End Try
+
+    End Sub
+    ''' <summary>
+    ''' The twelve-slot curve table of DMD(HD) for the voltage chosen in ElMotors: ICR and ICM by
+    ''' ER.MotorVoltageDC (1 is Volt230Single), the rest by ER.MotorVoltage (1 Volt230Single, 2 or 3
+    ''' Volt230Three, 6 Volt460); Brushed and anything else use Volt115.
+    ''' </summary>
+    Private Function DriveCurve(ByVal HD As Short, ByVal MotorType As String) As Single()
+        If MotorType = "ICR" Or MotorType = "ICM" Then
+            If ER.MotorVoltageDC = 1 Then Return DMD(HD).Volt230Single
+            Return DMD(HD).Volt115
+        End If
+        If MotorType = "Brushed" Then Return DMD(HD).Volt115
+        Select Case ER.MotorVoltage
+            Case 1
+                Return DMD(HD).Volt230Single
+            Case 2, 3
+                Return DMD(HD).Volt230Three
+            Case 6
+                Return DMD(HD).Volt460
+            Case Else
+                Return DMD(HD).Volt115
+        End Select
+    End Function
+    ''' <summary>
+    ''' Torque (in-lb) motor MDA(HM) gives at Speed (rpm) on its peak or continuous curve. Slots as
+    ''' MotorGraph names them: peak 0 slope and 1 intercept up to 2, then 3 slope and 4 intercept;
+    ''' continuous 5 slope and 6 intercept up to 7, then 8 slope and 9 intercept, or constant power
+    ''' 10 / speed up to 11 when 8 and 9 are 0. ACS motors are capped at their catalog peak and
+    ''' continuous torque, the integrated IMA, ICR and ICM at their continuous torque. Steppers use
+    ''' the polynomial of calStepperPeakTorque for both. Never below 0.
+    ''' </summary>
+    Private Function MotorTorque(ByVal HM As Short, ByVal HD As Short, ByVal Curve() As Single, ByVal Speed As Single, ByVal Peak As Boolean) As Single
+        Dim Torque As Single
+        Dim MotorType As String = MDA(HM).MotorType
+        If MotorType = "Stepper" Then Return calStepperPeakTorque(Speed, HD)
+        If Peak Then
+            If Speed <= Curve(2) Then
+                Torque = Curve(0) * Speed + Curve(1)
+                If InStr(MotorType, "ACS") > 0 And Torque > MDA(HM).PeakTorque Then Torque = MDA(HM).PeakTorque
+            Else
+                Torque = Curve(3) * Speed + Curve(4)
+            End If
+        Else
+            If Speed <= Curve(7) Then
+                Torque = Curve(5) * Speed + Curve(6)
+            ElseIf Curve(8) = 0 And Curve(9) = 0 And Curve(10) <> 0 Then
+                If Speed < Curve(11) Then Torque = Curve(10) / Speed Else Torque = 0
+            Else
+                Torque = Curve(8) * Speed + Curve(9)
+            End If
+            If (InStr(MotorType, "ACS") > 0 Or MotorType = "IMA" Or MotorType = "ICR" Or MotorType = "ICM") And Torque > MDA(HM).ContTorque Then Torque = MDA(HM).ContTorque
+        End If
+        If Torque < 0 Then Torque = 0
+        Return Torque
+    End Function
+    ''' <summary>
+    ''' An in-lb torque as text in the user's moment unit.
+    ''' </summary>
+    Private Function TorqueText(ByVal InLb As Single) As String
+        If UserSettings.Units = "English" Then Return VB6.Format(InLb, "0.00") & " " & User.Moment
+        Return VB6.Format(InLbtoNewtonM(InLb), "0.00") & " " & User.Moment
+    End Function
     Private Sub BeltTorque(ByVal HS As Short, ByVal HR As Short, ByVal HM As Short)
         Dim Accel, ThrustLoad, ThrustLoadFr, Speed, Peakspeed, AccelExtra, BDFr, BD, ThrustMotor, extraD, level As Single
         Dim m, InertialTotal, Speedtemp, T3, Frictiontemp, uuu, TRMS, Aveloc, Athrust, Power As Single

@@ -203,7 +203,7 @@ Partial Module Electric
                                         ' choices when the TK series was picked, and the rest use
                                         ' NutChoices.
                                         If SD(E).Actuator = MatchedAct And ((Not ER.SizeBacklash And ((ER.TKNut(0) And ER.Series(4) And InStr(MatchedAct, "TK") Or (ER.NutChoices(0) And (InStr(MatchedAct, "TK") <= 0))) And InStr(SD(E).Type, "Acme") And InStr(SD(E).Description, "Single") Or ER.NutChoices(1) And InStr(SD(E).Type, "Acme") And InStr(SD(E).Description, "Anti-Backlash") Or (ER.TKNut(1) And ER.Series(4) And InStr(MatchedAct, "TK") Or (ER.NutChoices(2) And (InStr(MatchedAct, "TK") <= 0))) And InStr(SD(E).Type, "Ball") And InStr(SD(E).Description, "Single") Or ER.NutChoices(3) And InStr(SD(E).Type, "Ball") And InStr(SD(E).Description, "Low-Backlash"))) Or (ER.SizeBacklash And SD(E).BackLash <= ER.BackLash) Or (AD(t).Movement = "Belt")) Then 'ER.SizeBacklash = 1 or if it must query the database for back lash size. Skip if the TK size is requested on a BCS actuator
-                                            ElSA(MatchedActuators).ScrewNut = SD(E).Option
+                                            ElSA(MatchedActuators).ScrewNut = SD(E).Option_Renamed
                                             ElSA(MatchedActuators).Pitch = SD(E).Pitch
                                             ElSA(MatchedActuators).ScrewBeltType = SD(E).Type
                                             ElSA(MatchedActuators).MaxAccel = SD(E).MaxAccel
@@ -362,8 +362,8 @@ Partial Module Electric
                                                     SelectedEl.MaxTorque(0) = 0
                                                     SelectedEl.InertiaMatch(0) = 1000
                                                     SelectedEl.Mounting = RD(I).Mount
-                                                    SelectedEl.MotorMount = RD(I).Option
-                                                    SelectedEl.Reduction = RD(I).Option
+                                                    SelectedEl.MotorMount = RD(I).Option_Renamed
+                                                    SelectedEl.Reduction = RD(I).Option_Renamed
                                                     If SelectedEl.Movement = "Screw" Then
                                                         CalculateTorque((SelectedEl.ScrewNutMarker), I, X) 'This sub determines the number of revolutions, Torque required, Accumulated torque required, RPM's, min acceleration time.   It then passes this info to the "AssignValues" subroutine.
                                                         CheckThrust((SelectedEl.ScrewNutMarker))
@@ -453,7 +453,7 @@ Partial Module Electric
                         RD(0).InputShaft = 0
                         RD(0).MaxSpeed = 10000
                         RD(0).Mount = "N/A"
-                        RD(0).Option = "Not Requested"
+                        RD(0).Option_Renamed = "Not Requested"
                         RD(0).Reduction = 1
                         RD(0).Weight = 0
                         RD(0).Series = 0
@@ -472,9 +472,9 @@ Partial Module Electric
                                 If ER.MotorAlign(I) = 1 Then
                                     MatchedActuators = MatchedActuators + 1
                                     If I = 0 Then
-                                        RD(0).Option = "Not Requested"
+                                        RD(0).Option_Renamed = "Not Requested"
                                     Else
-                                        RD(0).Option = "LMX"
+                                        RD(0).Option_Renamed = "LMX"
                                     End If
                                     SelectedEl = ElSA(CarNum)
                                     SelectedEl.MaxSpeed(0) = 0
@@ -491,8 +491,8 @@ Partial Module Electric
                                     ConfigRodless(TempDMD, 0, (SelectedEl.ScrewNutMarker), 0, 0)
                                     GetWeight(0, 0)
                                     SelectedEl.Mounting = RD(0).Mount
-                                    SelectedEl.MotorMount = RD(0).Option
-                                    SelectedEl.Reduction = RD(0).Option
+                                    SelectedEl.MotorMount = RD(0).Option_Renamed
+                                    SelectedEl.Reduction = RD(0).Option_Renamed
                                     ReDim Preserve DD(MatchedActuators)
                                     DD(MatchedActuators).ConfigString = GetConfigurator()
                                     SelectedEl.ConfigString = DD(MatchedActuators).ConfigString

@@ -122,6 +122,160 @@ Partial Module Electric
 		End Try
 		
 	End Sub
+	''' <summary>
+	''' Works out the moments and forces the loads put on the carrier of actuator AD(Here), the main
+	''' carrier alone (j = 0) or with the auxiliary carrier (j = 1), at every profile point, and
+	''' checks the largest against the actuator's ratings. Each load acts at its COG offset (X along
+	''' the travel, Y across, Z above the carrier): a load by its weight along gravity for
+	''' ER.Orientation and its inertia along X from the point's acceleration, a force element by its
+	''' Force. A load guided for a moment (Supported) adds nothing to that moment. Results go to
+	''' ElSA(MatchedActuators) in the user's units: MomentValues(0 to 2) Mx, My, Mz, ForceValues(0
+	''' to 2) Fx, Fy, Fz (on a gantry slots 3 to 5 hold each actuator's half), ActuatorValues(0 to
+	''' 4) the ratings Mx, My, Mz, Fy, Fz, and LoadFactor the catalog limit for the sum of the five
+	''' load-to-rating ratios. A moment over its rating or a sum over the limit fails the candidate;
+	''' ForceLoad checks Fy and Fz afterwards.
+	''' </summary>
+	Private Sub MomentActuator(ByVal j As Short, ByVal Here As Short)
+		Dim P, L, S, k As Short
+		Dim G(2), R(2), F(2), Total(2), M(2), Peak(5) As Double
+		Dim Incline, Tilt, Weight, Accel, Distance As Double
+		Dim Ratings(4) As Single
+		Dim Worst(4) As Single
+		Dim Sum As Single
+		Dim Half As Short
+		Dim Names() As String = {"Moment X is too high. (Roll)", "Moment Y is too high. (Pitch)", "Moment Z is too high. (Yaw)"}
+		Try
+			' Unit vector of gravity in carrier axes.
+			Incline = ER.Incline * PI / 180
+			Tilt = ER.Tilt * PI / 180
+			Select Case ER.Orientation
+				Case 2 'upside down
+					G(2) = 1
+				Case 3 'side mounted
+					G(1) = -1
+				Case 4 'inclined by Incline and rolled by Tilt
+					G(0) = -Math.Sin(Incline)
+					G(1) = -Math.Cos(Incline) * Math.Sin(Tilt)
+					G(2) = -Math.Cos(Incline) * Math.Cos(Tilt)
+				Case 5 'vertical
+					G(0) = -1
+				Case Else 'horizontal
+					G(2) = -1
+			End Select
+
+			For P = 1 To PD.Numpoints
+				S = PD.WhatSeries(P)
+				If PD.Timedata(P) <> PD.Timedata(P - 1) Then
+					Accel = (PD.Velocitydata(P) - PD.Velocitydata(P - 1)) / (PD.Timedata(P) - PD.Timedata(P - 1))
+				Else
+					Accel = 0
+				End If
+				If UserSettings.Units = "Metric" Then Accel = MMtoInch(Accel)
+				System.Array.Clear(M, 0, 3)
+				System.Array.Clear(Total, 0, 3)
+				For L = 0 To MD(S).NumberLoads
+					With MD(S).LFD(L)
+						For k = 0 To 2
+							R(k) = .COG(k)
+							If UserSettings.Units = "Metric" Then R(k) = MMtoInch(.COG(k))
+							If .IsLoad Then
+								Weight = .ActLoad
+								If UserSettings.Units = "Metric" Then Weight = KilogramtoPound(.ActLoad)
+								F(k) = Weight * G(k)
+								' The inertia force opposes the acceleration.
+								If k = 0 Then F(k) = F(k) - Weight / 386 * Accel
+							Else
+								F(k) = .Force(k)
+								If UserSettings.Units = "Metric" Then F(k) = NewtontoLbf(.Force(k))
+							End If
+							Total(k) = Total(k) + F(k)
+						Next k
+						If .Supported(0) = 0 Then M(0) = M(0) + R(1) * F(2) - R(2) * F(1)
+						If .Supported(1) = 0 Then M(1) = M(1) + R(2) * F(0) - R(0) * F(2)
+						If .Supported(2) = 0 Then M(2) = M(2) + R(0) * F(1) - R(1) * F(0)
+					End With
+				Next L
+				For k = 0 To 2
+					If Math.Abs(M(k)) > Peak(k) Then Peak(k) = Math.Abs(M(k))
+					If Math.Abs(Total(k)) > Peak(k + 3) Then Peak(k + 3) = Math.Abs(Total(k))
+				Next k
+			Next P
+
+			' Ratings, in-lb and lbf. With the auxiliary carrier the roll rating doubles, the two
+			' carriers take pitch and yaw as a force couple over the distance between them (scaled by
+			' AuxCarrierMultiplier, plus AuxCarrierYInt) and the forces take the paired ratings.
+			If j = 1 Then
+				If ER.DefaultDistanceAux Then
+					Distance = AD(Here).AuxCarrierDistance
+				ElseIf UserSettings.Units = "Metric" Then
+					Distance = MMtoInch(ER.AuxCarrierDist)
+				Else
+					Distance = ER.AuxCarrierDist
+				End If
+				Ratings(0) = 2 * AD(Here).Mx
+				Ratings(1) = AD(Here).AuxCarrierMultiplier * (2 * AD(Here).My_Renamed + AD(Here).Fz * Distance) + AD(Here).AuxCarrierYInt
+				Ratings(2) = AD(Here).AuxCarrierMultiplier * (2 * AD(Here).Mz + AD(Here).Fy * Distance) + AD(Here).AuxCarrierYInt
+				Ratings(3) = AD(Here).AuxCarrierFy
+				Ratings(4) = AD(Here).AuxCarrierFz
+			Else
+				Ratings(0) = AD(Here).Mx
+				Ratings(1) = AD(Here).My_Renamed
+				Ratings(2) = AD(Here).Mz
+				Ratings(3) = AD(Here).Fy
+				Ratings(4) = AD(Here).Fz
+			End If
+
+			With ElSA(MatchedActuators)
+				For k = 0 To 4
+					If UserSettings.Units = "Metric" And k <= 2 Then
+						.ActuatorValues(k) = InLbtoNewtonM(Ratings(k))
+					ElseIf UserSettings.Units = "Metric" Then
+						.ActuatorValues(k) = LbftoNewton(Ratings(k))
+					Else
+						.ActuatorValues(k) = Ratings(k)
+					End If
+				Next k
+				For k = 0 To 2
+					If UserSettings.Units = "Metric" Then
+						.MomentValues(k) = InLbtoNewtonM(Peak(k))
+						.ForceValues(k) = LbftoNewton(Peak(k + 3))
+					Else
+						.MomentValues(k) = Peak(k)
+						.ForceValues(k) = Peak(k + 3)
+					End If
+					' A gantry shares the loads between its two actuators.
+					.MomentValues(k + 3) = .MomentValues(k) / 2
+					.ForceValues(k + 3) = .ForceValues(k) / 2
+				Next k
+
+				' The values checked are those shown: each actuator's half on a gantry.
+				If ER.Gantry(0) <> 0 Then Half = 3 Else Half = 0
+				Worst(0) = .MomentValues(Half)
+				Worst(1) = .MomentValues(Half + 1)
+				Worst(2) = .MomentValues(Half + 2)
+				Worst(3) = .ForceValues(Half + 1)
+				Worst(4) = .ForceValues(Half + 2)
+				Sum = 0
+				For k = 0 To 4
+					If .ActuatorValues(k) > 0 Then Sum = Sum + Worst(k) / .ActuatorValues(k)
+				Next k
+				For k = 0 To 2
+					If Worst(k) > .ActuatorValues(k) Then
+						.Passed = False
+						.Moment(k) = "Failed. " & Names(k) & " " & VB6.Format(Worst(k), "0.0") & " " & User.Moment & " > " & VB6.Format(.ActuatorValues(k), "0.0") & " " & User.Moment
+					End If
+				Next k
+				.LoadFactor = AD(Here).LoadFactor
+				If Sum > .LoadFactor Then
+					.Passed = False
+					.LoadFactorMessage = "Failed. Load Factor is unsatisfactory. " & VB6.Format(Sum, "0.00") & " > " & VB6.Format(.LoadFactor, "0.00")
+				End If
+			End With
+		Catch myException As Exception
+			report_error("Electric.MomentActuator", "Exception", "Exception: " & myException.ToString)
+		End Try
+
+	End Sub
 	Private Sub FillConfigString(ByVal j As Short, ByVal Here As Short)
 		Try
 			' For metric candidates the displayed part number comes from AD(Here).Metric instead

@@ -774,4 +774,33 @@ Module ElectricStructures
     ''' </summary>
     Public actuatorschosen(27) As String
 
+    ' FromWhat: 0 is the rodless (rectangular) path, 1 the rod (rotary) path, as ElSelect sets it.
+    Public Enum TypeOfRecord As Short
+        RectangularActuator = 0
+        RotaryActuator = 1
+    End Enum
+    Public Enum INPUT_SCREEN_TYPE As Short
+        ELECTRIC = 0
+    End Enum
+    Public Enum ActuatorForceEntries As Short
+        Rodless = 0
+        Rod = 1
+    End Enum
+    ' ER.GoingUp, as AllWhichisup stores it: 0 the motor end down, 1 the motor end up.
+    Public Enum User_Specified_Load_Direction As Short
+        Up_Against = 1
+    End Enum
+    ' ER.CurrentScreen numbers: 0 select, 10 orientation, 20 profile, 30 options, 40 motors,
+    ' 50 sizing, 60 mount, 70 switches and options, 80 to 120 the report pages, 200 re-sized on load.
+    Public Enum TypeOfDataGatheringRecord As Short
+        VelocitySettingScreenRecord = 20
+    End Enum
+    Public Class Screens
+        Public Enum PageIDs As Short
+            ecCustom = 120
+        End Enum
+        ' The motor chart, the last report page, after the 110 pages.
+        Public Const CHARTS As Short = 130
+    End Class
+
 End Module

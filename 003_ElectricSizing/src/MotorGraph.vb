@@ -596,9 +596,9 @@ Friend Class MotorGraph
             ' after this loop and may overwrite them with "lbs" for rod families, so this order
             ' must stay.
             For i = 0 To 2
-                Moment(i).Text = UserSettings.Moment
+                Moment(i).Text = User.Moment
             Next i
-            TvsS.Plot.Axis(MSChart20Lib.VtChAxisId.VtChAxisIdY, ).AxisTitle.Text = "Torque (" & UserSettings.Moment & ")"
+            TvsS.Plot.Axis(MSChart20Lib.VtChAxisId.VtChAxisIdY, ).AxisTitle.Text = "Torque (" & User.Moment & ")"
 
 
             MotorDataforGraph()

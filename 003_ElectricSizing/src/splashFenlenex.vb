@@ -19,7 +19,7 @@ Public NotInheritable Class splashFenlenex
     Private Sub timerSplash_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerSplash.Tick
         Try
             Me.Close()  'closes the splash
-            Me.Dispose()
+            timerSplash.Enabled = False  'Startup disposes the splash after its modal loop ends
             Dim disclaimer As Form
             disclaimer = New LogoDiscl
 
@@ -51,7 +51,7 @@ Public NotInheritable Class splashFenlenex
     Private Sub splashFenlenex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Click
         Try
             Me.Close()              'closes the splash
-            Me.Dispose()
+            timerSplash.Enabled = False  'Startup disposes the splash after its modal loop ends
 
             Dim disclaimer As Form  'this form will be loaded to show the disclaimer
             disclaimer = New LogoDiscl

@@ -1,0 +1,63 @@
+Option Strict Off
+Option Explicit On
+''' <summary>
+''' The program's start: the shared settings and tables first, then the splash and the
+''' disclaimer over the hidden main window, then the main window's message loop.
+''' </summary>
+Module Startup
+
+    ''' <summary>
+    ''' A job file named on the command line is opened once the disclaimer is accepted.
+    ''' </summary>
+    Public Sub Main(ByVal CmdArgs() As String)
+        Try
+            Application.EnableVisualStyles()
+            Application.SetCompatibleTextRenderingDefault(False)
+            InitializeGlobals()
+            ' The main window is made here but stays hidden until the disclaimer is accepted.
+            ElMDIForm.Hide()
+            ' The splash opens the disclaimer as it closes, so this returns after both.
+            Dim splash As New splashFenlenex
+            splash.ShowDialog()
+            splash.Dispose()
+            ' Disagree sets exitprogram. Closing the disclaimer without Accept leaves the main
+            ' window hidden, and ends the program too.
+            If exitprogram Or Not ElMDIForm.Visible Then Exit Sub
+            If CmdArgs.Length > 0 Then
+                StartingNew = False
+                LoadElApp(CmdArgs(0))
+            End If
+            Application.Run(ElMDIForm)
+        Catch ex As Exception
+            report_error("Startup.Main", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sets what every form reads: AppPath (the program's folder, no trailing separator; it must
+    ''' come before dbComp is first used, as its connection strings are built from it), the unit
+    ''' constants and messages of datatest.mdb, FailedMessages, the version and the couplers from
+    ''' the catalog, and the settings' defaults (those of the SizingOptions designer).
+    ''' </summary>
+    Public Sub InitializeGlobals()
+        Try
+            AppPath = System.IO.Path.GetDirectoryName(GetType(Startup).Assembly.Location)
+            hashTableGetMetaData = New Hashtable
+            hashTableGetMessage = New Hashtable
+            GetAllMetaData()
+            GetAllMessages()
+            UserSettings.Language = "English"
+            UserSettings.Units = "English"
+            UserSettings.FirstSoMany = 25
+            UserSettings.FailedOnes = 1
+            ' ElResult divides by the optimal inertia ratio when it sorts by performance.
+            UserSettings.OptInertia = 1
+            GetFailedMessages()
+            TOLOSIZE_VERSION = GetVersionInformation()
+            GetCouplersData()
+        Catch ex As Exception
+            report_error("Startup.InitializeGlobals", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+
+End Module
