@@ -237,7 +237,8 @@ INSERT INTO BD (Actuator, Bearing, ShaftDia, PlateWeight, Area, Rating, Descript
 -- (Single, Anti-Backlash, Low-Backlash, Bronze) that the sizing tests by position. Pitch: turns per inch for screws,
 -- pulley pitch diameter (in) for belts. Thrust lbf, Speed in/s (rated, 3000 rpm for screws), InertiaperInch lb-in^2/in
 -- (belts: pulleys and carriage mount, lb-in^2), WtPerInch lb/in, MaxStroke in, MaxAccel in/s^2, Preload0/1/2 lb-in drag
--- (rodless: main/aux carrier; rod: LB/CB/COB bearing), BeltThrust0..3 cubic in speed (v^3..v^0)
+-- (rodless: main/aux carrier; rod: LB/CB/COB bearing), BeltThrust0..3 cubic in speed (v^3..v^0);
+-- ContCalc 1: the rod screw is also held to its CONTD continuous-duty line
 CREATE TABLE SD (
     Actuator TEXT,
     Option_Renamed TEXT,
@@ -425,9 +426,9 @@ INSERT INTO SD (Actuator, Option_Renamed, Thrust, Speed, BackLash, Type, EndShaf
 INSERT INTO SD (Actuator, Option_Renamed, Thrust, Speed, BackLash, Type, EndShaft, Pitch, Description, InertiaperInch, Effeciency, Diameter, WtPerInch, BeltThrust0, BeltThrust1, BeltThrust2, BeltThrust3, Preload0, Preload1, Preload2, MaxStroke, BeltPretension, MaxAccel, ContCalc)
     VALUES ('MXB32U', 'HTD15', 300.0, 200.0, 0.008, 'Belt', 0.5, 1.25, 'Standard Belt', 0.06, 0.95, 1.25, 0.006, 0.0, 0.0, -0.75, 300.0, 0.1, 0.15, 0.0, 192.0, 90.0, 1500.0, 0);
 INSERT INTO SD (Actuator, Option_Renamed, Thrust, Speed, BackLash, Type, EndShaft, Pitch, Description, InertiaperInch, Effeciency, Diameter, WtPerInch, BeltThrust0, BeltThrust1, BeltThrust2, BeltThrust3, Preload0, Preload1, Preload2, MaxStroke, BeltPretension, MaxAccel, ContCalc)
-    VALUES ('ICR20', 'BN02', 500.0, 25.0, 0.003, 'Ball', 0.375, 2.0, 'Single Nut', 0.00174, 0.9, 0.5, 0.0556, 0.0, 0.0, 0.0, 0.0, 0.2, 0.3, 0.24, 12.0, 0.0, 772.0, 1);
+    VALUES ('ICR20', 'BN02', 500.0, 20.0, 0.003, 'Ball', 0.375, 2.0, 'Single Nut', 0.00174, 0.9, 0.5, 0.0556, 0.0, 0.0, 0.0, 0.0, 0.2, 0.3, 0.24, 12.0, 0.0, 772.0, 0);
 INSERT INTO SD (Actuator, Option_Renamed, Thrust, Speed, BackLash, Type, EndShaft, Pitch, Description, InertiaperInch, Effeciency, Diameter, WtPerInch, BeltThrust0, BeltThrust1, BeltThrust2, BeltThrust3, Preload0, Preload1, Preload2, MaxStroke, BeltPretension, MaxAccel, ContCalc)
-    VALUES ('ICR20', 'BN05', 500.0, 10.0, 0.003, 'Ball', 0.375, 5.0, 'Single Nut', 0.00174, 0.9, 0.5, 0.0556, 0.0, 0.0, 0.0, 0.0, 0.2, 0.3, 0.24, 12.0, 0.0, 772.0, 1);
+    VALUES ('ICR20', 'BN05', 500.0, 8.0, 0.003, 'Ball', 0.375, 5.0, 'Single Nut', 0.00174, 0.9, 0.5, 0.0556, 0.0, 0.0, 0.0, 0.0, 0.2, 0.3, 0.24, 12.0, 0.0, 772.0, 1);
 INSERT INTO SD (Actuator, Option_Renamed, Thrust, Speed, BackLash, Type, EndShaft, Pitch, Description, InertiaperInch, Effeciency, Diameter, WtPerInch, BeltThrust0, BeltThrust1, BeltThrust2, BeltThrust3, Preload0, Preload1, Preload2, MaxStroke, BeltPretension, MaxAccel, ContCalc)
     VALUES ('RSA12', 'BN02', 200.0, 25.0, 0.003, 'Ball', 0.25, 2.0, 'Single Nut', 0.00055, 0.9, 0.375, 0.0313, 0.0, 0.0, 0.0, 0.0, 0.2, 0.3, 0.24, 6.0, 0.0, 772.0, 0);
 INSERT INTO SD (Actuator, Option_Renamed, Thrust, Speed, BackLash, Type, EndShaft, Pitch, Description, InertiaperInch, Effeciency, Diameter, WtPerInch, BeltThrust0, BeltThrust1, BeltThrust2, BeltThrust3, Preload0, Preload1, Preload2, MaxStroke, BeltPretension, MaxAccel, ContCalc)
@@ -471,13 +472,13 @@ INSERT INTO SD (Actuator, Option_Renamed, Thrust, Speed, BackLash, Type, EndShaf
 INSERT INTO SD (Actuator, Option_Renamed, Thrust, Speed, BackLash, Type, EndShaft, Pitch, Description, InertiaperInch, Effeciency, Diameter, WtPerInch, BeltThrust0, BeltThrust1, BeltThrust2, BeltThrust3, Preload0, Preload1, Preload2, MaxStroke, BeltPretension, MaxAccel, ContCalc)
     VALUES ('GSA24', 'AZ05', 350.0, 10.0, 0.008, 'Acme', 0.375, 5.0, 'Bronze Nut', 0.00174, 0.4, 0.5, 0.0556, 0.0, 0.0, 0.0, 0.0, 0.3, 0.45, 0.36, 24.0, 0.0, 386.0, 0);
 INSERT INTO SD (Actuator, Option_Renamed, Thrust, Speed, BackLash, Type, EndShaft, Pitch, Description, InertiaperInch, Effeciency, Diameter, WtPerInch, BeltThrust0, BeltThrust1, BeltThrust2, BeltThrust3, Preload0, Preload1, Preload2, MaxStroke, BeltPretension, MaxAccel, ContCalc)
-    VALUES ('IMA33', 'BN05', 500.0, 9.84, 0.003, 'Ball', 0.375, 5.08, 'Single Nut', 0.00174, 0.9, 0.5, 0.0556, 0.0, 0.0, 0.0, 0.0, 0.2, 0.3, 0.24, 18.0, 0.0, 772.0, 0);
+    VALUES ('IMA33', 'BN05', 500.0, 7.87, 0.003, 'Ball', 0.375, 5.08, 'Single Nut', 0.00174, 0.9, 0.5, 0.0556, 0.0, 0.0, 0.0, 0.0, 0.2, 0.3, 0.24, 18.0, 0.0, 772.0, 0);
 INSERT INTO SD (Actuator, Option_Renamed, Thrust, Speed, BackLash, Type, EndShaft, Pitch, Description, InertiaperInch, Effeciency, Diameter, WtPerInch, BeltThrust0, BeltThrust1, BeltThrust2, BeltThrust3, Preload0, Preload1, Preload2, MaxStroke, BeltPretension, MaxAccel, ContCalc)
-    VALUES ('IMA33', 'BN10', 500.0, 19.69, 0.003, 'Ball', 0.375, 2.54, 'Single Nut', 0.00174, 0.9, 0.5, 0.0556, 0.0, 0.0, 0.0, 0.0, 0.2, 0.3, 0.24, 18.0, 0.0, 772.0, 0);
+    VALUES ('IMA33', 'BN10', 500.0, 15.75, 0.003, 'Ball', 0.375, 2.54, 'Single Nut', 0.00174, 0.9, 0.5, 0.0556, 0.0, 0.0, 0.0, 0.0, 0.2, 0.3, 0.24, 18.0, 0.0, 772.0, 0);
 INSERT INTO SD (Actuator, Option_Renamed, Thrust, Speed, BackLash, Type, EndShaft, Pitch, Description, InertiaperInch, Effeciency, Diameter, WtPerInch, BeltThrust0, BeltThrust1, BeltThrust2, BeltThrust3, Preload0, Preload1, Preload2, MaxStroke, BeltPretension, MaxAccel, ContCalc)
-    VALUES ('IMA44', 'BN05', 900.0, 9.84, 0.003, 'Ball', 0.375, 5.08, 'Single Nut', 0.00424, 0.9, 0.625, 0.0868, 0.0, 0.0, 0.0, 0.0, 0.2, 0.3, 0.24, 24.0, 0.0, 772.0, 0);
+    VALUES ('IMA44', 'BN05', 900.0, 7.87, 0.003, 'Ball', 0.375, 5.08, 'Single Nut', 0.00424, 0.9, 0.625, 0.0868, 0.0, 0.0, 0.0, 0.0, 0.2, 0.3, 0.24, 24.0, 0.0, 772.0, 0);
 INSERT INTO SD (Actuator, Option_Renamed, Thrust, Speed, BackLash, Type, EndShaft, Pitch, Description, InertiaperInch, Effeciency, Diameter, WtPerInch, BeltThrust0, BeltThrust1, BeltThrust2, BeltThrust3, Preload0, Preload1, Preload2, MaxStroke, BeltPretension, MaxAccel, ContCalc)
-    VALUES ('IMA44', 'BN10', 900.0, 19.69, 0.003, 'Ball', 0.375, 2.54, 'Single Nut', 0.00424, 0.9, 0.625, 0.0868, 0.0, 0.0, 0.0, 0.0, 0.2, 0.3, 0.24, 24.0, 0.0, 772.0, 0);
+    VALUES ('IMA44', 'BN10', 900.0, 15.75, 0.003, 'Ball', 0.375, 2.54, 'Single Nut', 0.00424, 0.9, 0.625, 0.0868, 0.0, 0.0, 0.0, 0.0, 0.2, 0.3, 0.24, 24.0, 0.0, 772.0, 0);
 INSERT INTO SD (Actuator, Option_Renamed, Thrust, Speed, BackLash, Type, EndShaft, Pitch, Description, InertiaperInch, Effeciency, Diameter, WtPerInch, BeltThrust0, BeltThrust1, BeltThrust2, BeltThrust3, Preload0, Preload1, Preload2, MaxStroke, BeltPretension, MaxAccel, ContCalc)
     VALUES ('ERD10', 'BN02', 200.0, 25.0, 0.003, 'Ball', 0.25, 2.0, 'Single Nut', 0.00055, 0.9, 0.375, 0.0313, 0.0, 0.0, 0.0, 0.0, 0.2, 0.3, 0.24, 6.0, 0.0, 772.0, 0);
 INSERT INTO SD (Actuator, Option_Renamed, Thrust, Speed, BackLash, Type, EndShaft, Pitch, Description, InertiaperInch, Effeciency, Diameter, WtPerInch, BeltThrust0, BeltThrust1, BeltThrust2, BeltThrust3, Preload0, Preload1, Preload2, MaxStroke, BeltPretension, MaxAccel, ContCalc)
@@ -677,8 +678,6 @@ CREATE TABLE CONTD (
     Numerator REAL,
     SecondContBreak REAL
 );
-INSERT INTO CONTD (ActuatorCombo, Actuator, Screw, FirstContSlope, FirstContInt, FirstContBreak, SecondContSlope, SecondContInt, Numerator, SecondContBreak)
-    VALUES ('ICR20BN02', 'ICR20', 'BN02', 0.0, 6.0, 2500.0, 0.0, 0.0, 15000.0, 3000.0);
 INSERT INTO CONTD (ActuatorCombo, Actuator, Screw, FirstContSlope, FirstContInt, FirstContBreak, SecondContSlope, SecondContInt, Numerator, SecondContBreak)
     VALUES ('ICR20BN05', 'ICR20', 'BN05', 0.0, 6.0, 2500.0, 0.0, 0.0, 15000.0, 3000.0);
 

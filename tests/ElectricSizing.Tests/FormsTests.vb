@@ -1,0 +1,285 @@
+Option Strict Off
+Option Explicit On
+
+''' <summary>
+''' The forms opened from AllLoading, AllAdvPrf and ElSwandOpt: the load dialogs (AllHUpL, AllHDnL,
+''' AllSideL, AllVertL), InsertWhat, InLineSizing and the report page AllReport. A modal dialog is
+''' filled by a timer once it shows, as a user would.
+''' </summary>
+Public Class FormsTests
+
+    Private Shared Started As Boolean
+
+    ''' <summary>A sized rod job (12 in stroke, one 24 in/s move), as RoutinesTests builds it.</summary>
+    Private Sub NewJob(ByVal Orientation As Short, ByVal Rodless As Boolean)
+        If Not Started Then
+            InitializeGlobals()
+            Started = True
+        End If
+        UserSettings.Units = "English"
+        DefineUnits()
+        If Rodless Then FromWhat = 0 Else FromWhat = 1
+        InitializeER()
+        ER.Orientation = Orientation
+        ER.Stroke = 12
+        For i As Short = 0 To 4
+            ER.Series(i) = 1
+        Next
+        NumberMotions = 0
+        ReDim MD(0)
+        MD(0).NumberLoads = -1
+        WhichSegment = 0
+        EditMode = False
+        PD.Numpoints = 3
+        PD.Timedata = New Single() {0, 0.25, 0.75, 1.0}
+        PD.Velocitydata = New Single() {0, 24, 24, 0}
+        PD.DistanceData = New Single() {0, 3, 12, 3}
+        PD.WhatSeries = New Short() {0, 0, 0, 0}
+        PD.SpeedFactor = New Single() {1, 1, 1, 1}
+    End Sub
+
+    ''' <summary>Runs Act on the first shown form of type T, from the modal loop that shows it.</summary>
+    Private Sub WhenShown(Of T As Form)(ByVal Act As Action(Of T))
+        Dim Tick As New Timer With {.Interval = 50}
+        AddHandler Tick.Tick, Sub()
+                                  Dim Found As T = Nothing
+                                  For Each F As Form In Application.OpenForms
+                                      If TypeOf F Is T AndAlso F.Visible Then Found = F
+                                  Next
+                                  If Found IsNot Nothing Then
+                                      Tick.Stop()
+                                      Act(Found)
+                                  End If
+                              End Sub
+        Tick.Start()
+    End Sub
+
+    Private Function OpenLoading() As AllLoading
+        Dim Loading As New AllLoading
+        Loading.Show()
+        Application.DoEvents()
+        Return Loading
+    End Function
+
+    <Fact>
+    Public Sub LoadEnteredInAllHUpLReachesTheListAndTheSizing()
+        NewJob(1, False)
+        Dim Loading As AllLoading = OpenLoading()
+        WhenShown(Of AllHUpL)(Sub(D)
+                                  D.BrDescription.Text = "Fixture"
+                                  D.ActLoad.Text = "25"
+                                  D.CGZ.Text = "2"
+                                  D.LoadIt.PerformClick()
+                              End Sub)
+        Loading.AddLoad.PerformClick()
+
+        Assert.Equal(0, MD(0).NumberLoads)
+        Assert.True(MD(0).LFD(0).IsLoad)
+        Assert.Equal(25.0!, MD(0).LFD(0).ActLoad)
+        Assert.Equal(2.0!, MD(0).LFD(0).COG(2))
+        Assert.Equal("25.00", Loading.Loads.Items(0).SubItems(1).Text)
+        Assert.Equal("Fixture", Loading.Loads.Items(0).SubItems(8).Text)
+        Loading.Close()
+        ' The sizing takes the load as mass: 25 lb over g (386 in/s^2).
+        Assert.Equal(25.0! / 386, GetMass(0), 4)
+    End Sub
+
+    <Fact>
+    Public Sub CancelledNewLoadInAllHDnLIsDropped()
+        NewJob(2, True)
+        Dim Loading As AllLoading = OpenLoading()
+        WhenShown(Of AllHDnL)(Sub(D)
+                                  D.ActLoad.Text = "40"
+                                  D.Cancel.PerformClick()
+                              End Sub)
+        Loading.AddLoad.PerformClick()
+
+        Assert.Equal(-1, MD(0).NumberLoads)
+        Assert.Equal(0, Loading.Loads.Items.Count)
+        Loading.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EditedLoadInAllSideLReplacesTheOldOne()
+        NewJob(3, True)
+        MD(0).NumberLoads = 0
+        ReDim MD(0).LFD(0)
+        MD(0).LFD(0).Initialize()
+        MD(0).LFD(0).IsLoad = True
+        MD(0).LFD(0).ActLoad = 10
+        Dim Loading As AllLoading = OpenLoading()
+        Loading.Loads.Items(0).Selected = True
+        Dim Shown As String = Nothing
+        WhenShown(Of AllSideL)(Sub(D)
+                                   Shown = D.ActLoad.Text
+                                   D.ActLoad.Text = "12.5"
+                                   D._Prevent_1.Checked = True
+                                   D.LoadIt.PerformClick()
+                               End Sub)
+        Loading.EditIt.PerformClick()
+
+        Assert.Equal("10.000", Shown)
+        Assert.Equal(0, MD(0).NumberLoads)
+        Assert.Equal(12.5!, MD(0).LFD(0).ActLoad)
+        Assert.Equal(1, MD(0).LFD(0).Supported(1))
+        Assert.Equal("12.50", Loading.Loads.Items(0).SubItems(1).Text)
+        Loading.Close()
+    End Sub
+
+    <Fact>
+    Public Sub VerticalRodLoadInAllVertLKeepsItsShareOnTheRod()
+        NewJob(5, False)
+        Dim Loading As AllLoading = OpenLoading()
+        WhenShown(Of AllVertL)(Sub(D)
+                                   D.ActLoad.Text = "30"
+                                   D.PercentLoad.Text = "50"
+                                   D.LoadIt.PerformClick()
+                               End Sub)
+        Loading.AddLoad.PerformClick()
+
+        Assert.Equal(90.0!, ER.Incline)
+        Assert.Equal(30.0!, MD(0).LFD(0).ActLoad)
+        Assert.Equal(50.0!, MD(0).LFD(0).PercentLoad)
+        Loading.Close()
+    End Sub
+
+    <Fact>
+    Public Sub InsertWhatTellsTheProfileWhatToInsert()
+        EditWhichLoad = 3
+        WhenShown(Of InsertWhat)(Sub(D)
+                                     D.optDwell.Checked = True
+                                     D.Done.PerformClick()
+                                 End Sub)
+        Call New InsertWhat().ShowDialog()
+        Assert.Equal(2, EditWhichLoad)
+
+        WhenShown(Of InsertWhat)(Sub(D) D.Done.PerformClick())
+        Call New InsertWhat().ShowDialog()
+        Assert.Equal(0, EditWhichLoad)
+    End Sub
+
+    ''' <summary>Sizes the job and takes the first passing actuator whose family is given.</summary>
+    Private Sub SizeAndChoose(ByVal Family As String)
+        MD(0).NumberLoads = 0
+        ReDim MD(0).LFD(0)
+        MD(0).LFD(0).Initialize()
+        MD(0).LFD(0).IsLoad = True
+        MD(0).LFD(0).ActLoad = 20
+        RodSizing()
+        Dim Data As New ElectricData
+        For i As Short = 0 To MatchedActuators
+            If DD(i).Failed And DD(i).Actuator.StartsWith(Family) Then
+                Data.FetchRod(DD(i).Match)
+                ER.LatestAct = SelectedRod.ConfigString
+                Exit For
+            End If
+        Next
+        Assert.Equal(Family, SelectedRod.Family)
+    End Sub
+
+    <Fact>
+    Public Sub AllReportShowsTheJob()
+        NewJob(1, False)
+        SizeAndChoose("RSA")
+        ER.Customer = "Acme Tooling"
+        ER.Engineer = "J. Smith"
+        UserSettings.DisplayPrice = 0
+        Dim Report As New AllReport
+        Report.Show()
+        Application.DoEvents()
+
+        Assert.Equal(80, ER.CurrentScreen)
+        Assert.StartsWith(SelectedRod.Actuator, ER.Configurator)
+        Assert.Equal(ER.Configurator, Report.Config.Text)
+        Assert.Equal("Acme Tooling", Report.txtCustom.Text)
+        Assert.Equal("J. Smith", Report.txtEngineer.Text)
+        Assert.Equal(ER.NumberOptions + 1, Report.Breakdown.Items.Count)
+        Assert.False(Report.TotalPrice.Visible)
+        Report.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AllReportShowsPricesOnlyWhereAllowed()
+        NewJob(1, False)
+        SizeAndChoose("RSA")
+        UserSettings.DisplayPrice = 1
+        UserSettings.Equiv = 1
+        UserSettings.Password = ""
+        forInternalUseOnly = False
+        Dim Report As New AllReport
+        Report.Show()
+        Application.DoEvents()
+        ' Without internal use, an empty password fails CheckPassword.
+        Assert.False(Report.TotalPrice.Visible)
+        Assert.Equal(2, Report.Breakdown.Columns.Count)
+
+        forInternalUseOnly = True
+        Report.ReDisplayPrice()
+        Assert.True(Report.TotalPrice.Visible)
+        Assert.Equal(3, Report.Breakdown.Columns.Count)
+        Dim Sum As Single = 0
+        For i As Short = 0 To ER.NumberOptions
+            Sum += ER.CBD(i).Price
+        Next
+        Assert.True(Sum > 0)
+        Assert.Equal(Sum, ER.TotalPrice, 2)
+        forInternalUseOnly = False
+        Report.Close()
+    End Sub
+
+    <Fact>
+    Public Sub InLineSizingFitsAListedMotorAndGoesOnToTheReport()
+        NewJob(1, False)
+        SizeAndChoose("RSA")
+        ER.IncludeMotor = False
+        ER.NoMotorMount = 0
+        Dim Sizing As New InLineSizing
+        Sizing.Show()
+        Application.DoEvents()
+        Sizing.Mfg.Text = "Acme"
+        Sizing.Model.Text = "M23"
+        Sizing.cboFrame.SelectedItem = "N23"
+        Sizing.btnNext_Click()
+        Application.DoEvents()
+
+        Assert.Equal(1, ER.Custom.Outcome)
+        Assert.Equal("N23", ER.CustomMotor_Renamed)
+        Assert.Equal("CPL25", ER.Custom.Coupler)
+        Assert.Equal(2.625!, ER.Custom.BoltCircle)
+        Dim Report As Form = Nothing
+        For Each F As Form In Application.OpenForms
+            If TypeOf F Is AllReport And F.Visible Then Report = F
+        Next
+        Assert.NotNull(Report)
+        Report.Close()
+        Dim Custom As New ElCustom
+        Custom.Show()
+        Application.DoEvents()
+        Assert.Equal("Standard Mount for a N23", Custom.lblMountMsg.Text)
+        Assert.Equal("CPL25", Custom.lblCoupler.Text)
+        Custom.Close()
+    End Sub
+
+    <Fact>
+    Public Sub InLineSizingSendsAMotorNoAdapterTakesToTechnicalSales()
+        NewJob(1, False)
+        SizeAndChoose("RSA")
+        ER.IncludeMotor = False
+        ER.NoMotorMount = 1
+        Dim Sizing As New InLineSizing
+        Sizing.Show()
+        Application.DoEvents()
+        Sizing.optMM.Checked = True
+        Sizing.BoltCircle.Text = "200"
+        Sizing.PilotDia.Text = "150"
+        Sizing.ShaftDia.Text = "24"
+        Sizing.ShaftLength.Text = "50"
+        Sizing.btnSize.PerformClick()
+
+        Assert.Equal(0, ER.Custom.Outcome)
+        Assert.Equal("", ER.Custom.Coupler)
+        Assert.False(ER.Custom.EnglishUnits)
+        Assert.StartsWith("Contact Technical Sales", Sizing.lblOutcome.Text)
+        Sizing.Close()
+    End Sub
+End Class

@@ -1,0 +1,138 @@
+Option Strict Off
+Option Explicit On
+
+''' <summary>
+''' Rod and rodless sizing through the program's own code, on the catalog shipped in Electric.4.12.2.mdb,
+''' and the stored candidates that ElectricData brings back (issue 6).
+''' </summary>
+Public Class SizingTests
+
+    ''' <summary>
+    ''' A plain new job, as a user sets it up: English units, horizontal, one move of the whole stroke in
+    ''' 1 s (a third accelerating, a third at speed, a third decelerating) carrying a 10 lb load, and the
+    ''' options and motors a new job starts with (ElMotors adds steppers, IMA and integrated motors to the
+    ''' brushless default). No family is chosen yet.
+    ''' </summary>
+    Private Shared Sub PlainJob(ByVal Rod As Boolean, ByVal Stroke As Single)
+        Dim Speed As Single
+        InitializeGlobals()
+        FromWhat = If(Rod, 1, 0)
+        DefineUnits()
+        InitializeER()
+        Array.Clear(ER.Series, 0, ER.Series.Length)
+        ER.Stroke = Stroke
+        ER.Orientation = 1
+        ER.MotorType(1) = 1
+        ER.MotorType(3) = 1
+        ER.MotorType(4) = 1
+
+        NumberMotions = 0
+        ReDim MD(0)
+        MD(0).Distance = Stroke
+        MD(0).NumberLoads = 0
+        ReDim MD(0).LFD(0)
+        MD(0).LFD(0).Initialize()
+        MD(0).LFD(0).IsLoad = True
+        MD(0).LFD(0).ActLoad = 10
+        MD(0).LFD(0).PercentLoad = 100
+
+        Speed = 1.5F * Stroke
+        PD.Numpoints = 3
+        PD.Timedata = New Single() {0, 1 / 3.0F, 2 / 3.0F, 1}
+        PD.Velocitydata = New Single() {0, Speed, Speed, 0}
+        PD.DistanceData = New Single() {0, Speed / 6, Speed / 2, Stroke}
+        PD.WhatSeries = New Short() {0, 0, 0, 0}
+        PD.SpeedFactor = New Single() {1, 1, 1, 1}
+    End Sub
+
+    Private Shared Function CountRows(ByVal Passed As Boolean) As Integer
+        Dim Count As Integer
+        Dim I As Integer
+        ' DD().Failed holds the candidate's Passed flag.
+        For I = 0 To MatchedActuators
+            If DD(I).Failed = Passed Then Count += 1
+        Next I
+        Return Count
+    End Function
+
+    <Fact>
+    Public Sub RodSizing_RSA_ListsPassingAndFailedCandidates()
+        Dim I As Short
+        Dim ShortModel As Short = -1
+        PlainJob(True, 6)
+        ER.Series(0) = 1
+
+        RodSizing()
+
+        Assert.True(CountRows(True) > 0, "no RSA candidate passed")
+        Assert.True(CountRows(False) > 0, "no RSA candidate failed")
+        For I = 0 To MatchedActuators
+            If DD(I).Actuator.StartsWith("RSA12") Then ShortModel = I
+        Next I
+        Assert.True(ShortModel >= 0, "RSA12 was not sized")
+        ' RSA12 strokes at most 4 in, so the 6 in job fails it on stroke.
+        Dim Data As New ElectricData
+        Data.FetchRod(DD(ShortModel).Match)
+        Assert.False(SelectedRod.Passed)
+        Assert.EndsWith("6 > 4", SelectedRod.StrokeLength)
+    End Sub
+
+    <Fact>
+    Public Sub RodlessSizing_BC_ListsPassingAndFailedCandidates()
+        Dim I As Short
+        Dim FineScrew As Short = -1
+        PlainJob(False, 12)
+        ER.Series(0) = 1
+
+        RodlessSizing()
+
+        Assert.True(CountRows(True) > 0, "no BC candidate passed")
+        Assert.True(CountRows(False) > 0, "no BC candidate failed")
+        For I = 0 To MatchedActuators
+            If DD(I).ScrewBelt = "BN10" Then FineScrew = I
+        Next I
+        Assert.True(FineScrew >= 0, "the 10 TPI ball screw was not sized")
+        ' The move peaks at 18 in/s; a 10 TPI screw is rated 5 in/s (3000 rpm).
+        Dim Data As New ElectricData
+        Data.FetchSpecfic(DD(FineScrew).Match)
+        Assert.False(SelectedEl.Passed)
+        Assert.EndsWith("18.00 >5.00", SelectedEl.ThrustFailure)
+    End Sub
+
+    <Fact>
+    Public Sub FetchSpecficAndFetchRod_BringBackEachStoredCandidate()
+        Dim I As Short
+        Dim Data As ElectricData
+        PlainJob(False, 12)
+        ER.Series(7) = 1
+        RodlessSizing()
+        Assert.True(MatchedActuators >= 0)
+        For I = 0 To MatchedActuators
+            SelectedEl = New ElSizedActuators
+            ' A new ElectricData each time, as ElResult does after the sizing arrays were cut.
+            Data = New ElectricData
+            Data.FetchSpecfic(DD(I).Match)
+            Assert.Equal(DD(I).ConfigString, Trim(SelectedEl.ConfigString))
+            Assert.Equal(DD(I).Failed, SelectedEl.Passed)
+            Assert.Equal(DD(I).Inertia, SelectedEl.InertiaMatch(2))
+            Assert.Equal(DD(I).Torque, SelectedEl.TorqueMargin(0))
+            Assert.Equal(12, SelectedEl.Frames.Length)
+        Next I
+
+        PlainJob(True, 6)
+        ER.Series(4) = 1
+        ER.NutChoices(0) = 1
+        RodSizing()
+        Assert.True(MatchedActuators >= 0)
+        For I = 0 To MatchedActuators
+            SelectedRod = New ElSizedRod
+            Data = New ElectricData
+            Data.FetchRod(DD(I).Match)
+            Assert.Equal(DD(I).ConfigString, Trim(SelectedRod.ConfigString))
+            Assert.Equal(DD(I).Failed, SelectedRod.Passed)
+            Assert.Equal(DD(I).Inertia, SelectedRod.InertiaMatch(2))
+            Assert.Equal(DD(I).Torque, SelectedRod.TorqueMargin(0))
+        Next I
+    End Sub
+
+End Class
