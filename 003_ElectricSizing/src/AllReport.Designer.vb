@@ -97,9 +97,9 @@ Partial Class AllReport
 		Me.Title.BackColor = System.Drawing.Color.White
 		Me.Title.Font = New System.Drawing.Font("Tahoma", 14.0!, System.Drawing.FontStyle.Bold)
 		Me.Title.ForeColor = System.Drawing.Color.Blue
-		Me.Title.Location = New System.Drawing.Point(150, 20)
+		Me.Title.Location = New System.Drawing.Point(150, 30)
 		Me.Title.Name = "Title"
-		Me.Title.Size = New System.Drawing.Size(400, 26)
+		Me.Title.Size = New System.Drawing.Size(340, 30)
 		Me.Title.TabIndex = 1
 		Me.Title.Text = "Configurator Breakdown"
 		'
@@ -108,7 +108,7 @@ Partial Class AllReport
 		Me.Versionlbl.BackColor = System.Drawing.Color.White
 		Me.Versionlbl.Font = New System.Drawing.Font("Tahoma", 8.0!)
 		Me.Versionlbl.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.Versionlbl.Location = New System.Drawing.Point(500, 22)
+		Me.Versionlbl.Location = New System.Drawing.Point(500, 30)
 		Me.Versionlbl.Name = "Versionlbl"
 		Me.Versionlbl.Size = New System.Drawing.Size(200, 16)
 		Me.Versionlbl.TabIndex = 2
@@ -119,7 +119,7 @@ Partial Class AllReport
 		Me.Datelbl.BackColor = System.Drawing.Color.White
 		Me.Datelbl.Font = New System.Drawing.Font("Tahoma", 8.0!)
 		Me.Datelbl.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.Datelbl.Location = New System.Drawing.Point(500, 40)
+		Me.Datelbl.Location = New System.Drawing.Point(500, 48)
 		Me.Datelbl.Name = "Datelbl"
 		Me.Datelbl.Size = New System.Drawing.Size(200, 16)
 		Me.Datelbl.TabIndex = 3
@@ -295,7 +295,7 @@ Partial Class AllReport
 		Me.TotalPricelbl.BackColor = System.Drawing.Color.White
 		Me.TotalPricelbl.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
 		Me.TotalPricelbl.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.TotalPricelbl.Location = New System.Drawing.Point(400, 570)
+		Me.TotalPricelbl.Location = New System.Drawing.Point(400, 540)
 		Me.TotalPricelbl.Name = "TotalPricelbl"
 		Me.TotalPricelbl.Size = New System.Drawing.Size(150, 16)
 		Me.TotalPricelbl.TabIndex = 19
@@ -306,7 +306,7 @@ Partial Class AllReport
 		Me.TotalPrice.BackColor = System.Drawing.Color.White
 		Me.TotalPrice.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
 		Me.TotalPrice.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.TotalPrice.Location = New System.Drawing.Point(550, 570)
+		Me.TotalPrice.Location = New System.Drawing.Point(550, 540)
 		Me.TotalPrice.Name = "TotalPrice"
 		Me.TotalPrice.Size = New System.Drawing.Size(140, 16)
 		Me.TotalPrice.TabIndex = 20
@@ -364,7 +364,7 @@ Partial Class AllReport
 		Me.Breakdown.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
 		Me.Breakdown.Location = New System.Drawing.Point(16, 350)
 		Me.Breakdown.Name = "Breakdown"
-		Me.Breakdown.Size = New System.Drawing.Size(674, 210)
+		Me.Breakdown.Size = New System.Drawing.Size(674, 180)
 		Me.Breakdown.TabIndex = 25
 		Me.Breakdown.View = System.Windows.Forms.View.Details
 		'

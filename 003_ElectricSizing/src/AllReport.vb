@@ -34,7 +34,7 @@ Friend Class AllReport
 			If Trim(ER.Configurator) = "" Then ER.Configurator = ER.LatestAct
 			Config.Text = ER.Configurator
 			If Not ER.IncludeMotor Then
-				Motor.Text = "Motor supplied by the customer " & Trim(ER.Custom.Mfg & " " & ER.Custom.Model)
+				Motor.Text = Trim("Motor supplied by the customer " & Trim(ER.Custom.Mfg & " " & ER.Custom.Model))
 			End If
 			StrokeLength.Text = Format(ER.Stroke, "0.00")
 			_LengthUnit_0.Text = User.Length

@@ -290,7 +290,7 @@ Public Class ElectricData
     End Sub
 
     Private Function ScrewRow(ByVal datareader As OleDbDataReader) As ScrewNutData
-        Dim Row As ScrewNutData
+        Dim Row As New ScrewNutData
         Dim I As Short
         Row.Initialize()
         Row.Actuator = Text(datareader, "Actuator")

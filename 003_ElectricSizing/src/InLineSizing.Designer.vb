@@ -363,7 +363,7 @@ Partial Class InLineSizing
 		Me.lblOutcome.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.lblOutcome.Location = New System.Drawing.Point(12, 22)
 		Me.lblOutcome.Name = "lblOutcome"
-		Me.lblOutcome.Size = New System.Drawing.Size(260, 34)
+		Me.lblOutcome.Size = New System.Drawing.Size(236, 34)
 		Me.lblOutcome.TabIndex = 62
 		Me.lblOutcome.Text = ""
 		'
@@ -374,7 +374,7 @@ Partial Class InLineSizing
 		Me.lblCoupler.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.lblCoupler.Location = New System.Drawing.Point(12, 60)
 		Me.lblCoupler.Name = "lblCoupler"
-		Me.lblCoupler.Size = New System.Drawing.Size(260, 17)
+		Me.lblCoupler.Size = New System.Drawing.Size(236, 17)
 		Me.lblCoupler.TabIndex = 63
 		Me.lblCoupler.Text = ""
 		'
@@ -385,7 +385,7 @@ Partial Class InLineSizing
 		Me.lblSpacer.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.lblSpacer.Location = New System.Drawing.Point(12, 82)
 		Me.lblSpacer.Name = "lblSpacer"
-		Me.lblSpacer.Size = New System.Drawing.Size(260, 17)
+		Me.lblSpacer.Size = New System.Drawing.Size(236, 17)
 		Me.lblSpacer.TabIndex = 64
 		Me.lblSpacer.Text = ""
 		'
@@ -588,7 +588,7 @@ Partial Class InLineSizing
 		Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
 		Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
 		Me.BackColor = System.Drawing.Color.White
-		Me.ClientSize = New System.Drawing.Size(592, 360)
+		Me.ClientSize = New System.Drawing.Size(592, 385)
 		Me.ControlBox = False
 		Me.Controls.Add(Me.UnitsFrame)
 		Me.Controls.Add(Me.DimsFrame)

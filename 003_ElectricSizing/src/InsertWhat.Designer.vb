@@ -108,7 +108,7 @@ Partial Class InsertWhat
 		Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
 		Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
 		Me.BackColor = System.Drawing.Color.White
-		Me.ClientSize = New System.Drawing.Size(254, 167)
+		Me.ClientSize = New System.Drawing.Size(254, 190)
 		Me.ControlBox = False
 		Me.Controls.Add(Me.InsertFrame)
 		Me.Controls.Add(Me.Done)

@@ -224,6 +224,7 @@ Public Class FormsTests
         Assert.True(Sum > 0)
         Assert.Equal(Sum, ER.TotalPrice, 2)
         forInternalUseOnly = False
+        UserSettings.DisplayPrice = 0
         Report.Close()
     End Sub
 
