@@ -240,8 +240,9 @@ Friend Class ElMDIForm
 
 	Private Sub ElMDIForm_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 		Try
-			' Only the user's own close asks; a hidden window (disclaimer refused) has no job.
-			If Me.Visible And eventArgs.CloseReason = CloseReason.UserClosing Then
+			' A hidden window (the disclaimer refused) has no job to save, and Application.Exit
+			' (Anychange's own way out when it fails) does not ask again.
+			If Me.Visible And eventArgs.CloseReason <> CloseReason.ApplicationExitCall Then
 				If Not SaveChangesFirst() Then eventArgs.Cancel = True
 			End If
 		Catch ex As Exception

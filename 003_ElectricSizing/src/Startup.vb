@@ -14,6 +14,8 @@ Module Startup
             Application.EnableVisualStyles()
             Application.SetCompatibleTextRenderingDefault(False)
             InitializeGlobals()
+            ' A new, empty job (no motions yet), titled Untitled.
+            InitializeER()
             ' The main window is made here but stays hidden until the disclaimer is accepted.
             ElMDIForm.Hide()
             ' The splash opens the disclaimer as it closes, so this returns after both.

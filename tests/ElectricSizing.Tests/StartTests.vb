@@ -1,0 +1,148 @@
+Option Strict Off
+Option Explicit On
+
+''' <summary>
+''' The program's start (Startup.Main and InitializeGlobals) and its main window ElMDIForm: the
+''' splash, the disclaimer, the wizard's Next and Previous, Save and the mounting pictures.
+''' </summary>
+Public Class StartTests
+
+    ''' <summary>
+    ''' Runs Act on each tick while a form of type T is shown, until Act returns True. The timer
+    ''' ticks inside whichever message loop the program runs (the splash's, the disclaimer's, the
+    ''' main window's).
+    ''' </summary>
+    Private Shared Sub WhileShown(Of T As Form)(ByVal Act As Func(Of T, Boolean))
+        Dim Tick As New Timer With {.Interval = 100}
+        AddHandler Tick.Tick, Sub()
+                                  For Each F As Form In Application.OpenForms
+                                      If TypeOf F Is T AndAlso F.Visible Then
+                                          ' Stopped while Act runs, as Act may run a message loop of its own.
+                                          Tick.Stop()
+                                          If Not Act(CType(F, T)) Then Tick.Start()
+                                          Exit For
+                                      End If
+                                  Next
+                              End Sub
+        Tick.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next message box as the user would, and keeps its caption.
+    ''' </summary>
+    Private Shared Sub AnswerMessageBox(ByVal Answer As DialogResult, ByVal Texts As List(Of String))
+        Dim Tick As New Timer With {.Interval = 100}
+        AddHandler Tick.Tick, Sub()
+                                  For Each F As Form In Application.OpenForms
+                                      If F.Visible AndAlso F.GetType().Name.Contains("MessageBox") Then
+                                          Tick.Stop()
+                                          Texts.Add(F.Text)
+                                          F.DialogResult = Answer
+                                          Exit For
+                                      End If
+                                  Next
+                              End Sub
+        Tick.Start()
+    End Sub
+
+    ''' <summary>The program's own default instances (its My.Forms).</summary>
+    Private Shared ReadOnly Property Forms As Object
+        Get
+            Return Global.ElectricSizing.My.MyProject.Forms
+        End Get
+    End Property
+
+    <Fact>
+    Public Sub Start_ReadsTheShippedData()
+        InitializeGlobals()
+        Assert.Equal(IO.Path.GetDirectoryName(GetType(ElMDIForm).Assembly.Location), AppPath)
+        Assert.False(AppPath.EndsWith(IO.Path.DirectorySeparatorChar))
+        Assert.NotEqual("", TOLOSIZE_VERSION)
+        Assert.NotEqual("", tolosizeReleasedDate)
+        ' Gravity, which DefineUnits and every mass-to-weight conversion read.
+        Assert.True(DataLookup.Lookfor(1) > 0)
+        Assert.True(dsCouplersData.Tables("Couplers").Rows.Count > 0)
+        ' The messages the forms show come from MultiLang.mdb in the user's language.
+        Assert.Equal("Please choose an orientation and enter a stroke.", FailedMessages(33))
+        Assert.EndsWith(" ", FailedMessages(44))
+        ' ElResult lists the first FirstSoMany matches and divides by OptInertia.
+        Assert.Equal(25, UserSettings.FirstSoMany)
+        Assert.NotEqual(0.0F, UserSettings.OptInertia)
+    End Sub
+
+    <Fact>
+    Public Sub Disagree_EndsTheProgram()
+        WhileShown(Of LogoDiscl)(Function(Disclaimer)
+                                     Disclaimer.btnDisagree.PerformClick()
+                                     Return True
+                                 End Function)
+        ' Main returns only once the splash and the disclaimer are gone; the main window never shows.
+        Startup.Main(New String() {})
+        Assert.True(exitprogram)
+        Assert.False(Forms.ElMDIForm.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Accept_ShowsTheMainWindow_AndNextPreviousWalkTheScreens()
+        Dim Walked As New List(Of String), Asked As New List(Of String)
+        WhileShown(Of LogoDiscl)(Function(Disclaimer)
+                                     Disclaimer.btnAgree.PerformClick()
+                                     Return True
+                                 End Function)
+        WhileShown(Of ElMDIForm)(Function(Main)
+                                     Application.DoEvents()
+                                     If Main.ActiveMdiChild Is Nothing Then Return False
+                                     Walked.Add(Main.ActiveMdiChild.Name & " " & Main.btnPrevious.Visible)
+                                     ' A new job starts at ElSelect; Next goes to the rod screen, Previous back.
+                                     Main.mnuNew.PerformClick()
+                                     Walked.Add(Main.ActiveMdiChild.Name & " " & StartingNew)
+                                     Forms.ElSelect.RodSelect.Value = True
+                                     Main.btnNext.PerformClick()
+                                     Walked.Add(Main.ActiveMdiChild.Name & " " & Main.btnPrevious.Visible & " " & FromWhat)
+                                     Main.btnPrevious.PerformClick()
+                                     Walked.Add(Main.ActiveMdiChild.Name)
+                                     ' The job was started (ElSelect backs it up before it resets the screens), so
+                                     ' Exit asks whether to save it: No ends the program.
+                                     AnswerMessageBox(DialogResult.No, Asked)
+                                     Main.mnuExit.PerformClick()
+                                     Return True
+                                 End Function)
+        Startup.Main(New String() {})
+        Assert.False(exitprogram)
+        Assert.Equal(New String() {"ElSelect False", "ElSelect True", "ElRod True 1", "ElSelect"}, Walked.ToArray())
+        Assert.Equal(New String() {"Electric Sizing"}, Asked.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Save_WritesTheJobNamedInTheTitle()
+        Dim JobFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "StartTests.job")
+        InitializeGlobals()
+        UserSettings.Units = "English"
+        FromWhat = 1
+        DefineUnits()
+        InitializeER()
+        ER.Stroke = 6
+        ER.Orientation = 1
+        ER.CurrentScreen = 10
+        ER.FurthestScreen = 10
+        SaveElApp(JobFile)
+        Assert.EndsWith(" - " & JobFile, Forms.ElMDIForm.Text)
+        ' File, Save writes to the job's own file without asking for a name.
+        ER.Stroke = 9
+        Forms.ElMDIForm.mnuSave.PerformClick()
+        ER.Stroke = 0
+        LoadElApp(JobFile)
+        Assert.Equal(9.0F, ER.Stroke)
+        Forms.ElMDIForm.ActiveMdiChild.Close()
+        IO.File.Delete(JobFile)
+    End Sub
+
+    <Fact>
+    Public Sub MountPicturesHoldTheSeventeenImagesElMountShows()
+        InitializeGlobals()
+        Dim Mount As New ElMount
+        Assert.Equal(17, Mount.MountPictures.Images.Count)
+        Mount.Dispose()
+    End Sub
+
+End Class

@@ -1,0 +1,109 @@
+Option Strict Off
+Option Explicit On
+
+''' <summary>
+''' The switches and options a user chooses on ElSwandOpt (issue 9): they are kept in ER, shown again
+''' when the form reopens, and reach the order code and the saved job file.
+''' </summary>
+Public Class SwitchOptionsTests
+
+    ''' <summary>A sized 12 in rod job with one 20 lb load; the first passing RSA is chosen as ElResult's Next does.</summary>
+    Private Sub SizedRodJob()
+        InitializeGlobals()
+        UserSettings.Units = "English"
+        DefineUnits()
+        FromWhat = 1
+        InitializeER()
+        ER.Orientation = 1
+        ER.Stroke = 12
+        For i As Short = 0 To 4
+            ER.Series(i) = 1
+        Next
+        NumberMotions = 0
+        ReDim MD(0)
+        MD(0).NumberLoads = 0
+        ReDim MD(0).LFD(0)
+        MD(0).LFD(0).Initialize()
+        MD(0).LFD(0).IsLoad = True
+        MD(0).LFD(0).ActLoad = 20
+        PD.Numpoints = 3
+        PD.Timedata = New Single() {0, 0.25, 0.75, 1.0}
+        PD.Velocitydata = New Single() {0, 24, 24, 0}
+        PD.DistanceData = New Single() {0, 3, 12, 3}
+        PD.WhatSeries = New Short() {0, 0, 0, 0}
+        PD.SpeedFactor = New Single() {1, 1, 1, 1}
+        RodSizing()
+        Dim Data As New ElectricData
+        For i As Short = 0 To MatchedActuators
+            If DD(i).Failed And DD(i).Actuator.StartsWith("RSA") Then
+                Data.FetchRod(DD(i).Match)
+                ER.LatestAct = SelectedRod.ConfigString
+                Exit For
+            End If
+        Next
+        Assert.Equal("RSA", SelectedRod.Family)
+    End Sub
+
+    Private Function OpenOptions() As ElSwandOpt
+        Dim Options As New ElSwandOpt
+        Options.Show()
+        Application.DoEvents()
+        Return Options
+    End Function
+
+    <Fact>
+    Public Sub ChosenSwitchAndOptionsReachTheOrderCodeAndTheJobFile()
+        Dim JobFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "SwitchOptionsTests.job")
+        SizedRodJob()
+        Assert.Equal("Brushless", SelectedRod.MotorType)
+        Dim Options As ElSwandOpt = OpenOptions()
+        Options.SwitchSelection.SelectedIndex = 1
+        Options.LeadTypes.SelectedIndex = 1
+        Options.AddSwitch.PerformClick()
+        Options.BreakOut.CheckState = CheckState.Checked
+        Options.chkAPF.CheckState = CheckState.Checked
+        Options.chkAPFCable.CheckState = CheckState.Checked
+        Options.Controller(4).Checked = True
+        Options.optAxis(1).Checked = True
+        Options.axisCfg(1).SelectedIndex = 1
+        Options.btnLen(1).Checked = True
+
+        Assert.Equal(0, ER.NumberSwitches)
+        Assert.Equal(1, ER.SD(0).Switches)
+        Assert.Equal(2, ER.SD(0).Lead)
+        Assert.Equal(1, Options.SwitchesAdded.Items.Count)
+        Assert.True(CBool(ER.SSC.BreakOut))
+        Assert.True(CBool(ER.APF))
+        Assert.True(CBool(ER.APFCable))
+        Assert.Equal(1, ER.SSC.Axis(0))
+        Assert.Equal(1, ER.SSC.CableLength)
+        Assert.Equal(4, ER.Controller)
+        Dim Code As String = GetRodConfigurator()
+        Assert.Contains(" SW2Q ", Code)
+        Assert.Contains(" PV ", Code)
+        SaveElApp(JobFile)
+        Dim Lines() As String = IO.File.ReadAllLines(JobFile)
+        IO.File.Delete(JobFile)
+        ' The switch count is followed by its one "Lead,Switches" record.
+        Dim At As Integer = Array.IndexOf(Lines, "2,1")
+        Assert.True(At > 0, "the switch is not in the job file")
+        Assert.Equal("0", Lines(At - 1))
+        Assert.Equal("1,0,0", Lines(At + 3))
+        ' The SSC record: BreakOut, CableLength, HowMany, ...
+        Assert.StartsWith("1,1,1,", Lines(At + 4))
+        Options.Close()
+
+        ' Previous then Next: the form reads the choices back from ER.
+        Options = OpenOptions()
+        Assert.Equal(1, Options.SwitchesAdded.Items.Count)
+        Assert.StartsWith(CStr(Options.SwitchSelection.Items(1)) & " ", CStr(Options.SwitchesAdded.Items(0)))
+        Assert.EndsWith(" " & CStr(Options.LeadTypes.Items(1)), CStr(Options.SwitchesAdded.Items(0)))
+        Assert.Equal(CheckState.Checked, Options.BreakOut.CheckState)
+        Assert.True(Options.Controller(4).Checked)
+        Assert.Equal(1, Options.axisCfg(1).SelectedIndex)
+        Assert.True(Options.btnLen(1).Checked)
+        Assert.Equal(4, ER.Controller)
+        Options.Close()
+        Assert.Contains(" SW2Q ", GetRodConfigurator())
+    End Sub
+End Class
