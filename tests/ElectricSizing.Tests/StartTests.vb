@@ -84,14 +84,18 @@ Public Class StartTests
 
     <Fact>
     Public Sub Accept_ShowsTheMainWindow_AndNextPreviousWalkTheScreens()
-        Dim Walked As New List(Of String), Asked As New List(Of String)
+        Dim Walked As New List(Of String), Asked As New List(Of String), Settled As Boolean
         WhileShown(Of LogoDiscl)(Function(Disclaimer)
                                      Disclaimer.btnAgree.PerformClick()
                                      Return True
                                  End Function)
         WhileShown(Of ElMDIForm)(Function(Main)
-                                     Application.DoEvents()
-                                     If Main.ActiveMdiChild Is Nothing Then Return False
+                                     ' ElSelect shows from the disclaimer's Accept; the walk starts on the tick after
+                                     ' that, once the disclaimer's loop has ended and ElSelect has loaded.
+                                     If Main.ActiveMdiChild Is Nothing OrElse Not Settled Then
+                                         Settled = Main.ActiveMdiChild IsNot Nothing
+                                         Return False
+                                     End If
                                      Walked.Add(Main.ActiveMdiChild.Name & " " & Main.btnPrevious.Visible)
                                      ' A new job starts at ElSelect; Next goes to the rod screen, Previous back.
                                      Main.mnuNew.PerformClick()
@@ -111,6 +115,54 @@ Public Class StartTests
         Assert.False(exitprogram)
         Assert.Equal(New String() {"ElSelect False", "ElSelect True", "ElRod True 1", "ElSelect"}, Walked.ToArray())
         Assert.Equal(New String() {"Electric Sizing"}, Asked.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Next_WalksFromTheSizingThroughTheReportPages()
+        Dim Main As Object, Walked As New List(Of String)
+        InitializeGlobals()
+        ' A 6 in RSA rod job with one 9 in/s move carrying 10 lb, its motors chosen (screen 40).
+        FromWhat = 1
+        UserSettings.Units = "English"
+        DefineUnits()
+        InitializeER()
+        Array.Clear(ER.Series, 0, ER.Series.Length)
+        ER.Series(0) = 1
+        ER.Stroke = 6
+        ER.Orientation = 1
+        ER.MotorType(1) = 1
+        NumberMotions = 0
+        ReDim MD(0)
+        MD(0).Distance = 6
+        MD(0).NumberLoads = 0
+        ReDim MD(0).LFD(0)
+        MD(0).LFD(0).Initialize()
+        MD(0).LFD(0).IsLoad = True
+        MD(0).LFD(0).ActLoad = 10
+        MD(0).LFD(0).PercentLoad = 100
+        PD.Numpoints = 3
+        PD.Timedata = New Single() {0, 1 / 3.0F, 2 / 3.0F, 1}
+        PD.Velocitydata = New Single() {0, 9, 9, 0}
+        PD.DistanceData = New Single() {0, 1.5F, 4.5F, 6}
+        PD.WhatSeries = New Short() {0, 0, 0, 0}
+        PD.SpeedFactor = New Single() {1, 1, 1, 1}
+        ER.CurrentScreen = 40
+        ER.FurthestScreen = 40
+        Main = Forms.ElMDIForm
+        Main.Show()
+        Main.ElToolbar.Visible = True
+        ' Sizing Results runs the sizing; from there Next goes on until the last page hides it.
+        Main.mnuSizing_Click(Nothing, EventArgs.Empty)
+        Do While Main.btnNext.Visible AndAlso Walked.Count < 12
+            Application.DoEvents()
+            Walked.Add(Main.ActiveMdiChild.Name & " " & Main.mnuPrint.Enabled)
+            Main.btnNext.PerformClick()
+        Loop
+        Walked.Add(Main.ActiveMdiChild.Name & " " & Main.mnuPrint.Enabled)
+        Assert.Equal(New String() {"ElResult False", "RodMount False", "ElSwandOpt False", "AllReport True", "AllData True",
+                                   "PrintMotion True", "PrintLoads True", "ThrustSpecs True", "ScreworBeltSpecs True",
+                                   "MotorGraph True"}, Walked.ToArray())
+        Main.ActiveMdiChild.Close()
     End Sub
 
     <Fact>
