@@ -14,9 +14,6 @@ Partial Module Electric
         Dim Changed As Boolean = False
         Dim Ctr As Short
         Try
-            ' Both records are initialized before any of their indexed members below are read.
-            ER.Initialize()
-            BER.Initialize()
             If ER.ActuatorSelected <> BER.ActuatorSelected Then Changed = True
             If ER.AddTNuts <> BER.AddTNuts Then Changed = True
             If ER.ApplicationDescr <> BER.ApplicationDescr Then Changed = True

@@ -166,6 +166,26 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub Exit_Cancel_KeepsTheChangedJob()
+        Dim Asked As New List(Of String)
+        InitializeGlobals()
+        InitializeER()
+        Forms.ElMDIForm.Show()
+        Forms.ElSelect.Show()
+        Application.DoEvents()
+        ER.Stroke = 5
+        ' Exit asks whether to save the changed job; Cancel goes back to it as it was.
+        AnswerMessageBox(DialogResult.Cancel, Asked)
+        Forms.ElMDIForm.mnuExit.PerformClick()
+        Assert.Equal(New String() {"Electric Sizing"}, Asked.ToArray())
+        Assert.True(Forms.ElMDIForm.Visible)
+        Assert.Equal(5.0F, ER.Stroke)
+        Assert.Equal(1.15F, ER.TorqueMargins(0))
+        Assert.Equal(10.0F, ER.InertiaMatch(0, 1))
+        Forms.ElSelect.Close()
+    End Sub
+
+    <Fact>
     Public Sub Save_WritesTheJobNamedInTheTitle()
         Dim JobFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "StartTests.job")
         InitializeGlobals()
