@@ -670,22 +670,8 @@ Public Class ElectricData
         End Try
     End Sub
 
-    ''' <summary>
-    ''' The Storage database lives per user; a user who has none gets a copy of the empty one shipped
-    ''' beside the program.
-    ''' </summary>
     Private Sub OpenStorage()
-        Dim UserFile As String
-        Dim ShippedFile As String
         Try
-            UserFile = System.IO.Path.Combine(System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Fenlenex"), "Electric.Storage.4.12.2.mdb")
-            ShippedFile = System.IO.Path.Combine(AppPath, "Electric.Storage.4.12.2.mdb")
-            If Not System.IO.File.Exists(UserFile) OrElse New System.IO.FileInfo(UserFile).Length = 0 Then
-                If System.IO.File.Exists(ShippedFile) Then
-                    System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(UserFile))
-                    System.IO.File.Copy(ShippedFile, UserFile, True)
-                End If
-            End If
             If StorageDBComp Is Nothing Then
                 StorageDBComp = New dbComp
                 If Not StorageDBComp.openDBConnectionElectricStorage() Then StorageDBComp = Nothing
