@@ -13,6 +13,7 @@ Module Startup
         Try
             Application.EnableVisualStyles()
             Application.SetCompatibleTextRenderingDefault(False)
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then AddHandler Application.Idle, AddressOf FitCaptionlessForms
             InitializeGlobals()
             ' A new, empty job (no motions yet), titled Untitled.
             InitializeER()
@@ -59,6 +60,30 @@ Module Startup
             GetCouplersData()
         Catch ex As Exception
             report_error("Startup.InitializeGlobals", "Exception", "Exception: " & ex.ToString)
+        End Try
+    End Sub
+
+    Private fittedForms As New System.Runtime.CompilerServices.ConditionalWeakTable(Of Form, Object)
+
+    ''' <summary>
+    ''' Under Mono a form with ControlBox False gets its outer size while its Text is still empty, so
+    ''' without a caption; the caption it then shows with takes the bottom of the designed client area.
+    ''' Once such a form is open, it gets its designed client area back (the outer size less the frame
+    ''' Mono gave it, which a caption-less probe form of the same border style tells).
+    ''' </summary>
+    Private Sub FitCaptionlessForms(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            Dim probe As Form, found As Object = Nothing
+            For Each f As Form In Application.OpenForms
+                If f.ControlBox OrElse f.IsMdiChild OrElse f.FormBorderStyle = FormBorderStyle.None OrElse f.Text = "" OrElse fittedForms.TryGetValue(f, found) Then Continue For
+                fittedForms.Add(f, Nothing)
+                probe = New Form With {.ControlBox = False, .ClientSize = New Size(100, 100)}
+                probe.FormBorderStyle = f.FormBorderStyle
+                f.ClientSize = f.Size - (probe.Size - probe.ClientSize)
+                probe.Dispose()
+            Next
+        Catch ex As Exception
+            report_error("Startup.FitCaptionlessForms", "Exception", "Exception: " & ex.ToString)
         End Try
     End Sub
 
