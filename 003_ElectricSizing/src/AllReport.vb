@@ -32,6 +32,9 @@ Friend Class AllReport
 			End If
 			' A code that could not be built comes back empty; the one chosen at sizing stands in.
 			If Trim(ER.Configurator) = "" Then ER.Configurator = ER.LatestAct
+			' LatestAct follows, as sizing again (LoadElApp) builds each code with these choices
+			' and finds the chosen actuator by it.
+			ER.LatestAct = ER.Configurator
 			Config.Text = ER.Configurator
 			If Not ER.IncludeMotor Then
 				Motor.Text = Trim("Motor supplied by the customer " & Trim(ER.Custom.Mfg & " " & ER.Custom.Model))

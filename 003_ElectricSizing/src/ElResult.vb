@@ -854,6 +854,9 @@ Friend Class ElResult
 				End If
 				ELMatches.Refresh()
 			End If
+			' Under Mono an AutoSize label with no text shrinks to a zero-sized window, and the X11 driver then
+			' stacks grbMountingOrientation over the buttons placed on it. One pixel of width avoids that.
+			LatestActuator.MinimumSize = New System.Drawing.Size(1, 0)
 			LatestActuator.Text = ER.LatestAct
 			Disclaimer.Text = ("The listed actuators are suggested solutions, dependent on the accuracy of the entered data, all other application conditions and the operating environment." & vbCrLf & "It is the responsibility of the system designer to account for these in making a selection." & vbCrLf & "The use of this software implies no Fenlenex warranty beyond that in the Standard Terms and Conditions of Sale.")
 			' Checking a radio raises its CheckedChanged handler, which writes the same ER.Drive
