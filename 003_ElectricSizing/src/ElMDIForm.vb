@@ -289,4 +289,29 @@ Friend Class ElMDIForm
 			report_error("ElMDIForm.mnuAbout_Click", "Exception", "Exception: " & ex.ToString)
 		End Try
 	End Sub
+
+	''' <summary>
+	''' Mono leaves the MDI window manager's TextChanged, SizeChanged, LocationChanged and VisibleChanged
+	''' handlers on a child whose MdiParent is set to Nothing, and they throw on its next move or resize as a
+	''' free window (the print and PDF passes detach each page). They are taken off as the child leaves the
+	''' MDI area; setting MdiParent again gives it a new manager. Where there is no such manager this does nothing.
+	''' </summary>
+	Private Sub ElMDIForm_ControlAdded(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ControlEventArgs) Handles MyBase.ControlAdded
+		If TypeOf eventArgs.Control Is MdiClient Then AddHandler eventArgs.Control.ControlRemoved, AddressOf MdiChild_Removed
+	End Sub
+
+	Private Sub MdiChild_Removed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ControlEventArgs)
+		Try
+			Const Flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+			Dim managerField As Reflection.FieldInfo = GetType(Form).GetField("window_manager", Flags)
+			Dim manager As Object = If(managerField Is Nothing, Nothing, managerField.GetValue(eventArgs.Control))
+			If manager Is Nothing Then Exit Sub
+			For Each eventName As String In New String() {"TextChanged", "SizeChanged", "LocationChanged", "VisibleChanged"}
+				Dim handler As Reflection.MethodInfo = manager.GetType().GetMethod("Form" & eventName & "Handler", Flags)
+				If handler IsNot Nothing Then GetType(Control).GetEvent(eventName).RemoveEventHandler(eventArgs.Control, [Delegate].CreateDelegate(GetType(EventHandler), manager, handler))
+			Next
+		Catch ex As Exception
+			report_error("ElMDIForm.MdiChild_Removed", "Exception", "Exception: " & ex.ToString)
+		End Try
+	End Sub
 End Class
