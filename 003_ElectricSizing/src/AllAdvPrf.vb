@@ -262,7 +262,7 @@ Friend Class AllAdvPrf
 
             'if form is closed convert positions back into inches
             If UserSettings.Units <> "English" And NumberMotions >= 0 Then
-                For Si = 0 To PD.Numpoints - 1
+                For Si = 0 To PD.Numpoints
                     PD.Velocitydata(Si) = MMtoInch(PD.Velocitydata(Si))
                     PD.DistanceData(Si) = MMtoInch(PD.DistanceData(Si))
                 Next Si

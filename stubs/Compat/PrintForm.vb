@@ -56,10 +56,40 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
         ''' </summary>
         Private Shared Sub DrawControl(ByVal c As Control, ByVal page As Bitmap, ByVal at As Point)
             c.DrawToBitmap(page, New Rectangle(at, If(TypeOf c Is Form, c.ClientSize, c.Size)))
+            If TypeOf c Is ListView AndAlso CType(c, ListView).View = View.Details Then DrawDetails(CType(c, ListView), page, at)
             For i As Integer = c.Controls.Count - 1 To 0 Step -1
                 Dim child As Control = c.Controls(i)
                 If child.Visible Then DrawControl(child, page, New Point(at.X + child.Left, at.Y + child.Top))
             Next
+        End Sub
+
+        ''' <summary>Mono's DrawToBitmap leaves out a ListView's rows too: a Details view is drawn as its column headers over one line per item.</summary>
+        Private Shared Sub DrawDetails(ByVal list As ListView, ByVal page As Bitmap, ByVal at As Point)
+            Using g As Graphics = Graphics.FromImage(page), back As New SolidBrush(list.BackColor), fore As New SolidBrush(list.ForeColor)
+                g.SetClip(New Rectangle(at, list.Size))
+                g.FillRectangle(back, New Rectangle(at, list.Size))
+                Dim lineHeight As Integer = list.Font.Height + 4
+                Dim y As Integer = at.Y + 2
+                If list.HeaderStyle <> ColumnHeaderStyle.None Then
+                    Dim x As Integer = at.X + 2
+                    For Each column As ColumnHeader In list.Columns
+                        g.FillRectangle(SystemBrushes.Control, x, y, column.Width, lineHeight)
+                        g.DrawRectangle(SystemPens.ControlDark, x, y, column.Width - 1, lineHeight - 1)
+                        g.DrawString(column.Text, list.Font, SystemBrushes.ControlText, New RectangleF(x + 3, y + 2, column.Width - 6, lineHeight - 2))
+                        x += column.Width
+                    Next
+                    y += lineHeight
+                End If
+                For Each item As ListViewItem In list.Items
+                    Dim x As Integer = at.X + 2
+                    For i As Integer = 0 To Math.Min(list.Columns.Count, item.SubItems.Count) - 1
+                        g.DrawString(item.SubItems(i).Text, list.Font, fore, New RectangleF(x + 3, y + 2, list.Columns(i).Width - 6, lineHeight - 2))
+                        x += list.Columns(i).Width
+                    Next
+                    y += lineHeight
+                Next
+                g.DrawRectangle(SystemPens.ControlDark, at.X, at.Y, list.Width - 1, list.Height - 1)
+            End Using
         End Sub
 
         Private Sub PrintPage(ByVal page As Bitmap, ByVal title As String)
