@@ -4,7 +4,6 @@ set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build ElectricSizing.sln -c Release -nologo -v q
 tests=tests/ElectricSizing.Tests/bin/Release/net48/ElectricSizing.Tests.dll
-[ -f "$tests" ] || { echo "no test assembly built"; exit 0; }
 runner="$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 export MONO_IOMAP=all
 # The tests get a per-user folder of their own, holding a fresh copy of the storage database where dbComp looks.
