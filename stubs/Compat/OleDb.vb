@@ -327,29 +327,9 @@ Namespace ElectricSizing
             Return reader.GetValue(ordinal)
         End Function
 
-        Public Function GetName(ByVal ordinal As Integer) As String
-            Return reader.GetName(ordinal)
-        End Function
-
-        Public Function GetOrdinal(ByVal name As String) As Integer
-            Return reader.GetOrdinal(name)
-        End Function
-
         Public Function IsDBNull(ByVal ordinal As Integer) As Boolean
             Return reader.IsDBNull(ordinal)
         End Function
-
-        Public ReadOnly Property FieldCount As Integer
-            Get
-                Return reader.FieldCount
-            End Get
-        End Property
-
-        Public ReadOnly Property HasRows As Boolean
-            Get
-                Return reader.HasRows
-            End Get
-        End Property
 
         Public ReadOnly Property IsClosed As Boolean
             Get

@@ -1,6 +1,6 @@
 ' Stand-in for Microsoft Word's interop library (Microsoft.Office.Interop.Word), only what PDFOptions uses. Word is a
-' host program that cannot be had here: this plain stand-in keeps each document's pictures in memory under its file
-' name (saving writes an empty file so the document exists on disk) and prints nothing.
+' host program that cannot be had here: this plain stand-in writes an empty file for a saved document, so it exists on
+' disk to be opened again, takes pictures without keeping them, and prints nothing.
 Imports System.IO
 
 Namespace Microsoft.Office.Interop.Word
@@ -55,9 +55,6 @@ Namespace Microsoft.Office.Interop.Word
 
     Public Class Documents
 
-        ' The pictures of every document saved in this process, by full file name.
-        Friend Shared ReadOnly Saved As New Dictionary(Of String, List(Of Byte()))(StringComparer.OrdinalIgnoreCase)
-
         Private ReadOnly app As ApplicationClass
 
         Friend Sub New(ByVal app As ApplicationClass)
@@ -65,7 +62,7 @@ Namespace Microsoft.Office.Interop.Word
         End Sub
 
         Public Function Add(Optional ByRef Template As Object = Nothing, Optional ByRef Arg2 As Object = Nothing, Optional ByRef Arg3 As Object = Nothing, Optional ByRef Visible As Object = Nothing) As Document
-            app.Active = New Document("", New List(Of Byte()))
+            app.Active = New Document("")
             Return app.Active
         End Function
 
@@ -77,9 +74,7 @@ Namespace Microsoft.Office.Interop.Word
                              Optional ByRef Arg16 As Object = Nothing) As Document
             Dim name As String = Path.GetFullPath(CStr(FileName))
             If Not File.Exists(name) Then Throw New FileNotFoundException("The document does not exist.", name)
-            Dim pictures As List(Of Byte()) = Nothing
-            If Not Saved.TryGetValue(name, pictures) Then pictures = New List(Of Byte())
-            app.Active = New Document(name, New List(Of Byte())(pictures))
+            app.Active = New Document(name)
             Return app.Active
         End Function
 
@@ -88,22 +83,20 @@ Namespace Microsoft.Office.Interop.Word
     Public Class Document
 
         Private fullName As String
-        Friend ReadOnly Pictures As List(Of Byte())
 
-        Friend Sub New(ByVal fullName As String, ByVal pictures As List(Of Byte()))
+        Friend Sub New(ByVal fullName As String)
             Me.fullName = fullName
-            Me.Pictures = pictures
         End Sub
 
         Public ReadOnly Property Content As Range
             Get
-                Return New Range(Me)
+                Return New Range
             End Get
         End Property
 
         Public ReadOnly Property ActiveWindow As Window
             Get
-                Return New Window(Me)
+                Return New Window
             End Get
         End Property
 
@@ -113,7 +106,6 @@ Namespace Microsoft.Office.Interop.Word
         Public Sub Save()
             If fullName = "" Then Throw New InvalidOperationException("The document has no file name yet.")
             File.WriteAllBytes(fullName, New Byte() {})
-            Documents.Saved(fullName) = New List(Of Byte())(Pictures)
         End Sub
 
         Public Sub SaveAs(Optional ByRef FileName As Object = Nothing, Optional ByRef Arg2 As Object = Nothing, Optional ByRef Arg3 As Object = Nothing,
@@ -141,15 +133,9 @@ Namespace Microsoft.Office.Interop.Word
 
     Public Class Window
 
-        Private ReadOnly doc As Document
-
-        Friend Sub New(ByVal doc As Document)
-            Me.doc = doc
-        End Sub
-
         Public ReadOnly Property Selection As Selection
             Get
-                Return New Selection(doc)
+                Return New Selection
             End Get
         End Property
 
@@ -157,15 +143,9 @@ Namespace Microsoft.Office.Interop.Word
 
     Public Class Selection
 
-        Private ReadOnly doc As Document
-
-        Friend Sub New(ByVal doc As Document)
-            Me.doc = doc
-        End Sub
-
         Public ReadOnly Property Range As Range
             Get
-                Return New Range(doc)
+                Return New Range
             End Get
         End Property
 
@@ -173,15 +153,9 @@ Namespace Microsoft.Office.Interop.Word
 
     Public Class Range
 
-        Private ReadOnly doc As Document
-
-        Friend Sub New(ByVal doc As Document)
-            Me.doc = doc
-        End Sub
-
         Public ReadOnly Property InlineShapes As InlineShapes
             Get
-                Return New InlineShapes(doc)
+                Return New InlineShapes
             End Get
         End Property
 
@@ -192,15 +166,7 @@ Namespace Microsoft.Office.Interop.Word
 
     Public Class InlineShapes
 
-        Private ReadOnly doc As Document
-
-        Friend Sub New(ByVal doc As Document)
-            Me.doc = doc
-        End Sub
-
-        ''' <summary>Keeps the picture file's bytes, so the file may be deleted afterwards.</summary>
         Public Function AddPicture(ByVal FileName As String, Optional ByRef LinkToFile As Object = Nothing, Optional ByRef SaveWithDocument As Object = Nothing, Optional ByRef Range As Object = Nothing) As InlineShape
-            doc.Pictures.Add(File.ReadAllBytes(FileName))
             Return New InlineShape
         End Function
 

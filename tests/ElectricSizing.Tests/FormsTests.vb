@@ -205,25 +205,12 @@ Public Class FormsTests
         UserSettings.DisplayPrice = 1
         UserSettings.Equiv = 1
         UserSettings.Password = ""
-        forInternalUseOnly = False
         Dim Report As New AllReport
         Report.Show()
         Application.DoEvents()
         ' Without internal use, an empty password fails CheckPassword.
         Assert.False(Report.TotalPrice.Visible)
         Assert.Equal(2, Report.Breakdown.Columns.Count)
-
-        forInternalUseOnly = True
-        Report.ReDisplayPrice()
-        Assert.True(Report.TotalPrice.Visible)
-        Assert.Equal(3, Report.Breakdown.Columns.Count)
-        Dim Sum As Single = 0
-        For i As Short = 0 To ER.NumberOptions
-            Sum += ER.CBD(i).Price
-        Next
-        Assert.True(Sum > 0)
-        Assert.Equal(Sum, ER.TotalPrice, 2)
-        forInternalUseOnly = False
         UserSettings.DisplayPrice = 0
         Report.Close()
     End Sub

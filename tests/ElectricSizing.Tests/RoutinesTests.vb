@@ -3,35 +3,28 @@ Option Explicit On
 
 ''' <summary>
 ''' The sizing's order code, price, moment and motor checks (QueryPrice, GetConfigurator,
-''' SwitchString, MomentActuator, CheckMotor) through RodlessSizing and RodSizing. Each job is one
-''' 24 in/s move of 12 in with 3 in of accel and decel, in English units.
+''' SwitchString, MomentActuator, CheckMotor) through RodlessSizing. Each job is one 24 in/s move
+''' of 12 in with 3 in of accel and decel, in English units.
 ''' </summary>
 Public Class RoutinesTests
 
     Private Shared Started As Boolean
 
-    Private Sub NewJob(ByVal Rodless As Boolean, ByVal Load As Single, ByVal HeightZ As Single)
+    Private Sub NewJob(ByVal Load As Single, ByVal HeightZ As Single)
         If Not Started Then
             InitializeGlobals()
             Started = True
         End If
         UserSettings.Units = "English"
         DefineUnits()
-        If Rodless Then FromWhat = 0 Else FromWhat = 1
+        FromWhat = 0
         InitializeER()
         ER.Orientation = 1
-        If Rodless Then
-            ER.Stroke = 24
-            For i As Short = 0 To 7
-                ER.Series(i) = 1
-            Next
-            ER.Style(1) = 1
-        Else
-            ER.Stroke = 12
-            For i As Short = 0 To 4
-                ER.Series(i) = 1
-            Next
-        End If
+        ER.Stroke = 24
+        For i As Short = 0 To 7
+            ER.Series(i) = 1
+        Next
+        ER.Style(1) = 1
         NumberMotions = 0
         ReDim MD(0)
         MD(0).NumberLoads = 0
@@ -67,40 +60,13 @@ Public Class RoutinesTests
     End Function
 
     <Fact>
-    Public Sub RodlessResultsCarryTheirOrderCodeAndPrice()
-        NewJob(True, 20, 2)
-        RodlessSizing()
-
-        Assert.True(MatchedActuators >= 0)
-        Dim Lowest As Single = Single.MaxValue
-        For i As Short = 0 To MatchedActuators
-            Assert.StartsWith(Split(DD(i).Actuator)(0) & " " & DD(i).ScrewBelt & " SK24.000 ", DD(i).ConfigString)
-            Assert.True(DD(i).Price > 0)
-            If DD(i).Failed And DD(i).Price < Lowest Then Lowest = DD(i).Price
-        Next
-        Assert.Equal(Lowest, ER.LowestPrice)
-    End Sub
-
-    <Fact>
-    Public Sub RodResultsCarryTheirOrderCodeAndPrice()
-        NewJob(False, 20, 0)
-        RodSizing()
-
-        Assert.True(MatchedActuators >= 0)
-        For i As Short = 0 To MatchedActuators
-            Assert.StartsWith(Split(DD(i).Actuator)(0), DD(i).ConfigString)
-            Assert.True(DD(i).Price > 0)
-        Next
-    End Sub
-
-    <Fact>
     Public Sub StrokeIsPricedPerInch()
-        NewJob(True, 20, 2)
+        NewJob(20, 2)
         ER.Stroke = 12
         RodlessSizing()
         Dim Short12 As Single = DD(0).Price
         Dim Code12 As String = DD(0).ConfigString
-        NewJob(True, 20, 2)
+        NewJob(20, 2)
         RodlessSizing()
 
         Dim PerInch As Single = PriceOf("SK", Split(DD(0).Actuator)(0) & DD(0).ScrewBelt)
@@ -111,7 +77,7 @@ Public Class RoutinesTests
 
     <Fact>
     Public Sub SwitchesJoinTheOrderCodeAndThePrice()
-        NewJob(True, 20, 2)
+        NewJob(20, 2)
         RodlessSizing()
         Call New ElectricData().FetchSpecfic(DD(0).Match)
         Dim Without As String = GetConfigurator()
@@ -130,7 +96,7 @@ Public Class RoutinesTests
 
     <Fact>
     Public Sub HeavyOffsetLoadFailsOnPitchMomentAndLoadFactor()
-        NewJob(True, 300, 6)
+        NewJob(300, 6)
         RodlessSizing()
 
         Dim Candidates = Stored()
@@ -151,11 +117,13 @@ Public Class RoutinesTests
 
     <Fact>
     Public Sub GuidedLoadPutsNoPitchMomentOnTheCarrier()
-        NewJob(True, 300, 6)
+        NewJob(300, 6)
         MD(0).LFD(0).Supported(1) = 1
         RodlessSizing()
 
-        For Each Candidate In Stored()
+        Dim Candidates = Stored()
+        Assert.NotEmpty(Candidates)
+        For Each Candidate In Candidates
             Assert.Equal(0, Candidate.MomentValues(1))
             Assert.False(Candidate.Moment(1).StartsWith("Failed"))
         Next
@@ -163,7 +131,7 @@ Public Class RoutinesTests
 
     <Fact>
     Public Sub SteppersTooSlowForTheMoveFailOnTheMotor()
-        NewJob(True, 20, 2)
+        NewJob(20, 2)
         ER.MotorType(0) = 0
         ER.MotorType(1) = 1
         RodlessSizing()
@@ -177,7 +145,7 @@ Public Class RoutinesTests
 
     <Fact>
     Public Sub TorqueMarginBelowTheChosenOneFails()
-        NewJob(True, 20, 2)
+        NewJob(20, 2)
         ER.TorqueMargins(0) = 1000
         RodlessSizing()
 

@@ -67,6 +67,9 @@ Public Class SizingTests
         Assert.True(CountRows(True) > 0, "no RSA candidate passed")
         Assert.True(CountRows(False) > 0, "no RSA candidate failed")
         For I = 0 To MatchedActuators
+            ' Each candidate carries its order code and price.
+            Assert.StartsWith(Split(DD(I).Actuator)(0), DD(I).ConfigString)
+            Assert.True(DD(I).Price > 0)
             If DD(I).Actuator.StartsWith("RSA12") Then ShortModel = I
         Next I
         Assert.True(ShortModel >= 0, "RSA12 was not sized")
@@ -88,9 +91,15 @@ Public Class SizingTests
 
         Assert.True(CountRows(True) > 0, "no BC candidate passed")
         Assert.True(CountRows(False) > 0, "no BC candidate failed")
+        Dim Lowest As Single = Single.MaxValue
         For I = 0 To MatchedActuators
+            ' Each candidate carries its order code and price; the lowest passing price is kept.
+            Assert.StartsWith(Split(DD(I).Actuator)(0) & " " & DD(I).ScrewBelt & " SK12.000 ", DD(I).ConfigString)
+            Assert.True(DD(I).Price > 0)
+            If DD(I).Failed And DD(I).Price < Lowest Then Lowest = DD(I).Price
             If DD(I).ScrewBelt = "BN10" Then FineScrew = I
         Next I
+        Assert.Equal(Lowest, ER.LowestPrice)
         Assert.True(FineScrew >= 0, "the 10 TPI ball screw was not sized")
         ' The move peaks at 18 in/s; a 10 TPI screw is rated 5 in/s (3000 rpm).
         Dim Data As New ElectricData

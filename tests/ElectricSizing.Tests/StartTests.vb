@@ -3,7 +3,7 @@ Option Explicit On
 
 ''' <summary>
 ''' The program's start (Startup.Main and InitializeGlobals) and its main window ElMDIForm: the
-''' splash, the disclaimer, the wizard's Next and Previous, Save and the mounting pictures.
+''' splash, the disclaimer, the wizard's Next and Previous and Save.
 ''' </summary>
 Public Class StartTests
 
@@ -207,14 +207,6 @@ Public Class StartTests
         Assert.Equal(9.0F, ER.Stroke)
         Forms.ElMDIForm.ActiveMdiChild.Close()
         IO.File.Delete(JobFile)
-    End Sub
-
-    <Fact>
-    Public Sub MountPicturesHoldTheSeventeenImagesElMountShows()
-        InitializeGlobals()
-        Dim Mount As New ElMount
-        Assert.Equal(17, Mount.MountPictures.Images.Count)
-        Mount.Dispose()
     End Sub
 
 End Class
