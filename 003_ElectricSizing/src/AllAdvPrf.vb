@@ -70,8 +70,6 @@ Friend Class AllAdvPrf
 
             Dim STemp As Single
 			Dim Ans As Short
-			'first load up the average speed factor for the actuator
-            ER.AverageSpeedFactor = AvgSpeedFactor()
 
             ' STemp is the stroke margin kept free: 1 in English units, 25 otherwise.
             If UserSettings.Units = "English" Then
@@ -84,7 +82,10 @@ Friend Class AllAdvPrf
             If NumberMotions < 0 Then
                 Ans = MsgBox(FailedMessages(37))
                 Exit Sub
-            ElseIf MD(WhichSegment).NumberLoads < 0 Then
+            End If
+            'first load up the average speed factor for the actuator, once there is a motion
+            ER.AverageSpeedFactor = AvgSpeedFactor()
+            If MD(WhichSegment).NumberLoads < 0 Then
                 MsgBox(FailedMessages(62))
                 Exit Sub
             ElseIf FlaggingError Or SpFlaggingError Then
@@ -1430,6 +1431,8 @@ Friend Class AllAdvPrf
                     End If
                     InsertMode = False
 
+                    ' A cancelled dialog added no motion, so there is nothing to load or shift.
+                    If Not Cancelling Then
                     ' Loads are copied or edited for the last slot before the shift, so they move
                     ' with the new motion to InsPos.
                     If UseExisting And NumberMotions > 0 Then
@@ -1449,6 +1452,8 @@ Friend Class AllAdvPrf
                         MD(StartNum) = MD(StartNum - 1)
                     Next StartNum
                     MD(InsPos) = ThisMotion
+                    End If
+                    Cancelling = False
 
                 End If
             Else

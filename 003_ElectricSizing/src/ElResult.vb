@@ -1241,7 +1241,7 @@ Friend Class ElResult
 			
 			
 			Failedones = -1
-			counter = -1
+			counter = 0
 			Count = -1
 			
 			' real value first

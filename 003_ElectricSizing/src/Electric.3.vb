@@ -437,12 +437,6 @@ Partial Module Electric
             FileClose(filNum)
             DefineUnits()
             ElMDIForm.Text = "Fenlenex Electric Sizing and Selection - " & fname
-            ' The loaded state is also kept in the B-prefixed variables, together with the motion
-            ' count.
-            BER = ER
-            ReDim BMD(NumberMotions)
-            BMD = VB6.CopyArray(MD)
-            BNumberMotions = NumberMotions
             ' Sizings that used B3B are sent back to the sizing screen so the replacement is sized
             ' again, instead of reopening a report or later screen.
             If ER.CurrentScreen > 50 And InStr(ER.Configurator, "B3B") Then ER.CurrentScreen = 50
@@ -507,6 +501,12 @@ Partial Module Electric
                         RapidResponse.Show()
                     End If
             End Select
+            ' The job as opened and shown (the report fills in its defaults) is also kept in the
+            ' B-prefixed variables, together with the motion count.
+            BER = ER
+            ReDim BMD(NumberMotions)
+            BMD = VB6.CopyArray(MD)
+            BNumberMotions = NumberMotions
             ElMDIForm.UpdateMenus()
             ' Waiting is disposed on both the normal and the error path, even when it was never
             ' shown.

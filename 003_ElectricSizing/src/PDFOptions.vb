@@ -69,6 +69,7 @@ Friend Class PDFOptions
             ' The dialog is hidden so it does not cover the forms being captured. BitBlt copies
             ' screen pixels, so any window on top would appear in the image.
             Me.Hide()
+            Dim CurrentCurrentScreen As Integer
             Try
                 Application.DoEvents()
                 Waiting.Show()
@@ -76,7 +77,6 @@ Friend Class PDFOptions
                 Waiting.BringToFront()
                 Application.DoEvents()
                 PrintingIt = True
-                Dim CurrentCurrentScreen As Integer
                 ' Opening the report forms may change ER.CurrentScreen. The saved value is written
                 ' back near the end.
                 CurrentCurrentScreen = ER.CurrentScreen
@@ -397,6 +397,11 @@ Friend Class PDFOptions
                 Application.DoEvents()
             Catch ex As Exception
                 report_error("PDFOptions.PDFIt_Click Sub", "Exception", "Exception: " & ex.ToString)
+                ' The screen, the pages' printing state and the menus go back as on success.
+                ER.CurrentScreen = CurrentCurrentScreen
+                PrintingIt = False
+                ElMDIForm.UpdateMenus()
+                ElMDIForm.btnNext.Visible = boolNextVisible
                 thisForm.Close()
                 thisForm.Dispose()
                 System.GC.Collect()

@@ -55,6 +55,11 @@ Module Startup
             UserSettings.FailedOnes = 1
             ' ElResult divides by the optimal inertia ratio when it sorts by performance.
             UserSettings.OptInertia = 1
+            ' A new job takes its report texts from these (InitializeER); a job file holds them.
+            UserSettings.Engineer = ""
+            UserSettings.Customer = ""
+            UserSettings.Distributor = ""
+            UserSettings.AppDescription = ""
             GetFailedMessages()
             TOLOSIZE_VERSION = GetVersionInformation()
             GetCouplersData()
@@ -75,7 +80,7 @@ Module Startup
         Try
             Dim probe As Form, found As Object = Nothing
             For Each f As Form In Application.OpenForms
-                If f.ControlBox OrElse f.IsMdiChild OrElse f.FormBorderStyle = FormBorderStyle.None OrElse f.Text = "" OrElse fittedForms.TryGetValue(f, found) Then Continue For
+                If f.ControlBox OrElse f.FormBorderStyle = FormBorderStyle.None OrElse f.Text = "" OrElse fittedForms.TryGetValue(f, found) Then Continue For
                 fittedForms.Add(f, Nothing)
                 probe = New Form With {.ControlBox = False, .ClientSize = New Size(100, 100)}
                 probe.FormBorderStyle = f.FormBorderStyle

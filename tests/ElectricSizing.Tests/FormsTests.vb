@@ -3,8 +3,8 @@ Option Explicit On
 
 ''' <summary>
 ''' The forms opened from AllLoading, AllAdvPrf and ElSwandOpt: the load dialogs (AllHUpL, AllHDnL,
-''' AllSideL, AllVertL), InsertWhat, InLineSizing and the report page AllReport. A modal dialog is
-''' filled by a timer once it shows, as a user would.
+''' AllSideL, AllVertL), the motion profile's Next and Insert, InsertWhat, InLineSizing and the report page
+''' AllReport. A modal dialog is filled by a timer once it shows, as a user would.
 ''' </summary>
 Public Class FormsTests
 
@@ -156,6 +156,61 @@ Public Class FormsTests
         WhenShown(Of InsertWhat)(Sub(D) D.Done.PerformClick())
         Call New InsertWhat().ShowDialog()
         Assert.Equal(0, EditWhichLoad)
+    End Sub
+
+    <Fact>
+    Public Sub ProfileNextWithNoMotionAsksForOne()
+        NewJob(1, False)
+        ' A new job has no motion yet (its profile may hold points left from an earlier job).
+        InitializeER()
+        Dim Profile As New AllAdvPrf
+        Profile.Show()
+        Application.DoEvents()
+        Dim Asked As New List(Of String)
+        Dim Answering As Timer = StartTests.AnswerMessageBox(DialogResult.OK, Asked)
+        Profile.btnNext_Click()
+        Answering.Stop()
+
+        ' "Please add at least one motion." shows, and the profile stays.
+        Assert.Equal(1, Asked.Count)
+        Assert.True(Profile.Visible)
+        Profile.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ProfileInsertCancelledKeepsTheMotionsInOrder()
+        NewJob(1, False)
+        ' Two dwells, of 1 s then 2 s; the first is selected, and a velocity profile inserted before it is cancelled.
+        NumberMotions = 1
+        ReDim MD(1)
+        For i As Short = 0 To 1
+            MD(i).Limiter = 2
+            MD(i).DwellTime = i + 1
+            MD(i).TotalTime = i + 1
+            MD(i).NumberLoads = -1
+        Next
+        UseExisting = True
+        Dim Profile As New AllAdvPrf
+        Profile.Show()
+        Application.DoEvents()
+        MD(0).SelSegs = True
+        Dim Asked As New List(Of String)
+        Dim Answering As Timer = StartTests.AnswerMessageBox(DialogResult.OK, Asked)
+        WhenShown(Of InsertWhat)(Sub(D) D.Done.PerformClick())
+        ' Cancelled once the dialog has loaded (its Load lets events run while it comes to the front).
+        Dim CancelOnceLoaded As Action(Of AllBasPrf) = Nothing
+        CancelOnceLoaded = Sub(D)
+                               If Loading Then WhenShown(CancelOnceLoaded) Else D.Cancel.PerformClick()
+                           End Sub
+        WhenShown(CancelOnceLoaded)
+        Profile.btnInsertMotion()
+        Answering.Stop()
+
+        Assert.Equal(1, NumberMotions)
+        Assert.Equal(1.0!, MD(0).DwellTime)
+        Assert.Equal(2.0!, MD(1).DwellTime)
+        Assert.False(Cancelling)
+        Profile.Close()
     End Sub
 
     ''' <summary>Sizes the job and takes the first passing actuator whose family is given.</summary>

@@ -61,12 +61,18 @@ Public Class OpenJobTests
         Assert.Contains(" BFG ", Chosen)
         Assert.Contains(" SW1 ", Chosen)
         SaveElApp(JobFile)
+        Assert.DoesNotContain("#ERROR", IO.File.ReadAllText(JobFile))
         ER.Configurator = ""
+        ' The report fills a job's empty texts from the defaults kept by Report Setup.
+        UserSettings.Customer = "Acme Tooling"
         LoadElApp(JobFile)
         Application.DoEvents()
         IO.File.Delete(JobFile)
         Assert.Equal("AllReport", Main.ActiveMdiChild.Name)
         Assert.Equal(Chosen, ER.Configurator)
+        ' Only looked at, the job is not taken for changed (New and Exit ask nothing).
+        Assert.Equal("Acme Tooling", ER.Customer)
+        Assert.False(Anychange())
         Main.ActiveMdiChild.Close()
     End Sub
 End Class

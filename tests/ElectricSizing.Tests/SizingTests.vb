@@ -78,6 +78,13 @@ Public Class SizingTests
         Data.FetchRod(DD(ShortModel).Match)
         Assert.False(SelectedRod.Passed)
         Assert.EndsWith("6 > 4", SelectedRod.StrokeLength)
+        ' Why it failed lists the checks that failed (stroke, motor speed, screw speed) and the continuous-duty note,
+        ' and no check that passed.
+        Dim Why As New ElWhyFailed
+        Why.Show()
+        Dim Reasons() As String = Why.Reasons.Text.Split(New String() {vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+        Why.Close()
+        Assert.Equal(New String() {SelectedRod.StrokeLength, SelectedRod.MotorFailure, SelectedRod.ThrustFailure, SelectedRod.ContFailure}, Reasons)
     End Sub
 
     <Fact>

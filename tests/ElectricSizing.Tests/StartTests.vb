@@ -28,9 +28,10 @@ Public Class StartTests
     End Sub
 
     ''' <summary>
-    ''' Answers the next message box as the user would, and keeps its caption.
+    ''' Answers the next message box as the user would, and keeps its caption. The timer it returns is
+    ''' stopped once a box was answered; a caller that expects none stops it itself.
     ''' </summary>
-    Private Shared Sub AnswerMessageBox(ByVal Answer As DialogResult, ByVal Texts As List(Of String))
+    Friend Shared Function AnswerMessageBox(ByVal Answer As DialogResult, ByVal Texts As List(Of String)) As Timer
         Dim Tick As New Timer With {.Interval = 100}
         AddHandler Tick.Tick, Sub()
                                   For Each F As Form In Application.OpenForms
@@ -43,7 +44,8 @@ Public Class StartTests
                                   Next
                               End Sub
         Tick.Start()
-    End Sub
+        Return Tick
+    End Function
 
     ''' <summary>The program's own default instances (its My.Forms).</summary>
     Private Shared ReadOnly Property Forms As Object
@@ -151,8 +153,11 @@ Public Class StartTests
         Main = Forms.ElMDIForm
         Main.Show()
         Main.ElToolbar.Visible = True
-        ' Sizing Results runs the sizing; from there Next goes on until the last page hides it.
+        ' Sizing Results runs the sizing and lists the first so many matches (Sorting Options); from there Next goes
+        ' on until the last page hides it.
+        UserSettings.FirstSoMany = 3
         Main.mnuSizing_Click(Nothing, EventArgs.Empty)
+        Assert.Equal(3, Main.ActiveMdiChild.ELMatches.Items.Count)
         Do While Main.btnNext.Visible AndAlso Walked.Count < 12
             Application.DoEvents()
             Walked.Add(Main.ActiveMdiChild.Name & " " & Main.mnuPrint.Enabled)

@@ -200,7 +200,7 @@ INSERT INTO RAD (Actuator, Family, Series, Metric, FootMount, MountingPlates, Fr
 
 -- rod bearings (BearingData): Bearing LB (linear ball), CB (composite bushing), COB (composite oil-impregnated);
 -- ShaftDia in, PlateWeight lb, Area in^2 (bushing bearing area), Rating lbf, Breakaway lbf.
--- ICR20 comes first: ActuatorContinuousCalc passes the bearing index on as a reduction index (RD)
+-- ActuatorContinuousCalc passes the bearing index on as a reduction index (RD): RD has at least as many rows as BD.
 CREATE TABLE BD (
     Actuator TEXT,
     Bearing TEXT,
@@ -643,6 +643,12 @@ INSERT INTO RD (Option_Renamed, Families, Series, InputShaft, Mount, Reduction, 
     VALUES ('RP1', 'TKS MXEP MXES', 25, 0.0, 'Reverse Parallel', 1.0, 0.92, 1.2, 0.02, 4000.0);
 INSERT INTO RD (Option_Renamed, Families, Series, InputShaft, Mount, Reduction, Effeciency, Weight, Inertia, MaxSpeed)
     VALUES ('RP1', 'RSA GSA', 24, 0.0, 'Reverse Parallel', 1.0, 0.92, 1.2, 0.02, 4000.0);
+INSERT INTO RD (Option_Renamed, Families, Series, InputShaft, Mount, Reduction, Effeciency, Weight, Inertia, MaxSpeed)
+    VALUES ('RP1', 'B3SD', 20, 0.0, 'Reverse Parallel', 1.0, 0.92, 1.6, 0.03, 4000.0);
+INSERT INTO RD (Option_Renamed, Families, Series, InputShaft, Mount, Reduction, Effeciency, Weight, Inertia, MaxSpeed)
+    VALUES ('RP1', 'MXEP MXES', 32, 0.0, 'Reverse Parallel', 1.0, 0.92, 1.6, 0.03, 4000.0);
+INSERT INTO RD (Option_Renamed, Families, Series, InputShaft, Mount, Reduction, Effeciency, Weight, Inertia, MaxSpeed)
+    VALUES ('RP1', 'TKS', 50, 0.0, 'Reverse Parallel', 1.0, 0.92, 2.5, 0.06, 3500.0);
 INSERT INTO RD (Option_Renamed, Families, Series, InputShaft, Mount, Reduction, Effeciency, Weight, Inertia, MaxSpeed)
     VALUES ('RP2', 'ICR', 20, 0.0, 'Reverse Parallel', 2.0, 0.9, 1.0, 0.015, 4000.0);
 

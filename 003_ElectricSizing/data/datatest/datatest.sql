@@ -27,7 +27,7 @@ INSERT INTO DataTable (ID, Data) VALUES (23, '745.7');     -- hp to W
 INSERT INTO DataTable (ID, Data) VALUES (24, '0.0689476'); -- psi to bar
 
 -- LookforString keys: 87-100 start each rodless candidate (InitializeElSA), 102-113 each rod candidate
--- (InitializeElRod).
+-- (InitializeElRod: empty, a rod check that fails writes its own text, and ElWhyFailed lists only those).
 CREATE TABLE ErrorTable (
     ID INTEGER PRIMARY KEY,
     String TEXT NOT NULL
@@ -46,15 +46,15 @@ INSERT INTO ErrorTable (ID, String) VALUES (97, 'Load Factor is unsatisfactory (
 INSERT INTO ErrorTable (ID, String) VALUES (98, 'Aux Carrier does not allow long enough extension.');
 INSERT INTO ErrorTable (ID, String) VALUES (99, 'Load in Y is greater than actuator specs.');
 INSERT INTO ErrorTable (ID, String) VALUES (100, 'Load in Z is greater than actuator specs.');
-INSERT INTO ErrorTable (ID, String) VALUES (102, 'Failed. Brake selected is rated for less dynamic torque than required by actuator.');
-INSERT INTO ErrorTable (ID, String) VALUES (103, 'Failed. Required stroke is greater than actuator stroke.');
-INSERT INTO ErrorTable (ID, String) VALUES (104, 'Load in Y is greater than actuator specs.');
-INSERT INTO ErrorTable (ID, String) VALUES (105, 'Load in Z is greater than actuator specs.');
-INSERT INTO ErrorTable (ID, String) VALUES (106, 'Failed. Torque Margin is less than required in cycle.');
-INSERT INTO ErrorTable (ID, String) VALUES (107, 'Torque required is higher than actuator can handle.');
-INSERT INTO ErrorTable (ID, String) VALUES (108, 'Torque output too low to move actuator.');
-INSERT INTO ErrorTable (ID, String) VALUES (109, 'Nut strength exceeded.');
-INSERT INTO ErrorTable (ID, String) VALUES (110, 'Thrust rating of actuator is exceeded.');
-INSERT INTO ErrorTable (ID, String) VALUES (111, 'Bearing load is greater than bearing rating.');
-INSERT INTO ErrorTable (ID, String) VALUES (112, 'Deflection is greater than allowed.');
-INSERT INTO ErrorTable (ID, String) VALUES (113, 'Load Factor is unsatisfactory (greater than 1)');
+INSERT INTO ErrorTable (ID, String) VALUES (102, '');
+INSERT INTO ErrorTable (ID, String) VALUES (103, '');
+INSERT INTO ErrorTable (ID, String) VALUES (104, '');
+INSERT INTO ErrorTable (ID, String) VALUES (105, '');
+INSERT INTO ErrorTable (ID, String) VALUES (106, '');
+INSERT INTO ErrorTable (ID, String) VALUES (107, '');
+INSERT INTO ErrorTable (ID, String) VALUES (108, '');
+INSERT INTO ErrorTable (ID, String) VALUES (109, '');
+INSERT INTO ErrorTable (ID, String) VALUES (110, '');
+INSERT INTO ErrorTable (ID, String) VALUES (111, '');
+INSERT INTO ErrorTable (ID, String) VALUES (112, '');
+INSERT INTO ErrorTable (ID, String) VALUES (113, '');
