@@ -133,7 +133,8 @@ Partial Module Electric
 	''' to 2) Fx, Fy, Fz (on a gantry slots 3 to 5 hold each actuator's half), ActuatorValues(0 to
 	''' 4) the ratings Mx, My, Mz, Fy, Fz, and LoadFactor the catalog limit for the sum of the five
 	''' load-to-rating ratios. A moment over its rating or a sum over the limit fails the candidate;
-	''' ForceLoad checks Fy and Fz afterwards.
+	''' ForceLoad checks Fy and Fz afterwards. The profile PD is in inches in either units; COG offsets,
+	''' loads and forces are in the user's.
 	''' </summary>
 	Private Sub MomentActuator(ByVal j As Short, ByVal Here As Short)
 		Dim P, L, S, k As Short
@@ -170,7 +171,6 @@ Partial Module Electric
 				Else
 					Accel = 0
 				End If
-				If UserSettings.Units = "Metric" Then Accel = MMtoInch(Accel)
 				System.Array.Clear(M, 0, 3)
 				System.Array.Clear(Total, 0, 3)
 				For L = 0 To MD(S).NumberLoads

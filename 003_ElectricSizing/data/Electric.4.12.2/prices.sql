@@ -539,3 +539,12 @@ INSERT INTO PRD (Actuator, Option_Renamed, Price, Description) VALUES ('ANY', 'A
 INSERT INTO PRD (Actuator, Option_Renamed, Price, Description) VALUES ('ANY', 'AMS1B1G1', 530, 'ACS motor, NEMA 17, IP');
 INSERT INTO PRD (Actuator, Option_Renamed, Price, Description) VALUES ('ANY', 'AMS1C1E1', 700, 'ACS motor, NEMA 23, encoder, IP');
 INSERT INTO PRD (Actuator, Option_Renamed, Price, Description) VALUES ('ANY', 'AMS1C1G1', 610, 'ACS motor, NEMA 23, IP');
+
+-- A metric rodless model (AD.Metric) is priced as its inch twin, its stroke per mm (SM) in place of per inch (SK).
+INSERT INTO PRD (Actuator, Option_Renamed, Price, Description)
+    SELECT AD.Metric || substr(PRD.Actuator, length(AD.Actuator) + 1),
+           CASE PRD.Option_Renamed WHEN 'SK' THEN 'SM' ELSE PRD.Option_Renamed END,
+           CASE PRD.Option_Renamed WHEN 'SK' THEN round(PRD.Price / 25.4, 2) ELSE PRD.Price END,
+           CASE PRD.Option_Renamed WHEN 'SK' THEN 'Stroke, per mm' ELSE replace(PRD.Description, AD.Actuator, AD.Metric) END
+    FROM PRD JOIN AD ON substr(PRD.Actuator, 1, length(AD.Actuator)) = AD.Actuator
+    WHERE AD.Metric <> 'None';
