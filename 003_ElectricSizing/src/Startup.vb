@@ -71,10 +71,11 @@ Module Startup
     Private fittedForms As New System.Runtime.CompilerServices.ConditionalWeakTable(Of Form, Object)
 
     ''' <summary>
-    ''' Under Mono a form with ControlBox False gets its outer size while its Text is still empty, so
-    ''' without a caption; the caption it then shows with takes the bottom of the designed client area.
-    ''' Once such a form is open, it gets its designed client area back (the outer size less the frame
-    ''' Mono gave it, which a caption-less probe form of the same border style tells).
+    ''' Under Mono a form with ControlBox False (a dialog, or a wizard screen in the main window) gets
+    ''' its outer size while its Text is still empty, so without a caption; the caption it then shows
+    ''' with takes the bottom of the designed client area. Once such a form is open, it gets its
+    ''' designed client area back (the outer size less the frame Mono gave it, which a caption-less
+    ''' probe form of the same border style tells).
     ''' </summary>
     Private Sub FitCaptionlessForms(ByVal sender As Object, ByVal e As EventArgs)
         Try
