@@ -14,6 +14,7 @@ Module Startup
             Application.EnableVisualStyles()
             Application.SetCompatibleTextRenderingDefault(False)
             If Type.GetType("Mono.Runtime") IsNot Nothing Then AddHandler Application.Idle, AddressOf FitCaptionlessForms
+            AddHandler Application.ThreadException, AddressOf ReportThreadException
             InitializeGlobals()
             ' A new, empty job (no motions yet), titled Untitled.
             InitializeER()
@@ -66,6 +67,14 @@ Module Startup
         Catch ex As Exception
             report_error("Startup.InitializeGlobals", "Exception", "Exception: " & ex.ToString)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' An exception that leaves a window's message handling, outside every handler's Try, goes to the
+    ''' error log as the handlers' own do, and the program goes on (under Mono it would end it).
+    ''' </summary>
+    Public Sub ReportThreadException(ByVal sender As Object, ByVal e As System.Threading.ThreadExceptionEventArgs)
+        report_error("Startup.ReportThreadException", "Exception", "Exception: " & e.Exception.ToString)
     End Sub
 
     Private fittedForms As New System.Runtime.CompilerServices.ConditionalWeakTable(Of Form, Object)

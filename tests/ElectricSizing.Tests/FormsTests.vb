@@ -213,6 +213,39 @@ Public Class FormsTests
         Profile.Close()
     End Sub
 
+    <Fact>
+    Public Sub ProfileTestPlaysTheRodlessMoveToItsEnd()
+        NewJob(1, True)
+        ' One triangle move of 2 in at 4 in/s, 1 s in all.
+        NumberMotions = 0
+        ReDim MD(0)
+        MD(0).IsProfile = True
+        MD(0).Distance = 2
+        MD(0).Cap = 4
+        MD(0).Method = 1
+        MD(0).NumberLoads = -1
+        Dim Profile As New AllAdvPrf
+        Profile.Show()
+        Application.DoEvents()
+        ' The window holds 001's progress bar, whose AxHost makes no window under Mono: the program's start
+        ' reports that to the error log and goes on.
+        AddHandler Application.ThreadException, AddressOf ReportThreadException
+        Dim Elapsed As String = Nothing, Position As Integer = -1
+        WhenShown(Of AllTestPrf)(Sub(D)
+                                     D.Begin.PerformClick()
+                                     Elapsed = D.Label2.Text
+                                     Position = D.Rodless.Value
+                                     D.Done.PerformClick()
+                                 End Sub)
+        Profile.TestProfile.PerformClick()
+        RemoveHandler Application.ThreadException, AddressOf ReportThreadException
+
+        Assert.Equal("1.00 s", Elapsed)
+        ' Tenths of an inch: the slider stands at 2 in.
+        Assert.Equal(20, Position)
+        Profile.Close()
+    End Sub
+
     ''' <summary>Sizes the job and takes the first passing actuator whose family is given.</summary>
     Private Sub SizeAndChoose(ByVal Family As String)
         MD(0).NumberLoads = 0
