@@ -7,8 +7,8 @@ Option Explicit On
 ''' </summary>
 Public Class PrintTests
 
-    ''' <summary>A sized 12 in rod job with one 20 lb load and the first passing RSA chosen.</summary>
-    Private Sub SizedRodJob()
+    ''' <summary>A sized 12 in rod job with one 20 lb load and the first passing RSA chosen (SwitchOptionsTests too).</summary>
+    Friend Shared Sub SizedRodJob()
         InitializeGlobals()
         UserSettings.Units = "English"
         DefineUnits()

@@ -7,43 +7,6 @@ Option Explicit On
 ''' </summary>
 Public Class SwitchOptionsTests
 
-    ''' <summary>A sized 12 in rod job with one 20 lb load; the first passing RSA is chosen as ElResult's Next does.</summary>
-    Private Sub SizedRodJob()
-        InitializeGlobals()
-        UserSettings.Units = "English"
-        DefineUnits()
-        FromWhat = 1
-        InitializeER()
-        ER.Orientation = 1
-        ER.Stroke = 12
-        For i As Short = 0 To 4
-            ER.Series(i) = 1
-        Next
-        NumberMotions = 0
-        ReDim MD(0)
-        MD(0).NumberLoads = 0
-        ReDim MD(0).LFD(0)
-        MD(0).LFD(0).Initialize()
-        MD(0).LFD(0).IsLoad = True
-        MD(0).LFD(0).ActLoad = 20
-        PD.Numpoints = 3
-        PD.Timedata = New Single() {0, 0.25, 0.75, 1.0}
-        PD.Velocitydata = New Single() {0, 24, 24, 0}
-        PD.DistanceData = New Single() {0, 3, 12, 3}
-        PD.WhatSeries = New Short() {0, 0, 0, 0}
-        PD.SpeedFactor = New Single() {1, 1, 1, 1}
-        RodSizing()
-        Dim Data As New ElectricData
-        For i As Short = 0 To MatchedActuators
-            If DD(i).Failed And DD(i).Actuator.StartsWith("RSA") Then
-                Data.FetchRod(DD(i).Match)
-                ER.LatestAct = SelectedRod.ConfigString
-                Exit For
-            End If
-        Next
-        Assert.Equal("RSA", SelectedRod.Family)
-    End Sub
-
     Private Function OpenOptions() As ElSwandOpt
         Dim Options As New ElSwandOpt
         Options.Show()
@@ -54,7 +17,7 @@ Public Class SwitchOptionsTests
     <Fact>
     Public Sub ChosenSwitchAndOptionsReachTheOrderCodeAndTheJobFile()
         Dim JobFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "SwitchOptionsTests.job")
-        SizedRodJob()
+        PrintTests.SizedRodJob()
         Assert.Equal("Brushless", SelectedRod.MotorType)
         Dim Options As ElSwandOpt = OpenOptions()
         Options.SwitchSelection.SelectedIndex = 1
