@@ -233,11 +233,33 @@ namespace avHyperLink
             this.m_ConnectionPointContainer = (global::System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)container;
         }
         
+        private void ReleaseConnection()
+        {
+            global::System.Threading.Monitor.Enter(this);
+            try
+            {
+                if (m_ConnectionPoint != null)
+                {
+                    foreach (global::avHyperLink.__HyperLinkLabel_SinkHelper sinkHelper in this.m_aEventSinkHelpers)
+                    {
+                        this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                    }
+                    global::System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                    this.m_ConnectionPoint = null;
+                    this.m_aEventSinkHelpers = null;
+                }
+            }
+            finally
+            {
+                global::System.Threading.Monitor.Exit(this);
+            }
+        }
+        
         public void Dispose()
         {
-            // Runs the finalization path directly, then stops the garbage collector from running
-            // it a second time.
-            this.Finalize();
+            // Releases the connection directly, then stops the garbage collector from running
+            // the finalizer as well.
+            this.ReleaseConnection();
             global::System.GC.SuppressFinalize(this);
         }
     }
