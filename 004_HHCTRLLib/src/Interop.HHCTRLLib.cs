@@ -133,8 +133,8 @@ namespace HHCTRLLib
 		/// </summary>
 		public void Dispose()
 		{
-			Finalize();
-			// suppress finalization since we just did cleanup by calling Finalize() 
+			ReleaseConnection();
+			// suppress finalization since we just did cleanup by calling ReleaseConnection()
 			System.GC.SuppressFinalize(this);
 		}
 	
@@ -142,7 +142,7 @@ namespace HHCTRLLib
 		/// Cleanup that Dispose runs: unadvises every sink still attached and releases the
 		/// connection point.
 		/// </summary>
-		private void Finalize()
+		private void ReleaseConnection()
 		{
 			System.Threading.Monitor.Enter( this );
 			try{

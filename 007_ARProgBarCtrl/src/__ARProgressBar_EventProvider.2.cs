@@ -10,7 +10,7 @@ namespace ARProgBarCtrl
 		/// Cleanup that Dispose runs: unadvises every sink still attached and releases the
 		/// connection point.
 		/// </summary>
-		private void Finalize()
+		private void ReleaseConnection()
 		{
 			Monitor.Enter(this);
 			try

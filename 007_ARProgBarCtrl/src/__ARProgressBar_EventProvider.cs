@@ -30,8 +30,8 @@ namespace ARProgBarCtrl
 
 		public void Dispose()
 		{
-			Finalize();
-			// Cleanup already ran through Finalize, so finalization is suppressed to keep it from
+			ReleaseConnection();
+			// Cleanup already ran through ReleaseConnection, so finalization is suppressed to keep it from
 			// running twice.
 			GC.SuppressFinalize(this);
 		}
