@@ -45,8 +45,7 @@ namespace AxARProgBarCtrl
                     // call was made before the control was ready.
                     throw new AxHost.InvalidActiveXStateException("get_Value", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                int p = ocx.get_Value();
-                return p;
+                return ocx.get_Value();
             }
             set
             {
@@ -70,8 +69,7 @@ namespace AxARProgBarCtrl
                 }
                 // The control returns colours as OLE colour values, which must be converted before
                 // use as a Color.
-                uint argc = ocx.get_ForeColor();
-                return GetColorFromOleColor(argc);
+                return GetColorFromOleColor(ocx.get_ForeColor());
             }
         }
         
@@ -83,8 +81,7 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_Min", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                int p = ocx.get_Min();
-                return p;
+                return ocx.get_Min();
             }
             set
             {
@@ -106,8 +103,7 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_Max", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                int p = ocx.get_Max();
-                return p;
+                return ocx.get_Max();
             }
             set
             {
@@ -129,8 +125,7 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_BackColor", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                uint argc = ocx.get_BackColor();
-                return GetColorFromOleColor(argc);
+                return GetColorFromOleColor(ocx.get_BackColor());
             }
         }
         
@@ -143,8 +138,7 @@ namespace AxARProgBarCtrl
                     throw new AxHost.InvalidActiveXStateException("get_Font", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
                 // Converts the control's OLE font to a managed Font.
-                stdole.StdFont argf = ocx.get_Font();
-                return GetFontFromIFont(argf);
+                return GetFontFromIFont(ocx.get_Font());
             }
         }
         
@@ -156,8 +150,7 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_ShowCaption", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                bool p = ocx.get_ShowCaption();
-                return p;
+                return ocx.get_ShowCaption();
             }
         }
         
@@ -169,8 +162,7 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_CaptionForeColor", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                uint argc = ocx.get_CaptionForeColor();
-                return GetColorFromOleColor(argc);
+                return GetColorFromOleColor(ocx.get_CaptionForeColor());
             }
         }
         
@@ -182,8 +174,7 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_Border", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                ARProgBarCtrl.enumBorder p = ocx.get_Border();
-                return p;
+                return ocx.get_Border();
             }
         }
         
@@ -207,8 +198,7 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_UseGradient", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                bool p = ocx.get_UseGradient();
-                return p;
+                return ocx.get_UseGradient();
             }
         }
         
@@ -220,8 +210,7 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_IniColor", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                uint argc = ocx.get_IniColor();
-                return GetColorFromOleColor(argc);
+                return GetColorFromOleColor(ocx.get_IniColor());
             }
         }
         
@@ -233,8 +222,7 @@ namespace AxARProgBarCtrl
                 {
                     throw new AxHost.InvalidActiveXStateException("get_EndColor", AxHost.ActiveXInvokeKind.MethodInvoke);
                 }
-                uint argc = ocx.get_EndColor();
-                return GetColorFromOleColor(argc);
+                return GetColorFromOleColor(ocx.get_EndColor());
             }
         }
         
