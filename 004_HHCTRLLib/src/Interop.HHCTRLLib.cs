@@ -52,7 +52,7 @@ namespace HHCTRLLib
 			// FindConnectionPoint returns the point that sends Click events.
 			System.Guid guid = new System.Guid( 0xADB880A3,0xD8FF,0x11CF,0x93,0x77,0x00,0xAA,0x00,0x3B,0x7A,0x11 );
 			m_ConnectionPointContainer.FindConnectionPoint( ref guid,out cp );
-			m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint) cp;
+			m_ConnectionPoint = cp;
 			m_aEventSinkHelpers = new System.Collections.ArrayList();
 		}
 
@@ -106,7 +106,7 @@ namespace HHCTRLLib
 					{
 						_HHCtrlEvents_SinkHelper helper = (_HHCtrlEvents_SinkHelper )  m_aEventSinkHelpers[i];
 						// find matching sinkhelper 
-						if( helper.m_ClickDelegate != null && ((System.Delegate) helper.m_ClickDelegate).Equals( d ) ) 
+						if( helper.m_ClickDelegate != null && helper.m_ClickDelegate.Equals( d ) ) 
 						{
 							m_aEventSinkHelpers.RemoveAt( i );
 							m_ConnectionPoint.Unadvise( helper.m_dwCookie );

@@ -21,9 +21,9 @@ namespace avHyperLink
             global::System.Runtime.InteropServices.ComTypes.IConnectionPoint pCP = default(global::System.Runtime.InteropServices.ComTypes.IConnectionPoint);
             // Interface id of the event interface whose connection point is requested from the
             // container.
-            global::System.Guid __unref__GUID__DHyperLinkLabelEvents = new global::System.Guid(new byte[] {152, 20, 85, 73, 248, 58, 212, 17, 153, 203, 224, 226, 74, 193, 0, 0});
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref __unref__GUID__DHyperLinkLabelEvents, out pCP);
-            this.m_ConnectionPoint = (global::System.Runtime.InteropServices.ComTypes.IConnectionPoint)pCP;
+            global::System.Guid riid = new global::System.Guid(new byte[] {152, 20, 85, 73, 248, 58, 212, 17, 153, 203, 224, 226, 74, 193, 0, 0});
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref riid, out pCP);
+            this.m_ConnectionPoint = pCP;
             // A fresh list goes with each new connection, because removing the last helper sets
             // the list to null.
             this.m_aEventSinkHelpers = new global::System.Collections.ArrayList();

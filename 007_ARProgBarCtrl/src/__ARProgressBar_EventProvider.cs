@@ -18,7 +18,7 @@ namespace ARProgBarCtrl
 			Guid riid = new Guid("{CADDE846-C7ED-11D1-94D1-0000B43369D3}");
 			// Looks up the connection point registered under this interface id.
 			m_ConnectionPointContainer.FindConnectionPoint(ref riid, out ppCP);
-			m_ConnectionPoint = (ComTypes.IConnectionPoint)(object)ppCP;
+			m_ConnectionPoint = ppCP;
 			m_aEventSinkHelpers = new ArrayList();
 		}
 
