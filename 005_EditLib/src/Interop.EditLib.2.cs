@@ -68,16 +68,16 @@ namespace EditLib
         }
 
         /// <summary>
-        /// The handler may write cancel; its value is passed back to the component through the ref
+        /// The handler may write autoAdvance; its value is passed back to the component through the ref
         /// parameter.
         /// </summary>
-        public void Advance(short direction, ref short cancel)
+        public void Advance(short direction, ref short autoAdvance)
         {
             if ((!(this.m_AdvanceDelegate == null)))
             {
                 // The field is read twice, once here and once in the check, so clearing it from
                 // another thread between the two reads would make this call throw.
-                this.m_AdvanceDelegate(direction, ref cancel);
+                this.m_AdvanceDelegate(direction, ref autoAdvance);
                 return;
             }
         }
@@ -123,26 +123,26 @@ namespace EditLib
         }
 
         /// <summary>
-        /// Changes the handler makes to value are passed back through the ref parameter.
+        /// Changes the handler makes to nextWnd are passed back through the ref parameter.
         /// </summary>
-        public void InvalidData(ref int value)
+        public void InvalidData(ref int nextWnd)
         {
             if ((!(this.m_InvalidDataDelegate == null)))
             {
-                this.m_InvalidDataDelegate(ref value);
+                this.m_InvalidDataDelegate(ref nextWnd);
                 return;
             }
         }
 
         /// <summary>
-        /// errorNumber is by value and read-only to the handler; only displayError is returned to
+        /// errorNumber is by value and read-only to the handler; only autoBeep is returned to
         /// the component.
         /// </summary>
-        public void UserError(short errorNumber, ref short displayError)
+        public void UserError(short errorNumber, ref short autoBeep)
         {
             if ((!(this.m_UserErrorDelegate == null)))
             {
-                this.m_UserErrorDelegate(errorNumber, ref displayError);
+                this.m_UserErrorDelegate(errorNumber, ref autoBeep);
                 return;
             }
         }
