@@ -322,12 +322,12 @@ Partial Module Electric
                         ' not integer ones. D's denominator uses d^4 with d = SectionMod. D1's
                         ' denominator adds (2 * RodSpacing)^2, so the rod pair is stiffer in that
                         ' plane.
-                        D = 16 * ((Fz * (2 * Stroke + 1 / 4 + 2 * PLoad + 3 * CGX) - 3 * Fx * CGY + RLy * (2 * Stroke + 1 / 4 + 2 * PLoad + 3 * CGX) - 3 * RLz * CGZ) * (Stroke + 1 / 8 + PLoad) ^ 2 + Math.Cos(Common.DegreetoRadian(ElectricStructures.ER.Incline)) * (S1 * 2 * (Stroke + 1 / 8 + PLoad / 2) ^ 2 * (2 * Stroke + 1 / 4 + 2.5 * PLoad) + S * 2 * (Stroke + 1 / 8) ^ 3 * (3 * Stroke + 3 / 8 + 4 * PLoad) / (4 * Lr))) / (3 * ModElasticity * 3.14159 * SectionMod ^ 4)
+                        D = 16 * ((Fz * (2 * Stroke + 1 / 4 + 2 * PLoad + 3 * CGX) - 3 * Fx * CGY + RLy * (2 * Stroke + 1 / 4 + 2 * PLoad + 3 * CGX) - 3 * RLz * CGZ) * (Stroke + 1 / 8 + PLoad) ^ 2 + Math.Cos(Common.DegreetoRadian(ElectricStructures.ER.Incline)) * (S1 * 2 * (Stroke + 1 / 8 + PLoad / 2) ^ 2 * (2 * Stroke + 1 / 4 + 2.5 * PLoad) + S * 2 * (Stroke + 1 / 8) ^ 3 * (3 * Stroke + 3 / 8 + 4 * PLoad) / (4 * Lr))) / (3 * ModElasticity * PI * SectionMod ^ 4)
 
-                        D1 = 16 * ((Fy * (2 * Stroke + 1 / 4 + 2 * PLoad + 3 * CGX) - 3 * Fx * CGY + RLx * (2 * Stroke + 1 / 4 + 2 * PLoad + 3 * CGX) - 3 * RLz * CGY) * (Stroke + 1 / 8 + PLoad) ^ 2 + Math.Sin(Common.DegreetoRadian(ElectricStructures.ER.Incline)) * (S1 * 2 * (Stroke + 1 / 8 + PLoad / 2) ^ 2 * (2 * Stroke + 1 / 4 + 2.5 * PLoad) + S * 2 * (Stroke + 1 / 8) ^ 3 * (3 * Stroke + 3 / 8 + 4 * PLoad) / (4 * Lr))) / (3 * ModElasticity * 3.14159 * SectionMod ^ 2 * (SectionMod ^ 2 + (2 * RodSpacing) ^ 2))
+                        D1 = 16 * ((Fy * (2 * Stroke + 1 / 4 + 2 * PLoad + 3 * CGX) - 3 * Fx * CGY + RLx * (2 * Stroke + 1 / 4 + 2 * PLoad + 3 * CGX) - 3 * RLz * CGY) * (Stroke + 1 / 8 + PLoad) ^ 2 + Math.Sin(Common.DegreetoRadian(ElectricStructures.ER.Incline)) * (S1 * 2 * (Stroke + 1 / 8 + PLoad / 2) ^ 2 * (2 * Stroke + 1 / 4 + 2.5 * PLoad) + S * 2 * (Stroke + 1 / 8) ^ 3 * (3 * Stroke + 3 / 8 + 4 * PLoad) / (4 * Lr))) / (3 * ModElasticity * PI * SectionMod ^ 2 * (SectionMod ^ 2 + (2 * RodSpacing) ^ 2))
 
                         ' find the angle
-                        Angle_Index = 16 * ((Fz * CGY - Fy * CGZ) * (Stroke + 1 / 8 + PLoad + CGX) + (RLy * CGY - RLx * CGZ) * (Stroke + 1 / 8 + PLoad + CGX)) / (ShearModulus * 3.14159 * (SectionMod ^ 2 + 2 * RodSpacing ^ 2) * SectionMod ^ 2)
+                        Angle_Index = 16 * ((Fz * CGY - Fy * CGZ) * (Stroke + 1 / 8 + PLoad + CGX) + (RLy * CGY - RLx * CGZ) * (Stroke + 1 / 8 + PLoad + CGX)) / (ShearModulus * PI * (SectionMod ^ 2 + 2 * RodSpacing ^ 2) * SectionMod ^ 2)
 
                         ' find the change in the x and y
                         BLx = (EMotorWidth - System.Math.Sqrt(EMotorHeight ^ 2 + EMotorWidth ^ 2) * Math.Cos(Angle_Index + Math.Atan((EMotorHeight / EMotorWidth)))) / 2

@@ -141,7 +141,7 @@ Partial Module Electric
                 ' incline term by the efficiencies. The other direction multiplies by them.
                 If (ER.Incline > 0 And ((ER.GoingUp = 0 And PD.DistanceData(J) > PD.DistanceData(J - 1)) Or (ER.GoingUp = 1 And PD.DistanceData(J) < PD.DistanceData(J - 1)))) Or ER.Incline = 0 Then
 
-                    InclineForce = MassOnly * Sin(ER.Incline * (3.14159 / 180)) / (6.28318 * Pitch) * (1 / Q) / (1 * HB * PV)
+                    InclineForce = MassOnly * Sin(ER.Incline * (PI / 180)) / (6.28318 * Pitch) * (1 / Q) / (1 * HB * PV)
                     If UserSettings.Units = "English" Then
                         'UPGRADE_WARNING: Couldn't resolve default property of object PD.WhatSeries(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
                         FxVertical = GetFx(PD.WhatSeries(J)) / (6.28318 * Pitch) * (1 / (Q * HB * PV))
@@ -157,7 +157,7 @@ Partial Module Electric
                         GXinched = NewtontoLbf(GetFx(PD.WhatSeries(J))) / (6.28318 * Pitch) * (1 / Q) * (HB * PV)
                     End If
                 Else
-                    InclineForce = MassOnly * Sin(ER.Incline * (3.14159 / 180)) / (6.28318 * Pitch) * (1 / Q) * HB * PV
+                    InclineForce = MassOnly * Sin(ER.Incline * (PI / 180)) / (6.28318 * Pitch) * (1 / Q) * HB * PV
                     If UserSettings.Units = "English" Then
                         'UPGRADE_WARNING: Couldn't resolve default property of object PD.WhatSeries(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
                         FxVertical = GetFx(PD.WhatSeries(J)) / (6.28318 * Pitch) * (1 / (Q * HB * PV))
@@ -174,7 +174,7 @@ Partial Module Electric
                     End If
                 End If
 
-                FinalAcc = (MassOnly * Sin(ER.Incline * (3.14159 / 180)) / (6.28318 * Pitch) * (1 / Q) * (-1 * HB * PV))
+                FinalAcc = (MassOnly * Sin(ER.Incline * (PI / 180)) / (6.28318 * Pitch) * (1 / Q) * (-1 * HB * PV))
                 ' Rounding to 2 places only decides whether the back-drive load counts as zero. A
                 ' positive result is recomputed unrounded, and only half of Breakaway is taken
                 ' off.

@@ -200,7 +200,7 @@ Partial Module Electric
                 'Make sure calculating gravity component on non decel points...
                 If (ER.Incline > 0 And ((ER.GoingUp = 0 And PD.DistanceData(D) > PD.DistanceData(D - 1)) Or (ER.GoingUp = 1 And PD.DistanceData(D) < PD.DistanceData(D - 1)))) Or ER.Incline = 0 Then
 
-                    RMS_Thrust = wtKg * Sin(ER.Incline * (3.14159 / 180)) / (6.28318 * Pitch) * (1 / Reduction) / (1 * SB * SE) 'Gravity component
+                    RMS_Thrust = wtKg * Sin(ER.Incline * (PI / 180)) / (6.28318 * Pitch) * (1 / Reduction) / (1 * SB * SE) 'Gravity component
 
                     If UserSettings.Units = "English" Then
                         RMS_Torque = (GetFx(PD.WhatSeries(D)) / (6.28318 * Pitch) * (1 / (Reduction * SB * SE)))
@@ -217,7 +217,7 @@ Partial Module Electric
                     End If
 
                 Else 'GoingUp vs GoingDown...
-                    RMS_Thrust = wtKg * Sin(ER.Incline * (3.14159 / 180)) / (6.28318 * Pitch) * (1 / Reduction) * SB * SE 'Gravity component
+                    RMS_Thrust = wtKg * Sin(ER.Incline * (PI / 180)) / (6.28318 * Pitch) * (1 / Reduction) * SB * SE 'Gravity component
 
                     If UserSettings.Units = "English" Then
                         RMS_Torque = (GetFx(PD.WhatSeries(D)) / (6.28318 * Pitch) * (1 / (Reduction * SB * SE)))
@@ -236,7 +236,7 @@ Partial Module Electric
                     End If
                 End If
 
-                BackDrivingThrust = wtKg * Sin(ER.Incline * (3.14159 / 180)) / (6.28318 * Pitch) * (1 / Reduction) * (-1 * SB * SE) 'Gravity component
+                BackDrivingThrust = wtKg * Sin(ER.Incline * (PI / 180)) / (6.28318 * Pitch) * (1 / Reduction) * (-1 * SB * SE) 'Gravity component
                 ' The rounded value is used only to test the sign. A positive result is recomputed
                 ' unrounded, so tiny positives below 0.005 count as zero. Half the preload torque
                 ' resists back-driving.

@@ -395,7 +395,7 @@ Partial Module Electric
 
                 'Gravity Introduced (1,-1) (-1,1)
                 If (ER.Incline > 0.0# And ((ER.GoingUp = 0 And PD.DistanceData(ip) > PD.DistanceData(ip - 1)) Or (ER.GoingUp = 1 And PD.DistanceData(ip) < PD.DistanceData(ip - 1)))) Or ER.Incline = 0.0# Then
-                    InclineTorque = TotalUnWeight * System.Math.Sin(ER.Incline * (2 * 3.14159 / 360.0#)) * (Pitch / 2) * (1 / RotaryRatio) / (1 * RotaryEff * GearEff)
+                    InclineTorque = TotalUnWeight * System.Math.Sin(ER.Incline * (2 * PI / 360.0#)) * (Pitch / 2) * (1 / RotaryRatio) / (1 * RotaryEff * GearEff)
                     'Determine ThrustLoads
                     If UserSettings.Units = "English" Then
                         ThrustLoad = GetFx(PD.WhatSeries(ip)) * (Pitch / 2) * (1 / (RotaryRatio * RotaryEff * GearEff))
@@ -414,7 +414,7 @@ Partial Module Electric
                     End If
 
                 Else
-                    InclineTorque = TotalUnWeight * System.Math.Sin(ER.Incline * (2 * 3.14159 / 360.0#)) * (Pitch / 2) * (1 / RotaryRatio) * RotaryEff * GearEff
+                    InclineTorque = TotalUnWeight * System.Math.Sin(ER.Incline * (2 * PI / 360.0#)) * (Pitch / 2) * (1 / RotaryRatio) * RotaryEff * GearEff
                     'Determine ThrustLoads
                     If UserSettings.Units = "English" Then
                         ThrustLoad = GetFx(PD.WhatSeries(ip)) * (Pitch / 2) * (1 / (RotaryRatio * RotaryEff * GearEff))
@@ -435,7 +435,7 @@ Partial Module Electric
                 End If
 
 
-                WeightTorque = TotalUnWeight * System.Math.Sin(ER.Incline * (2 * 3.14159 / 360.0#)) * Pitch / 2 * (-1 / (RotaryRatio)) * (RotaryEff * GearEff)
+                WeightTorque = TotalUnWeight * System.Math.Sin(ER.Incline * (2 * PI / 360.0#)) * Pitch / 2 * (-1 / (RotaryRatio)) * (RotaryEff * GearEff)
                 ' The rounded value only decides whether back-drive is zero; the unrounded figure
                 ' is the one stored.
                 extraD = System.Math.Round(System.Math.Abs(System.Math.Abs(WeightTorque) + ThrustLoadFr) - PreloadTorqueTotal / (2 * RotaryRatio * GearEff), 2)
@@ -476,9 +476,9 @@ Partial Module Electric
                 End If
                 ' rpm = v / (2π r) * 60 * reduction. For example, 10 in/s with pitch 2 gives 10 /
                 ' 6.283 * 60 = 95.5, which becomes 286.5 with reduction 3.
-                CD.SpeedSegs(ip - 1) = PD.Velocitydata(ip) / (2 * 3.14159 * Pitch / 2) * 60 * RD(HR).Reduction 'for abs max on the profile screen
-                If SelectedEl.MaxSpeed(0) < System.Math.Abs(PD.Velocitydata(ip) / (2 * 3.14159 * Pitch / 2) * 60 * RD(HR).Reduction) Then
-                    SelectedEl.MaxSpeed(0) = System.Math.Abs(PD.Velocitydata(ip) / (2 * 3.14159 * Pitch / 2) * 60 * RD(HR).Reduction)
+                CD.SpeedSegs(ip - 1) = PD.Velocitydata(ip) / (2 * PI * Pitch / 2) * 60 * RD(HR).Reduction 'for abs max on the profile screen
+                If SelectedEl.MaxSpeed(0) < System.Math.Abs(PD.Velocitydata(ip) / (2 * PI * Pitch / 2) * 60 * RD(HR).Reduction) Then
+                    SelectedEl.MaxSpeed(0) = System.Math.Abs(PD.Velocitydata(ip) / (2 * PI * Pitch / 2) * 60 * RD(HR).Reduction)
                     SelectedEl.MaxSpeed(1) = ip
                 End If
 

@@ -24,7 +24,7 @@ Friend Class InertiaForm
             ' Single-precision product of pi, density, length and the squared-diameter difference,
             ' used by both branches below. Example: outer 4, inner 2, length 10, density 0.284
             ' gives 3.14159 × 0.284 × 10 × 12 ≈ 107.07.
-            TempInertia = 3.14159 * Val(Density.Text) * Val(Length.Text) * (Val(DiameterOut.Text) ^ 2 - Val(DiameterIn.Text) ^ 2)
+            TempInertia = PI * Val(Density.Text) * Val(Length.Text) * (Val(DiameterOut.Text) ^ 2 - Val(DiameterIn.Text) ^ 2)
 
             ' Inputs go into slots 1 to 4 in the same order Load reads them back, so the dialog
             ' reopens with the last values. Empty or unparsable text is stored as 0.

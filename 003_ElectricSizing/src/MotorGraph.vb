@@ -549,7 +549,7 @@ Friend Class MotorGraph
                 ' This is the reverse of the thrust-to-torque step: torque × 2π × Pitch gives
                 ' thrust. For example, 3.18 × 2 × 3.14159 × 5 ≈ 100 lbs. The label says "lbs"
                 ' whatever UserSettings.Units holds.
-                ContTorque.Text = VB6.Format(TempConstTorque * 2 * 3.14159 * Pitch, "0.00")
+                ContTorque.Text = VB6.Format(TempConstTorque * 2 * PI * Pitch, "0.00")
                 ContAvaillbl.Text = "Continuous Available Thrust"
                 _Moment_0.Text = "lbs"
 
