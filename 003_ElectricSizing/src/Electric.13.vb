@@ -209,8 +209,8 @@ Partial Module Electric
                 ' Torque is stored in ThrustSegs and ThrustT1 in TorqueSegs. The limit checks, PV
                 ' test and life term read ThrustSegs, and TorqueRMS squares TorqueSegs, so
                 ' swapping these changes what each limit is tested against.
-                CD.ThrustSegs(J - 1) = CSng(Torque)
-                CD.TorqueSegs(J - 1) = CSng(ThrustT1)
+                CD.ThrustSegs(J - 1) = Torque
+                CD.TorqueSegs(J - 1) = ThrustT1
 
 
                 ' With a motor this is the load-to-motor inertia ratio. Without one it is the raw

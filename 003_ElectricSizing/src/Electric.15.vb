@@ -620,7 +620,7 @@ Partial Module Electric
                 ' With a motor included, or with no motor and NoMotorMount not 2 outside ERD, LMI
                 ' is written now. MotVar then makes the reduction itself get appended and priced
                 ' at 841, after the motor tokens. The other cases write LMX, or LMI outside ERD.
-                If CBool(ER.IncludeMotor) Or (Not CBool(ER.IncludeMotor) And ER.NoMotorMount <> 2 And SelectedRod.Family <> "ERD") Then
+                If ER.IncludeMotor Or (Not ER.IncludeMotor And ER.NoMotorMount <> 2 And SelectedRod.Family <> "ERD") Then
                     Size = Size & "LMI "
                     MotVar = True
                 ElseIf ER.Extended Or SelectedRod.Reduction = "LMX" Then
@@ -645,7 +645,7 @@ Partial Module Electric
             ' "31" for SAB, then "01 " or "02 " for IP. Example: SAB off, IP on gives "AMT13002 ".
             ' The CPS, CIP and CNC options here use the same tokens as the ICR-only steps at 469
             ' to 491. The family tests keep the two from both firing.
-            If CBool(ER.IncludeMotor) And CBool(SelectedRod.Family <> "ICR") And CBool(SelectedRod.Family <> "IMA") And CBool(SelectedRod.Family <> "ERD") And SelectedRod.MotorType = "ICM" Then
+            If ER.IncludeMotor And SelectedRod.Family <> "ICR" And SelectedRod.Family <> "IMA" And SelectedRod.Family <> "ERD" And SelectedRod.MotorType = "ICM" Then
                 Size = Size & "AMT1"
                 Call QueryPrice(SelectedRod.MotorChosen, "ANY")
                 If ER.ICRSAB = True Then 'CDC332
@@ -681,7 +681,7 @@ Partial Module Electric
                     Call QueryPrice("CNC0", "ANY")
                 End If
 
-            ElseIf CBool(ER.IncludeMotor) And CBool(SelectedRod.Family <> "ICR") And CBool(SelectedRod.Family <> "IMA") And CBool(SelectedRod.Family <> "ERD") Then
+            ElseIf ER.IncludeMotor And SelectedRod.Family <> "ICR" And SelectedRod.Family <> "IMA" And SelectedRod.Family <> "ERD" Then
 
                 ' Size and OD are built in step. OD holds the same code without spaces and serves
                 ' as the price key. Example: Nema 17 with an encoder gives "AMS1B1A1". Any Nema

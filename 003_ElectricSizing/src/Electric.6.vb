@@ -484,9 +484,9 @@ Partial Module Electric
 
 
                 'RMS calculations
-                TRMS = TRMS + CDbl(CD.TorqueSegs(ip - 1) ^ 2 * (PD.Timedata(ip) - T3))
-                Aveloc = Aveloc + CDbl(System.Math.Abs(CD.SpeedSegs(ip - 1)) ^ 2 * (PD.Timedata(ip) - T3)) '(num of rpm) ^2* (sec)
-                Athrust = Athrust + CDbl(System.Math.Abs(CD.ThrustSegs(ip - 1)) ^ 2 * (PD.Timedata(ip) - T3)) '(num of rpm) ^2* (sec)
+                TRMS = TRMS + CD.TorqueSegs(ip - 1) ^ 2 * (PD.Timedata(ip) - T3)
+                Aveloc = Aveloc + System.Math.Abs(CD.SpeedSegs(ip - 1)) ^ 2 * (PD.Timedata(ip) - T3) '(num of rpm) ^2* (sec)
+                Athrust = Athrust + System.Math.Abs(CD.ThrustSegs(ip - 1)) ^ 2 * (PD.Timedata(ip) - T3) '(num of rpm) ^2* (sec)
 
                 Speedtemp = PD.Velocitydata(ip) 'set last speed to current
                 T3 = PD.Timedata(ip) 'set last segment time to this segment time.

@@ -116,7 +116,7 @@ Friend Class InertiaForm
                     ' On a zero value such as "0.000" the caret moves after the leading zero so
                     ' the digit takes its place: typing 5 gives "05.000", reformatted to "5.000"
                     ' with the caret at 1.
-                    If intCursorPositon = 0 And Val(CStr(Me.DiameterOut.Text)) = 0 Then
+                    If intCursorPositon = 0 And Val(Me.DiameterOut.Text) = 0 Then
                         Me.DiameterOut.SelectionStart = 1
                     End If
                 End If
@@ -186,7 +186,7 @@ Friend Class InertiaForm
                 If intCursorPositon = Me.DiameterIn.Text.Length Then
                     e.Handled = True
                 Else
-                    If intCursorPositon = 0 And Val(CStr(Me.DiameterIn.Text)) = 0 Then
+                    If intCursorPositon = 0 And Val(Me.DiameterIn.Text) = 0 Then
                         Me.DiameterIn.SelectionStart = 1
                     End If
                 End If
@@ -241,7 +241,7 @@ Friend Class InertiaForm
                 If intCursorPositon = Me.Length.Text.Length Then
                     e.Handled = True
                 Else
-                    If intCursorPositon = 0 And Val(CStr(Me.Length.Text)) = 0 Then
+                    If intCursorPositon = 0 And Val(Me.Length.Text) = 0 Then
                         Me.Length.SelectionStart = 1
                     End If
                 End If
@@ -296,7 +296,7 @@ Friend Class InertiaForm
                 If intCursorPositon = Me.Density.Text.Length Then
                     e.Handled = True
                 Else
-                    If intCursorPositon = 0 And Val(CStr(Me.Density.Text)) = 0 Then
+                    If intCursorPositon = 0 And Val(Me.Density.Text) = 0 Then
                         Me.Density.SelectionStart = 1
                     End If
                 End If

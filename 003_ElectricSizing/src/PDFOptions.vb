@@ -459,7 +459,7 @@ Friend Class PDFOptions
         Try
             ' GetTempPath ends with a backslash and imageName starts with one, giving for example
             ' ...\ApplicationReport\AllReport.bmp.
-            Dim dirPath As String = System.IO.Path.GetTempPath.ToString & "ApplicationReport"
+            Dim dirPath As String = System.IO.Path.GetTempPath & "ApplicationReport"
             Dim imageLoad As String = Me.imageName
             If Not System.IO.Directory.Exists(dirPath) Then
                 System.IO.Directory.CreateDirectory(dirPath)
@@ -486,7 +486,7 @@ Friend Class PDFOptions
     ''' </summary>
     Private Function CreateFinalDocument() As String
         Dim oMiss As Object = System.Reflection.Missing.Value
-        Dim strPath As String = System.IO.Path.GetTempPath.ToString & "ApplicationReport"
+        Dim strPath As String = System.IO.Path.GetTempPath & "ApplicationReport"
         Dim strFile As String = "\FenlenexSizingPDF.doc"
         If Not System.IO.Directory.Exists(strPath) Then
             System.IO.Directory.CreateDirectory(strPath)

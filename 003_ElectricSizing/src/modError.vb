@@ -14,7 +14,7 @@ Module modError
         Dim strFilePath As String
         ' GetTempPath returns a path that ends in a separator, so the file name can be added
         ' directly. The log lives in the current user's temp folder.
-        strFilePath = System.IO.Path.GetTempPath.ToString & "TolSizingLog.txt"
+        strFilePath = System.IO.Path.GetTempPath & "TolSizingLog.txt"
         If System.IO.File.Exists(strFilePath) Then
             sFile = System.IO.File.AppendText(strFilePath)
         Else
