@@ -16,7 +16,7 @@ Friend Class ElMDIForm
 	Public Sub UpdateMenus()
 		Try
 			mnuOrientation.Enabled = ER.FurthestScreen >= 10
-			mnuProfile.Enabled = ER.FurthestScreen >= 20
+			mnuProfile.Enabled = ER.FurthestScreen >= TypeOfDataGatheringRecord.VelocitySettingScreenRecord
 			mnuOptions.Enabled = ER.FurthestScreen >= 30
 			mnuMotors.Enabled = ER.FurthestScreen >= 40
 			mnuSizing.Enabled = ER.FurthestScreen >= 50
