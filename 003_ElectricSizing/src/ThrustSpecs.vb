@@ -57,8 +57,8 @@ Friend Class ThrustSpecs
 
                 BeltThrust.Visible = True
                 'show the point of load
-                BeltThrust.Plot.SeriesCollection(1).DataPoints(-1).DataPointLabel.LocationType = MSChart20Lib.VtChLabelLocationType.VtChLabelLocationTypeAbove
-                BeltThrust.Plot.SeriesCollection(2).DataPoints(-1).DataPointLabel.LocationType = MSChart20Lib.VtChLabelLocationType.VtChLabelLocationTypeAbove
+                BeltThrust.Plot.SeriesCollection(1).DataPoints(-1).DataPointLabel.LocationType = MSChart20Lib.VtChLabelLocationType.VtChLabelLocationTypeAbovePoint
+                BeltThrust.Plot.SeriesCollection(2).DataPoints(-1).DataPointLabel.LocationType = MSChart20Lib.VtChLabelLocationType.VtChLabelLocationTypeAbovePoint
                 ' AppThrust and MaxThrust are filled by GraphIt, so it must run before these
                 ' reads; the values are already in the user's units and are shown to whole units.
                 BeltThrust.RowCount = 1

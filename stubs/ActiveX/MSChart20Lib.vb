@@ -11,7 +11,6 @@ Namespace MSChart20Lib
 
     Public Enum VtChLabelLocationType
         VtChLabelLocationTypeNone = 0
-        VtChLabelLocationTypeAbove = 1
         VtChLabelLocationTypeAbovePoint = 2
     End Enum
 
