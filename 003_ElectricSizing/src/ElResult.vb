@@ -484,7 +484,7 @@ Friend Class ElResult
 		
 		Dim ShutDown, WasSI As Boolean
 		Dim Count As Short
-		Dim NumFailed As Short
+		Dim NumPassed As Short
 		
 		Try
 			' ********************************************************************************************
@@ -745,10 +745,10 @@ Friend Class ElResult
 					ListNoMatch.Visible = False
 					ListMatch.Visible = True
 					WhyNoGood.Visible = False
-					NumFailed = 1
+					NumPassed = 1
 					For Count = 0 To MatchedActuators
-						If DD(Count).Failed = True Then
-							NumFailed = NumFailed + 1
+						If DD(Count).Passed = True Then
+							NumPassed = NumPassed + 1
 						End If
 					Next Count
 					
@@ -820,24 +820,24 @@ Friend Class ElResult
 					
 					ELMatches_Click(ELMatches, New System.EventArgs())
 				End If
-				' NumFailed ends as one plus the number of Failed = True entries before the DD
+				' NumPassed ends as one plus the number of Passed = True entries before the DD
 				' entry whose ConfigString equals ER.LatestAct, and it is used as the row index in
 				' ELMatches. If no entry matches, Count ends at MatchedActuators + 1. When the
 				' match sits at a DD index below FirstSoMany, that row is selected, CurrentScreen
 				' is set to 80, exitform is set, and AllReport opens.
-				NumFailed = 1 ' to find the index of the latest selected
+				NumPassed = 1 ' to find the index of the latest selected
 				For Count = 0 To MatchedActuators
-					If DD(Count).ConfigString = ER.LatestAct And DD(Count).Failed = True Then
+					If DD(Count).ConfigString = ER.LatestAct And DD(Count).Passed = True Then
 						Exit For
-					ElseIf DD(Count).Failed = True Then 
-						NumFailed = NumFailed + 1
+					ElseIf DD(Count).Passed = True Then 
+						NumPassed = NumPassed + 1
 					End If
 				Next Count
 				' want to not select anything unless needed, go to accuracy if failed, offer extrapolation option
 				If Count >= 0 And Count < UserSettings.FirstSoMany Then ' found the latest choice on excess screen AND on list of possible latests
 					'show as selected but not highligted then move to extrap screen
-					ELMatches.FocusedItem = ELMatches.Items.Item(NumFailed)
-					ELMatches.Items(NumFailed).Selected = True
+					ELMatches.FocusedItem = ELMatches.Items.Item(NumPassed)
+					ELMatches.Items(NumPassed).Selected = True
 					ELMatches_Click(ELMatches, New System.EventArgs())
 					' skip to extrap screen go direct to report
 					ER.CurrentScreen = 80 ' just before report
@@ -1249,7 +1249,7 @@ Friend Class ElResult
 				
 				Count = Count + 1
 				
-				If DD(Count).Failed = True Then
+				If DD(Count).Passed = True Then
 					counter = counter + 1
 					' The click handlers and btnNext_Click strip the key "n" & Match with Mid(...,
 					' 2) and Val to fetch the record, so the one-character prefix must stay.

@@ -390,7 +390,7 @@ Partial Module Electric
                                                     End If
                                                     DD(MatchedActuators).Actuator = SelectedEl.Actuator & sCarBuild
 
-                                                    DD(MatchedActuators).Failed = SelectedEl.Passed
+                                                    DD(MatchedActuators).Passed = SelectedEl.Passed
                                                     If ER.IncludeMotor Then
                                                         DD(MatchedActuators).Motor = SelectedEl.MotorDrive
                                                     Else
@@ -503,7 +503,7 @@ Partial Module Electric
                                         sCarBuild = ""
                                     End If
                                     DD(MatchedActuators).Actuator = SelectedEl.Actuator & sCarBuild
-                                    DD(MatchedActuators).Failed = SelectedEl.Passed
+                                    DD(MatchedActuators).Passed = SelectedEl.Passed
                                     If ER.IncludeMotor Then
                                         DD(MatchedActuators).Motor = SelectedEl.MotorDrive
                                     Else
@@ -538,19 +538,19 @@ Partial Module Electric
             If InStr(ER.LatestAct, "CMM") <> 0 Then Mid(ER.LatestAct, InStr(ER.LatestAct, "CMM"), 6) = "       "
             ER.LatestAct = Trim(ER.LatestAct)
             ' The search looks for the previously picked configuration among the entries that have
-            ' the Failed flag set.
+            ' the Passed flag set.
             For CarNum = 0 To MatchedActuators
                 DD(CarNum).ConfigString = Trim(DD(CarNum).ConfigString)
-                If DD(CarNum).ConfigString = ER.LatestAct And DD(CarNum).Failed Then
+                If DD(CarNum).ConfigString = ER.LatestAct And DD(CarNum).Passed Then
                     Exit For
-                ElseIf DD(CarNum).Failed Then
+                ElseIf DD(CarNum).Passed Then
                     ActPos = ActPos + 1
                 End If
             Next CarNum
             ' If the search finds no match, CarNum ends one past MatchedActuators. This block is
             ' then skipped and LatestAct keeps its trimmed value.
             If MatchedActuators >= CarNum Then
-                If CarNum < MatchedActuators And DD(CarNum).Failed Then
+                If CarNum < MatchedActuators And DD(CarNum).Passed Then
                     ' This loads the stored candidate into SelectedEl, so the remembered
                     ' configuration is replaced with the stored string.
                     ED.FetchSpecfic(CarNum)

@@ -400,7 +400,7 @@ Partial Module Electric
                                                         ' Failed receives the Passed flag, so True marks a
                                                         ' passing row. The search for the last chosen
                                                         ' configuration at the end depends on this.
-                                                        ElectricStructures.DD(MatchedActuators).Failed = SelectedRod.Passed
+                                                        ElectricStructures.DD(MatchedActuators).Passed = SelectedRod.Passed
                                                         If ElectricStructures.ER.IncludeMotor Then
                                                             ElectricStructures.DD(MatchedActuators).Motor = SelectedRod.MotorDrive
                                                         Else
@@ -496,7 +496,7 @@ Partial Module Electric
                             SelectedRod.ConfigString = ElectricStructures.DD(MatchedActuators).ConfigString
                             ElectricStructures.DD(MatchedActuators).ScrewBelt = SelectedRod.ScrewNut
                             ElectricStructures.DD(MatchedActuators).Actuator = SelectedRod.Actuator & " " & SelectedRod.Bearing
-                            ElectricStructures.DD(MatchedActuators).Failed = SelectedRod.Passed
+                            ElectricStructures.DD(MatchedActuators).Passed = SelectedRod.Passed
                             If ElectricStructures.ER.IncludeMotor Then
                                 ElectricStructures.DD(MatchedActuators).Motor = SelectedRod.MotorDrive
                             Else
@@ -544,13 +544,13 @@ Partial Module Electric
             ' (MatchedActuators = -1) i stays 0; either way the check below reports "Not Found".
             For i = 0 To MatchedActuators
                 ElectricStructures.DD(i).ConfigString = Trim(ElectricStructures.DD(i).ConfigString)
-                If ElectricStructures.DD(i).ConfigString = ElectricStructures.ER.LatestAct And ElectricStructures.DD(i).Failed Then
+                If ElectricStructures.DD(i).ConfigString = ElectricStructures.ER.LatestAct And ElectricStructures.DD(i).Passed Then
                     Exit For
                 End If
             Next
 
             If i <= MatchedActuators Then
-                If i <= MatchedActuators And ElectricStructures.DD(i).Failed Then
+                If i <= MatchedActuators And ElectricStructures.DD(i).Passed Then
                     Console.WriteLine("FetchRod Spot 6")
                     ' LatestAct is read from SelectedRod right after, so FetchRod must leave the
                     ' fetched configuration in SelectedRod.

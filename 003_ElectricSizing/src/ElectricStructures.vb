@@ -762,7 +762,7 @@ Module ElectricStructures
         Dim Inertia As Single
         Dim Torque As Single
         Dim Price As Single
-        Dim Failed As Boolean
+        Dim Passed As Boolean
         Dim ConfigString As String
         Dim Match As Short
         Dim Difference As Single

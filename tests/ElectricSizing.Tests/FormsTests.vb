@@ -256,7 +256,7 @@ Public Class FormsTests
         RodSizing()
         Dim Data As New ElectricData
         For i As Short = 0 To MatchedActuators
-            If DD(i).Failed And DD(i).Actuator.StartsWith(Family) Then
+            If DD(i).Passed And DD(i).Actuator.StartsWith(Family) Then
                 Data.FetchRod(DD(i).Match)
                 ER.LatestAct = SelectedRod.ConfigString
                 Exit For

@@ -35,7 +35,7 @@ Public Class PrintTests
         RodSizing()
         Dim Data As New ElectricData
         For i As Short = 0 To MatchedActuators
-            If DD(i).Failed And DD(i).Actuator.StartsWith("RSA") Then
+            If DD(i).Passed And DD(i).Actuator.StartsWith("RSA") Then
                 Data.FetchRod(DD(i).Match)
                 ER.LatestAct = SelectedRod.ConfigString
                 Exit For

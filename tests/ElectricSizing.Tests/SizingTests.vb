@@ -48,9 +48,8 @@ Public Class SizingTests
     Private Shared Function CountRows(ByVal Passed As Boolean) As Integer
         Dim Count As Integer
         Dim I As Integer
-        ' DD().Failed holds the candidate's Passed flag.
         For I = 0 To MatchedActuators
-            If DD(I).Failed = Passed Then Count += 1
+            If DD(I).Passed = Passed Then Count += 1
         Next I
         Return Count
     End Function
@@ -103,7 +102,7 @@ Public Class SizingTests
             ' Each candidate carries its order code and price; the lowest passing price is kept.
             Assert.StartsWith(Split(DD(I).Actuator)(0) & " " & DD(I).ScrewBelt & " SK12.000 ", DD(I).ConfigString)
             Assert.True(DD(I).Price > 0)
-            If DD(I).Failed And DD(I).Price < Lowest Then Lowest = DD(I).Price
+            If DD(I).Passed And DD(I).Price < Lowest Then Lowest = DD(I).Price
             If DD(I).ScrewBelt = "BN10" Then FineScrew = I
         Next I
         Assert.Equal(Lowest, ER.LowestPrice)
@@ -129,7 +128,7 @@ Public Class SizingTests
             Data = New ElectricData
             Data.FetchSpecfic(DD(I).Match)
             Assert.Equal(DD(I).ConfigString, Trim(SelectedEl.ConfigString))
-            Assert.Equal(DD(I).Failed, SelectedEl.Passed)
+            Assert.Equal(DD(I).Passed, SelectedEl.Passed)
             Assert.Equal(DD(I).Inertia, SelectedEl.InertiaMatch(2))
             Assert.Equal(DD(I).Torque, SelectedEl.TorqueMargin(0))
             Assert.Equal(12, SelectedEl.Frames.Length)
@@ -145,7 +144,7 @@ Public Class SizingTests
             Data = New ElectricData
             Data.FetchRod(DD(I).Match)
             Assert.Equal(DD(I).ConfigString, Trim(SelectedRod.ConfigString))
-            Assert.Equal(DD(I).Failed, SelectedRod.Passed)
+            Assert.Equal(DD(I).Passed, SelectedRod.Passed)
             Assert.Equal(DD(I).Inertia, SelectedRod.InertiaMatch(2))
             Assert.Equal(DD(I).Torque, SelectedRod.TorqueMargin(0))
         Next I
