@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 ''' <summary>
-''' File, Open of a job saved from the report (issue 14): LoadElApp sizes the job again and shows
+''' File, Open of a job saved from the report: LoadElApp sizes the job again and shows
 ''' the report of the actuator that was chosen.
 ''' </summary>
 Public Class OpenJobTests

@@ -3,7 +3,7 @@ Option Explicit On
 
 ''' <summary>
 ''' Rod and rodless sizing through the program's own code, on the catalog shipped in Electric.4.12.2.mdb,
-''' and the stored candidates that ElectricData brings back (issue 6).
+''' and the stored candidates that ElectricData brings back.
 ''' </summary>
 Public Class SizingTests
 

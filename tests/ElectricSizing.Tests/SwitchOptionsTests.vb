@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 ''' <summary>
-''' The switches and options a user chooses on ElSwandOpt (issue 9): they are kept in ER, shown again
+''' The switches and options a user chooses on ElSwandOpt: they are kept in ER, shown again
 ''' when the form reopens, and reach the order code and the saved job file.
 ''' </summary>
 Public Class SwitchOptionsTests
