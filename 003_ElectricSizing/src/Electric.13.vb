@@ -12,8 +12,8 @@ Partial Module Electric
         Dim BrakeInertia, JL, Jrotary, JM, Q, KLength As Single
         Dim Pitch As Single
         Dim HB, PV, LastV, LastT, Friction, Breakaway, GXinched As Single
-        Dim Alpha, Accel, Torque, Torque1, Stroke, ThrustT1 As Single
-        Dim TorqueSum, ThrustSum, LoadTorque As Single
+        Dim Alpha, Accel, Thrust, Torque1, Stroke, Torque As Single
+        Dim TorqueSum, ThrustSum, SpeedSum As Single
         Dim EquivLoad, GInched, MassOnly, FinalAcc As Single
         Dim InclineForce As Single
         Dim FxVertical As Single
@@ -82,7 +82,7 @@ Partial Module Electric
 
             Dim FBL As Single
             TorqueSum = 0
-            LoadTorque = 0
+            SpeedSum = 0
             ThrustSum = 0
             EquivLoad = 0
             LastV = 0
@@ -183,34 +183,34 @@ Partial Module Electric
                 ' BackDrive keeps the largest back-drive load seen at any point.
                 If FBL > SelectedRod.BackDrive Then SelectedRod.BackDrive = FBL
 
-                ThrustT1 = CSng(Round(Torque1 + Friction + Breakaway + InclineForce + FxVertical, 5))
+                Torque = CSng(Round(Torque1 + Friction + Breakaway + InclineForce + FxVertical, 5))
                 ' The inertial part and Breakaway are removed again before the thrust sum is
                 ' multiplied back through pitch, efficiencies and reduction. Abs makes the result
                 ' sign-free.
-                Torque = CSng(Abs(Round(6.28318 * Pitch * HB * PV * Q * (ThrustT1 - (JL * (Q / PV) + Jrotary + JM) * Alpha / 386 - Breakaway), 4)))
+                Thrust = CSng(Abs(Round(6.28318 * Pitch * HB * PV * Q * (Torque - (JL * (Q / PV) + Jrotary + JM) * Alpha / 386 - Breakaway), 4)))
 
                 If SelectedRod.Family = "ICR" Then
-                    ThrustT1 = CSng(Torque / (6.28318 * SelectedRod.Pitch))
+                    Torque = CSng(Thrust / (6.28318 * SelectedRod.Pitch))
                 ElseIf SelectedRod.Family = "IMA" Then
-                    ThrustT1 = CSng(Torque / (6.28318 * SelectedRod.Pitch))
+                    Torque = CSng(Thrust / (6.28318 * SelectedRod.Pitch))
                 ElseIf SelectedRod.Family = "ERD" Then
                 End If
 
-                ' The floor keeps Torque positive, and Torque is what goes into ThrustSegs, which
+                ' The floor keeps Thrust positive, and Thrust is what goes into ThrustSegs, which
                 ' the life term below divides by.
-                If Torque <= 0 Then Torque = 0.0001
-                If RD(HR).Option_Renamed = "RP2" And SelectedRod.Family = "ICR" Then ThrustT1 = CSng(ThrustT1 / 1.9) : Torque = CSng(Torque / 1.9)
-                If SelectedRod.MaxThrust(0) < Torque Then
-                    SelectedRod.MaxThrust(0) = Torque
+                If Thrust <= 0 Then Thrust = 0.0001
+                If RD(HR).Option_Renamed = "RP2" And SelectedRod.Family = "ICR" Then Torque = CSng(Torque / 1.9) : Thrust = CSng(Thrust / 1.9)
+                If SelectedRod.MaxThrust(0) < Thrust Then
+                    SelectedRod.MaxThrust(0) = Thrust
                     SelectedRod.MaxThrust(1) = J
                 End If
 
 
-                ' Torque is stored in ThrustSegs and ThrustT1 in TorqueSegs. The limit checks, PV
+                ' Thrust is stored in ThrustSegs and Torque in TorqueSegs. The limit checks, PV
                 ' test and life term read ThrustSegs, and TorqueRMS squares TorqueSegs, so
                 ' swapping these changes what each limit is tested against.
-                CD.ThrustSegs(J - 1) = Torque
-                CD.TorqueSegs(J - 1) = ThrustT1
+                CD.ThrustSegs(J - 1) = Thrust
+                CD.TorqueSegs(J - 1) = Torque
 
 
                 ' With a motor this is the load-to-motor inertia ratio. Without one it is the raw
@@ -225,12 +225,12 @@ Partial Module Electric
 
                 TorqueSum = TorqueSum + (CD.TorqueSegs(J - 1) ^ 2) * (PD.Timedata(J) - LastT)
 
-                LoadTorque = LoadTorque + ((Abs(CD.SpeedSegs(J - 1)) ^ 2)) * (PD.Timedata(J) - LastT)
+                SpeedSum = SpeedSum + ((Abs(CD.SpeedSegs(J - 1)) ^ 2)) * (PD.Timedata(J) - LastT)
 
                 ThrustSum = ThrustSum + ((Abs(CD.ThrustSegs(J - 1)) ^ 2)) * (PD.Timedata(J) - LastT)
 
                 'UPGRADE_WARNING: Couldn't resolve default property of object PD.DistanceData(J). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-                EquivLoad = EquivLoad + (PD.DistanceData(J) / ER.TotalMovement * (Abs(Torque) ^ 3))
+                EquivLoad = EquivLoad + (PD.DistanceData(J) / ER.TotalMovement * (Abs(Thrust) ^ 3))
                 LastV = PD.Velocitydata(J)
                 LastT = PD.Timedata(J)
                 If CD.InertiaSegs(J - 1) < SelectedRod.InertiaMatch(0) Then SelectedRod.InertiaMatch(0) = CD.InertiaSegs(J - 1) : SelectedRod.InertiaMatch(1) = J
@@ -281,13 +281,13 @@ Partial Module Electric
                     End If
                 End If
 
-                If Abs(SelectedRod.MaxTorque(0)) < Abs(ThrustT1) Then SelectedRod.MaxTorque(0) = Abs(ThrustT1) : SelectedRod.MaxTorque(1) = CD.SpeedSegs(J - 1) : SelectedRod.MaxTorque(2) = J
+                If Abs(SelectedRod.MaxTorque(0)) < Abs(Torque) Then SelectedRod.MaxTorque(0) = Abs(Torque) : SelectedRod.MaxTorque(1) = CD.SpeedSegs(J - 1) : SelectedRod.MaxTorque(2) = J
             Next J
             ' After the loop J is Numpoints + 1, so J - 1 is the last point and each RMS is the
             ' square root of the sum of value squared times interval, divided by the final time.
             ' For example, values 2 and 4 over 1 s each give sqrt((4 + 16) / 2) ≈ 3.16.
             SelectedRod.TorqueRMS = CSng(TorqueSum / PD.Timedata(J - 1)) ^ 0.5
-            SelectedRod.VelRMS = CSng(LoadTorque / PD.Timedata(J - 1)) ^ 0.5
+            SelectedRod.VelRMS = CSng(SpeedSum / PD.Timedata(J - 1)) ^ 0.5
             SelectedRod.ThrustRMS = CSng(ThrustSum / PD.Timedata(J - 1)) ^ 0.5
             ' Point loads are cubed, weighted by DistanceData / TotalMovement, and then
             ' cube-rooted. For example, weights 0.5 and 0.5 on 100 and 200 give (4,500,000)^(1/3)
