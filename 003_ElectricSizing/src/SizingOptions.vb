@@ -79,12 +79,12 @@ Friend Class SizingOptions
 
     Private Sub FirstSoMany_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles FirstSoMany.KeyPress
         Try
-            Dim iss As Boolean = Asc(e.KeyChar) = "08"
+            Dim blnIsBackSpace As Boolean = Asc(e.KeyChar) = "08"
             boolKeyPressed = True
             intCursorPositon = FirstSoMany.SelectionStart
 
             ' Backspace at the front has nothing to its left and is dropped.
-            If iss And intCursorPositon = 0 Then
+            If blnIsBackSpace And intCursorPositon = 0 Then
                 e.Handled = True
             End If
 
