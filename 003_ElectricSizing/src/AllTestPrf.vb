@@ -11,10 +11,10 @@ Friend Class AllTestPrf
         Try
             Dim j As Short 'The Pass on the Do Loop
             Dim savevelocity As Single, savedistance As Single, savetime As Single 'past values
-            Dim presentdistance As Single, timediff As Single 'present values
+            Dim presentvelocity As Single, timediff As Single 'present values
             Dim truevtime As Single
-            Dim tempvel As Single,  tempdis As Single
-            Dim basedistance As Single 'min ratio used to convert data
+            Dim temptime As Single,  tempdis As Single
+            Dim basetime As Single 'min ratio used to convert data
             ' Clears any earlier Stop so a new run does not end after its first point.
             holdit = False
             ' Hides the rod panel, which overlaps the rodless panel.
@@ -24,33 +24,33 @@ Friend Class AllTestPrf
             savevelocity = 0
             savedistance = 0
             savetime = 0
-            tempvel = 0 'velocity on the plot
+            temptime = 0 'time on the plot
 
             truevtime = Microsoft.VisualBasic.Timer
             timediff = 0
 
             For j = 1 To PD.Numpoints
 
-                basedistance = PD.Timedata(j) 'set min ratio to the real time of plot
-                presentdistance = PD.Velocitydata(j)
+                basetime = PD.Timedata(j) 'set min ratio to the real time of plot
+                presentvelocity = PD.Velocitydata(j)
 
                 ' Busy-waits on the wall clock until this segment's duration (this point's time
                 ' minus the previous point's time) has passed. Nothing is pumped here, so Stop is
                 ' only seen between points.
-                Do While timediff <= basedistance - savetime ' reverse loop if necessary
+                Do While timediff <= basetime - savetime ' reverse loop if necessary
                     timediff = Microsoft.VisualBasic.Timer - truevtime
                     'code for everything after time 0...
-                    If presentdistance >= 0 And savevelocity >= 0 Then
+                    If presentvelocity >= 0 And savevelocity >= 0 Then
                         ' This is the trapezoid rule over the elapsed part of the segment. For
                         ' example, starting velocities 0 and 2 at 0.5 s give 0 + 0.5 * 0.5 * 2 =
                         ' 0.5.
-                        tempdis = savedistance + 0.5 * timediff * (savevelocity + presentdistance)
-                    ElseIf presentdistance <= 0 And savevelocity >= 0 Then
-                        tempdis = savedistance - 0.5 * timediff * Math.Abs(savevelocity - presentdistance)
-                    ElseIf presentdistance <= 0 And savevelocity <= 0 Then
-                        tempdis = savedistance - Math.Abs(0.5 * timediff * (savevelocity + presentdistance))
-                    ElseIf savevelocity < 0 And presentdistance > 0 Then
-                        tempdis = savedistance + 0.5 * timediff * Math.Abs(savevelocity - presentdistance)
+                        tempdis = savedistance + 0.5 * timediff * (savevelocity + presentvelocity)
+                    ElseIf presentvelocity <= 0 And savevelocity >= 0 Then
+                        tempdis = savedistance - 0.5 * timediff * Math.Abs(savevelocity - presentvelocity)
+                    ElseIf presentvelocity <= 0 And savevelocity <= 0 Then
+                        tempdis = savedistance - Math.Abs(0.5 * timediff * (savevelocity + presentvelocity))
+                    ElseIf savevelocity < 0 And presentvelocity > 0 Then
+                        tempdis = savedistance + 0.5 * timediff * Math.Abs(savevelocity - presentvelocity)
                     End If
 
                     ' English distances are scaled by ten before rounding, so 1.23 goes to slider
@@ -60,28 +60,28 @@ Friend Class AllTestPrf
                     Else
                         Rodless.Value = CInt(tempdis)
                     End If
-                    tempvel = timediff + savetime
-                    Label2.Text = VB6.Format(tempvel, "0.00") & " s"
+                    temptime = timediff + savetime
+                    Label2.Text = VB6.Format(temptime, "0.00") & " s"
                     Label2.Refresh()
                 Loop 'while
 
                 ' The segment end is recomputed from the stored duration rather than the measured
                 ' time, so busy-wait overshoot does not carry into the next segment.
-                If presentdistance >= 0 And savevelocity >= 0 Then
-                    tempdis = savedistance + 0.5 * (basedistance - savetime) * (savevelocity + presentdistance)
-                ElseIf presentdistance <= 0 And savevelocity >= 0 Then
-                    tempdis = savedistance - 0.5 * (basedistance - savetime) * Math.Abs(savevelocity - presentdistance)
-                ElseIf presentdistance < 0 And savevelocity < 0 Then 'velocity always down
-                    tempdis = savedistance - Math.Abs(0.5 * (basedistance - savetime) * (savevelocity + presentdistance))
-                ElseIf savevelocity < 0 And presentdistance > 0 Then
-                    tempdis = savedistance + 0.5 * (basedistance - savetime) * Math.Abs(savevelocity - presentdistance)
+                If presentvelocity >= 0 And savevelocity >= 0 Then
+                    tempdis = savedistance + 0.5 * (basetime - savetime) * (savevelocity + presentvelocity)
+                ElseIf presentvelocity <= 0 And savevelocity >= 0 Then
+                    tempdis = savedistance - 0.5 * (basetime - savetime) * Math.Abs(savevelocity - presentvelocity)
+                ElseIf presentvelocity < 0 And savevelocity < 0 Then 'velocity always down
+                    tempdis = savedistance - Math.Abs(0.5 * (basetime - savetime) * (savevelocity + presentvelocity))
+                ElseIf savevelocity < 0 And presentvelocity > 0 Then
+                    tempdis = savedistance + 0.5 * (basetime - savetime) * Math.Abs(savevelocity - presentvelocity)
                 End If
 
                 ' Restarts the clock at each point, so timediff always runs from the start of the
                 ' current segment.
                 truevtime = Microsoft.VisualBasic.Timer
                 timediff = 0
-                savevelocity = presentdistance
+                savevelocity = presentvelocity
                 savedistance = tempdis
                 savetime = PD.Timedata(j)
                 ' Lets a Stop click set holdit before the next segment begins.
@@ -114,10 +114,10 @@ Friend Class AllTestPrf
         Try
             Dim j As Short 'The Pass on the Do Loop
             Dim savevelocity As Single, savedistance As Single, savetime As Single 'past values
-            Dim presentdistance As Single, timediff As Single 'present values
+            Dim presentvelocity As Single, timediff As Single 'present values
             Dim truevtime As Single
-            Dim tempvel As Single, tempdis As Single
-            Dim basedistance As Single 'min ratio used to convert data
+            Dim temptime As Single, tempdis As Single
+            Dim basetime As Single 'min ratio used to convert data
             holdit = False
             ' Hides the rodless panel, so only the rod panel shows.
             RodlessFrame.Visible = False
@@ -127,28 +127,28 @@ Friend Class AllTestPrf
             savevelocity = 0
             savedistance = 0
             savetime = 0
-            tempvel = 0 'velocity on the plot
+            temptime = 0 'time on the plot
 
             truevtime = Microsoft.VisualBasic.Timer
             timediff = 0
 
             For j = 1 To PD.Numpoints
 
-                basedistance = PD.Timedata(j) 'set min ratio to the real time of plot
-                presentdistance = PD.Velocitydata(j)
+                basetime = PD.Timedata(j) 'set min ratio to the real time of plot
+                presentvelocity = PD.Velocitydata(j)
 
                 ' Busy-waits on the wall clock until this segment's duration has passed, as
                 ' RodlessSim does.
-                Do While timediff <= basedistance - savetime
+                Do While timediff <= basetime - savetime
                     timediff = Microsoft.VisualBasic.Timer - truevtime
-                    If presentdistance >= 0 And savevelocity >= 0 Then
-                        tempdis = savedistance + 0.5 * timediff * (savevelocity + presentdistance)
-                    ElseIf presentdistance <= 0 And savevelocity >= 0 Then
-                        tempdis = savedistance - 0.5 * timediff * Math.Abs(savevelocity - presentdistance)
-                    ElseIf presentdistance <= 0 And savevelocity <= 0 Then
-                        tempdis = savedistance - Math.Abs(0.5 * timediff * (savevelocity + presentdistance))
-                    ElseIf savevelocity < 0 And presentdistance > 0 Then
-                        tempdis = savedistance + 0.5 * timediff * Math.Abs(savevelocity - presentdistance)
+                    If presentvelocity >= 0 And savevelocity >= 0 Then
+                        tempdis = savedistance + 0.5 * timediff * (savevelocity + presentvelocity)
+                    ElseIf presentvelocity <= 0 And savevelocity >= 0 Then
+                        tempdis = savedistance - 0.5 * timediff * Math.Abs(savevelocity - presentvelocity)
+                    ElseIf presentvelocity <= 0 And savevelocity <= 0 Then
+                        tempdis = savedistance - Math.Abs(0.5 * timediff * (savevelocity + presentvelocity))
+                    ElseIf savevelocity < 0 And presentvelocity > 0 Then
+                        tempdis = savedistance + 0.5 * timediff * Math.Abs(savevelocity - presentvelocity)
                     End If
 
                     ' Same scale as the rodless slider: tenths of an inch, or whole millimetres.
@@ -159,24 +159,24 @@ Friend Class AllTestPrf
                         Rod.Value = CInt(tempdis)
                         RodSlider.Value = CInt(tempdis)
                     End If
-                    tempvel = timediff + savetime
-                    Label2.Text = VB6.Format(tempvel, "0.00") & " s"
+                    temptime = timediff + savetime
+                    Label2.Text = VB6.Format(temptime, "0.00") & " s"
                     Label2.Refresh()
                 Loop 'while
 
-                If presentdistance >= 0 And savevelocity >= 0 Then
-                    tempdis = savedistance + 0.5 * (basedistance - savetime) * (savevelocity + presentdistance)
-                ElseIf presentdistance <= 0 And savevelocity >= 0 Then
-                    tempdis = savedistance - 0.5 * (basedistance - savetime) * Math.Abs(savevelocity - presentdistance)
-                ElseIf presentdistance < 0 And savevelocity < 0 Then 'velocity always down
-                    tempdis = savedistance - Math.Abs(0.5 * (basedistance - savetime) * (savevelocity + presentdistance))
-                ElseIf savevelocity < 0 And presentdistance > 0 Then
-                    tempdis = savedistance + 0.5 * (basedistance - savetime) * Math.Abs(savevelocity - presentdistance)
+                If presentvelocity >= 0 And savevelocity >= 0 Then
+                    tempdis = savedistance + 0.5 * (basetime - savetime) * (savevelocity + presentvelocity)
+                ElseIf presentvelocity <= 0 And savevelocity >= 0 Then
+                    tempdis = savedistance - 0.5 * (basetime - savetime) * Math.Abs(savevelocity - presentvelocity)
+                ElseIf presentvelocity < 0 And savevelocity < 0 Then 'velocity always down
+                    tempdis = savedistance - Math.Abs(0.5 * (basetime - savetime) * (savevelocity + presentvelocity))
+                ElseIf savevelocity < 0 And presentvelocity > 0 Then
+                    tempdis = savedistance + 0.5 * (basetime - savetime) * Math.Abs(savevelocity - presentvelocity)
                 End If
 
                 truevtime = Microsoft.VisualBasic.Timer
                 timediff = 0
-                savevelocity = presentdistance
+                savevelocity = presentvelocity
                 savedistance = tempdis
                 savetime = PD.Timedata(j)
                 ' Lets a Stop click set holdit before the next segment begins.
