@@ -477,7 +477,7 @@ Friend Class AllAdvPrf
             TopAccel = 0
             TopVel = 0
             BaseVel = 0
-            Dim aaa As Single = 0
+            Dim AbsTime As Single = 0
             Dim dst As Single = 0
             ProfD = 1
             If NumberMotions >= 0 Then
@@ -594,8 +594,8 @@ Friend Class AllAdvPrf
                         ReDim Preserve PD.SpeedFactor(PD.Numpoints)
                         dst = dst + BaseDist
                         PD.DistanceData(PD.Numpoints) = dst
-                        aaa = aaa + FinT
-                        PD.Timedata(PD.Numpoints) = aaa
+                        AbsTime = AbsTime + FinT
+                        PD.Timedata(PD.Numpoints) = AbsTime
                         PD.WhatSeries(PD.Numpoints) = ll
                         ' MaxAccel is stored positive. The deceleration row shows it negated.
                         MD(PD.WhatSeries(PD.Numpoints)).MaxAccel = Math.Abs(ThisAccel)
@@ -637,9 +637,9 @@ Friend Class AllAdvPrf
                             PcsE.SubItems.Insert(PrData.Columns("TimeMove").Index, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, VB6.Format(PD.Timedata(PD.Numpoints) - PD.Timedata(PD.Numpoints - 1), "0.0# ") & "s"))
                         End If
                         If PcsE.SubItems.Count > PrData.Columns("AbsTime").Index Then
-                            PcsE.SubItems(PrData.Columns("AbsTime").Index).Text = VB6.Format(aaa, "0.0# ") & "s"
+                            PcsE.SubItems(PrData.Columns("AbsTime").Index).Text = VB6.Format(AbsTime, "0.0# ") & "s"
                         Else
-                            PcsE.SubItems.Insert(PrData.Columns("AbsTime").Index, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, VB6.Format(aaa, "0.0# ") & "s"))
+                            PcsE.SubItems.Insert(PrData.Columns("AbsTime").Index, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, VB6.Format(AbsTime, "0.0# ") & "s"))
                         End If
                         If PcsE.SubItems.Count > PrData.Columns("Distance").Index Then
                             PcsE.SubItems(PrData.Columns("Distance").Index).Text = VB6.Format(BaseA, "0.00 ") & User.Length
@@ -697,9 +697,9 @@ Friend Class AllAdvPrf
                             ReDim Preserve PD.SpeedFactor(PD.Numpoints)
                             dst = dst + BaseTime
                             PD.DistanceData(PD.Numpoints) = dst
-                            aaa = aaa + ProfS
+                            AbsTime = AbsTime + ProfS
                             PD.WhatSeries(PD.Numpoints) = ll
-                            PD.Timedata(PD.Numpoints) = aaa
+                            PD.Timedata(PD.Numpoints) = AbsTime
                             PD.Velocitydata(PD.Numpoints) = Ratio
                             'calculates the average speed factor
                             If UserSettings.Units = "Metric" Then
@@ -733,9 +733,9 @@ Friend Class AllAdvPrf
                                 PcsE.SubItems.Insert(PrData.Columns("TimeMove").Index, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, VB6.Format(PD.Timedata(PD.Numpoints) - PD.Timedata(PD.Numpoints - 1), "0.0# ") & "s"))
                             End If
                             If PcsE.SubItems.Count > PrData.Columns("AbsTime").Index Then
-                                PcsE.SubItems(PrData.Columns("AbsTime").Index).Text = VB6.Format(aaa, "0.0# ") & "s"
+                                PcsE.SubItems(PrData.Columns("AbsTime").Index).Text = VB6.Format(AbsTime, "0.0# ") & "s"
                             Else
-                                PcsE.SubItems.Insert(PrData.Columns("AbsTime").Index, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, VB6.Format(aaa, "0.0# ") & "s"))
+                                PcsE.SubItems.Insert(PrData.Columns("AbsTime").Index, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, VB6.Format(AbsTime, "0.0# ") & "s"))
                             End If
                             If PcsE.SubItems.Count > PrData.Columns("Distance").Index Then
                                 PcsE.SubItems(PrData.Columns("Distance").Index).Text = VB6.Format(BaseTime, "0.00 ") & User.Length
@@ -787,9 +787,9 @@ Friend Class AllAdvPrf
                         ReDim Preserve PD.SpeedFactor(PD.Numpoints)
                         dst = dst + BaseA
                         PD.DistanceData(PD.Numpoints) = dst
-                        aaa = aaa + DwT
+                        AbsTime = AbsTime + DwT
                         PD.WhatSeries(PD.Numpoints) = ll
-                        PD.Timedata(PD.Numpoints) = aaa
+                        PD.Timedata(PD.Numpoints) = AbsTime
                         ' The deceleration point ends at the motion's entry velocity. That is the
                         ' previous motion's FinalVel, or 0 for the first motion.
                         PD.Velocitydata(PD.Numpoints) = 0 + BaseVel
@@ -825,9 +825,9 @@ Friend Class AllAdvPrf
                             PcsE.SubItems.Insert(PrData.Columns("TimeMove").Index, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, VB6.Format(PD.Timedata(PD.Numpoints) - PD.Timedata(PD.Numpoints - 1), "0.0# ") & "s"))
                         End If
                         If PcsE.SubItems.Count > PrData.Columns("AbsTime").Index Then
-                            PcsE.SubItems(PrData.Columns("AbsTime").Index).Text = VB6.Format(aaa, "0.0# ") & "s"
+                            PcsE.SubItems(PrData.Columns("AbsTime").Index).Text = VB6.Format(AbsTime, "0.0# ") & "s"
                         Else
-                            PcsE.SubItems.Insert(PrData.Columns("AbsTime").Index, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, VB6.Format(aaa, "0.0# ") & "s"))
+                            PcsE.SubItems.Insert(PrData.Columns("AbsTime").Index, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, VB6.Format(AbsTime, "0.0# ") & "s"))
                         End If
                         If PcsE.SubItems.Count > PrData.Columns("Distance").Index Then
                             PcsE.SubItems(PrData.Columns("Distance").Index).Text = VB6.Format(BaseA, "0.00 ") & User.Length
@@ -877,8 +877,8 @@ Friend Class AllAdvPrf
                         ReDim Preserve PD.WhatSeries(PD.Numpoints)
                         ReDim Preserve PD.DistanceData(PD.Numpoints)
                         ReDim Preserve PD.SpeedFactor(PD.Numpoints)
-                        aaa = MD(ll).TotalTime + aaa
-                        PD.Timedata(PD.Numpoints) = aaa
+                        AbsTime = MD(ll).TotalTime + AbsTime
+                        PD.Timedata(PD.Numpoints) = AbsTime
                         PD.Velocitydata(PD.Numpoints) = MD(ll).FinalVel
                         PD.WhatSeries(PD.Numpoints) = ll
                         dst = dst + MD(ll).DistTraveled
@@ -913,9 +913,9 @@ Friend Class AllAdvPrf
                             PcsE.SubItems.Insert(PrData.Columns("TimeMove").Index, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, VB6.Format(PD.Timedata(PD.Numpoints) - PD.Timedata(PD.Numpoints - 1), "0.0# ") & "s"))
                         End If
                         If PcsE.SubItems.Count > PrData.Columns("AbsTime").Index Then
-                            PcsE.SubItems(PrData.Columns("AbsTime").Index).Text = VB6.Format(aaa, "0.0# ") & "s"
+                            PcsE.SubItems(PrData.Columns("AbsTime").Index).Text = VB6.Format(AbsTime, "0.0# ") & "s"
                         Else
-                            PcsE.SubItems.Insert(PrData.Columns("AbsTime").Index, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, VB6.Format(aaa, "0.0# ") & "s"))
+                            PcsE.SubItems.Insert(PrData.Columns("AbsTime").Index, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, VB6.Format(AbsTime, "0.0# ") & "s"))
                         End If
                         If PcsE.SubItems.Count > PrData.Columns("Distance").Index Then
                             PcsE.SubItems(PrData.Columns("Distance").Index).Text = VB6.Format(MD(ll).DistTraveled, "0.00 ") & User.Length
@@ -1010,7 +1010,7 @@ Friend Class AllAdvPrf
                 Next Sn
                 ER.MaxVel = TopVel
                 ' ER.Cycles receives the total time of all motions.
-                ER.Cycles = aaa
+                ER.Cycles = AbsTime
                 Profile.Plot.UniformAxis = False
                 Profile.ChartData = VB6.CopyArray(ChartData)
 
@@ -1478,7 +1478,7 @@ Friend Class AllAdvPrf
     Sub btnBreakApart()
         Try
 
-            Dim QQ As Boolean
+            Dim AnySelected As Boolean
             Dim III As Short
             Dim MoveNo As Short
             Dim Mtion As MotionData
@@ -1489,12 +1489,12 @@ Friend Class AllAdvPrf
             ' Checking to see if one is selected to breakapart
             For III = 0 To NumberMotions
                 If MD(III).SelSegs Then
-                    QQ = True
+                    AnySelected = True
                     Exit For
                 End If
-                QQ = False
+                AnySelected = False
             Next III
-            If QQ Then
+            If AnySelected Then
                 III = MsgBox(FailedMessages(48), MsgBoxStyle.OkCancel)
                 If III = MsgBoxResult.Ok Then
                     For III = 0 To NumberMotions

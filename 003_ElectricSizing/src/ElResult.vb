@@ -1043,7 +1043,7 @@ Friend Class ElResult
 	
 	Private Sub ViewMatching_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ViewMatching.Click
 		
-		Dim Blah As Object
+		Dim MainForm As Object
 		Try
 			ELMatches.Visible = True
 			ELNonMatches.Visible = False
@@ -1054,8 +1054,8 @@ Friend Class ElResult
 			WhyNoGood.Visible = False
 			' ParentForm is held as Object, so EnableDisableButtons is bound at run time. The flag
 			' is False for the matching list and True for the non-matching list.
-			Blah = Me.ParentForm
-			Blah.EnableDisableButtons(False)
+			MainForm = Me.ParentForm
+			MainForm.EnableDisableButtons(False)
 			If ELMatches.Items.Count > 0 Then ELMatches_Click(ELMatches, New System.EventArgs())
 		Catch excep As System.Exception
 			report_error("ElResults.ViewMatching_Click", "Exception", "Exception: " & excep.ToString)
@@ -1065,7 +1065,7 @@ Friend Class ElResult
 	Private Sub ViewNoMatch_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ViewNoMatch.Click
 		
 		Dim count As Integer
-        Dim Blah As Object
+        Dim MainForm As Object
 		Try
 			ELMatches.Visible = False
 			ELNonMatches.Visible = True
@@ -1077,8 +1077,8 @@ Friend Class ElResult
 			Stepper.Visible = False
 			Brushed.Visible = False
 			Brushless.Visible = False
-			Blah = Me.ParentForm
-			Blah.EnableDisableButtons(True)
+			MainForm = Me.ParentForm
+			MainForm.EnableDisableButtons(True)
 			If ELNonMatches.Items.Count > 0 Then
 				' Selection and focus are cleared on every row so that only row 0 is selected and
 				' focused before the click handler reads FocusedItem.
@@ -1102,10 +1102,10 @@ Friend Class ElResult
 	''' </summary>
 	Public Sub btnPrevious_Click()
 		
-        Dim Blah As Object
+        Dim MainForm As Object
 		Try
-			Blah = Me.ParentForm
-			Blah.EnableDisableButtons(False)
+			MainForm = Me.ParentForm
+			MainForm.EnableDisableButtons(False)
 			
 			Me.Close()
 			ElMotors.Show()
