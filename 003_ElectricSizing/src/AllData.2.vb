@@ -609,8 +609,8 @@ Partial Friend Class AllData
                 Dim PeakThrust As Single 'Peak Thrust (N)
                 Dim ThrustVelRMS As Single 'RMS Thrust Vel (In/s)
                 Dim RMSThrust As Single
-                Dim PeakSlope As Single
-                Dim RMSSlope As Single
+                Dim PeakWatts As Single
+                Dim RMSWatts As Single
 
 
                 PitchPeak = SelectedRod.Pitch
@@ -642,8 +642,8 @@ Partial Friend Class AllData
 
                     ' Both results are scaled by 1.04 and by RMSDutyFactor, which is 1 unless the
                     ' reduction is RP2, where it is 1.05.
-                    PeakSlope = RMSDutyFactor * 1.04 * ((0.2295699 * (ThrustVelPeak ^ 2)) + (0.002957 * (PeakThrust ^ 2)) - (1.084 * ThrustVelPeak) + (0.3717 * PeakThrust) + (0.22179 * ThrustVelPeak * PeakThrust) - (0.00000875 * (ThrustVelPeak ^ 2) * (PeakThrust ^ 2)) + 8.98303)
-                    RMSSlope = RMSDutyFactor * 1.04 * ((0.2295699 * (ThrustVelRMS ^ 2)) + (0.002957 * (RMSThrust ^ 2)) - (1.084 * ThrustVelRMS) + (0.3717 * RMSThrust) + (0.22179 * ThrustVelRMS * RMSThrust) - (0.00000875 * (ThrustVelRMS ^ 2) * (RMSThrust ^ 2)) + 8.98303)
+                    PeakWatts = RMSDutyFactor * 1.04 * ((0.2295699 * (ThrustVelPeak ^ 2)) + (0.002957 * (PeakThrust ^ 2)) - (1.084 * ThrustVelPeak) + (0.3717 * PeakThrust) + (0.22179 * ThrustVelPeak * PeakThrust) - (0.00000875 * (ThrustVelPeak ^ 2) * (PeakThrust ^ 2)) + 8.98303)
+                    RMSWatts = RMSDutyFactor * 1.04 * ((0.2295699 * (ThrustVelRMS ^ 2)) + (0.002957 * (RMSThrust ^ 2)) - (1.084 * ThrustVelRMS) + (0.3717 * RMSThrust) + (0.22179 * ThrustVelRMS * RMSThrust) - (0.00000875 * (ThrustVelRMS ^ 2) * (RMSThrust ^ 2)) + 8.98303)
 
                 ElseIf PitchPeak = 5 Then
 
@@ -652,13 +652,13 @@ Partial Friend Class AllData
                     If PeakThrust < 50 Then PeakThrust = 50
                     If RMSThrust < 50 Then RMSThrust = 50
 
-                    PeakSlope = RMSDutyFactor * 1.04 * ((0.72127 * (ThrustVelPeak ^ 2)) + (0.001399 * (PeakThrust ^ 2)) - (0.7762 * ThrustVelPeak) - (0.1374 * PeakThrust) + (0.227 * ThrustVelPeak * PeakThrust) - (0.000022163 * (ThrustVelPeak ^ 2) * (PeakThrust ^ 2)) + 41)
-                    RMSSlope = RMSDutyFactor * 1.04 * ((0.72127 * (ThrustVelRMS ^ 2)) + (0.001399 * (RMSThrust ^ 2)) - (0.7762 * ThrustVelRMS) - (0.1374 * RMSThrust) + (0.227 * ThrustVelRMS * RMSThrust) - (0.000022163 * (ThrustVelRMS ^ 2) * (RMSThrust ^ 2)) + 41)
+                    PeakWatts = RMSDutyFactor * 1.04 * ((0.72127 * (ThrustVelPeak ^ 2)) + (0.001399 * (PeakThrust ^ 2)) - (0.7762 * ThrustVelPeak) - (0.1374 * PeakThrust) + (0.227 * ThrustVelPeak * PeakThrust) - (0.000022163 * (ThrustVelPeak ^ 2) * (PeakThrust ^ 2)) + 41)
+                    RMSWatts = RMSDutyFactor * 1.04 * ((0.72127 * (ThrustVelRMS ^ 2)) + (0.001399 * (RMSThrust ^ 2)) - (0.7762 * ThrustVelRMS) - (0.1374 * RMSThrust) + (0.227 * ThrustVelRMS * RMSThrust) - (0.000022163 * (ThrustVelRMS ^ 2) * (RMSThrust ^ 2)) + 41)
 
                 End If
 
-                WattsPeak.Text = VB6.Format(PeakSlope, "0.00")
-                WattsRMS.Text = VB6.Format(RMSSlope, "0.00")
+                WattsPeak.Text = VB6.Format(PeakWatts, "0.00")
+                WattsRMS.Text = VB6.Format(RMSWatts, "0.00")
 
 
             Else
