@@ -376,7 +376,7 @@ Friend Class PDFOptions
                 ElseIf CurrentCurrentScreen = 110 Then
                     PrintLoads.Activate()
                     PrintLoads.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
-                ElseIf CurrentCurrentScreen = 120 Then
+                ElseIf CurrentCurrentScreen = Screens.PageIDs.ecCustom Then
                     ElCustom.Activate()
                     ElCustom.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
                 End If
