@@ -4,9 +4,9 @@
 # with an Xvfb display when DISPLAY is not set. Arguments (a job file to open) are passed on.
 set -euo pipefail
 here="$(cd "$(dirname "$0")" && pwd)"
-bin="$here/003_ElectricSizing/src/bin/Release/net48"
+bin="$here/ElectricSizing/src/bin/Release/net48"
 if [ ! -f "$bin/ElectricSizing.exe" ]; then
-  dotnet build "$here/003_ElectricSizing/src/ElectricSizing.vbproj" -c Release -nologo -v q
+  dotnet build "$here/ElectricSizing/src/ElectricSizing.vbproj" -c Release -nologo -v q
 fi
 store="${XDG_CONFIG_HOME:-$HOME/.config}/Fenlenex"
 if [ ! -f "$store/Electric.Storage.4.12.2.mdb" ]; then

@@ -1,5 +1,5 @@
 ' Stand-in for AxavHyperLink.AxHyperLinkLabel, the Windows Forms wrapper of the hyperlink-label
-' ActiveX control whose type library is 006_avHyperLink. There is no COM here and Mono's AxHost
+' ActiveX control whose type library is avHyperLink. There is no COM here and Mono's AxHost
 ' makes no window on Linux, so this is the Windows Forms LinkLabel under the same name.
 Imports System.ComponentModel
 

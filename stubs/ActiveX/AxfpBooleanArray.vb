@@ -1,5 +1,5 @@
 ' Stand-in for AxfpBooleanArray.AxfpBooleanArray, the control array the Visual Basic upgrade made
-' over the fpBoolean check boxes of the EditLib ActiveX controls (005_EditLib). The forms hold their
+' over the fpBoolean check boxes of the EditLib ActiveX controls (EditLib). The forms hold their
 ' elements as plain CheckBoxes and only create and initialise the array, so this is an empty
 ' component that joins its container.
 Imports System.ComponentModel

@@ -227,7 +227,7 @@ Public Class FormsTests
         Dim Profile As New AllAdvPrf
         Profile.Show()
         Application.DoEvents()
-        ' The window holds 001's progress bar, whose AxHost makes no window under Mono: the program's start
+        ' The window holds AxARProgBarCtrl's progress bar, whose AxHost makes no window under Mono: the program's start
         ' reports that to the error log and goes on.
         AddHandler Application.ThreadException, AddressOf ReportThreadException
         Dim Elapsed As String = Nothing, Position As Integer = -1
