@@ -116,7 +116,7 @@ Friend Class AllBasPrf
                     End If
                     ' Accel and decel each take AccDecTime, so twice it equal to the move time
                     ' leaves no constant-speed time: 0.5 s in a 1 s move is refused.
-                    If (MethodTime(2).Checked = True And (Val(AccDecTime.Text) = 0 Or Val(AccDecTime.Text) * 2 = Val(MoveTime.Text))) Then
+                    If (MethodTime(2).Checked = True And (Val(AccDecTime.Text) = 0 Or Val(AccDecTime.Text) * 2 >= Val(MoveTime.Text))) Then
                         response = MsgBox(FailedMessages(58))
                         FailedFlag = True
                     End If
@@ -182,7 +182,7 @@ Friend Class AllBasPrf
                         response = MsgBox(FailedMessages(57))
                         FailedFlag = True
                     End If
-                    If (MethodTime(2).Checked = True And (Val(AccDecTime.Text) = 0 Or Val(AccDecTime.Text) * 2 = Val(MoveTime.Text))) Then
+                    If (MethodTime(2).Checked = True And (Val(AccDecTime.Text) = 0 Or Val(AccDecTime.Text) * 2 >= Val(MoveTime.Text))) Then
                         response = MsgBox(FailedMessages(58))
                         FailedFlag = True
                     End If
