@@ -282,7 +282,7 @@ Partial Friend Class AllData
 
                     TM.Text = VB6.Format(SelectedEl.TorqueMargin(0), "0.00")
 
-                    If InStr(SelectedEl.Reduction, "GH") = True Then
+                    If InStr(SelectedEl.Reduction, "GH") > 0 Then
 
                         CouplerWarning.Visible = True
 
@@ -541,7 +541,7 @@ Partial Friend Class AllData
             ED = New ElectricData
 
 
-            If InStr(ER.LatestAct, "APF") = True Then
+            If InStr(ER.LatestAct, "APF") > 0 Then
 
                 APFWarning.Visible = True
 
