@@ -78,8 +78,8 @@ Partial Friend Class AllData
 			' The file name is joined with a backslash, so AppPath must not end with one.
 			HelpProviderFenlenex.HelpNamespace = Common.AppPath & "\ElectricHelp.chm"
 			' Opens the help index at the "Report Pages" keyword.
-			HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-			HelpProviderFenlenex.SetHelpKeyword(Me, "Report Pages")
+			Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, "Report Pages")
+			hlpevent.Handled = True
 
 		Catch ex As Exception
 			report_error("AllData.AllData_HelpRequested", "Exception", "Exception: " & ex.ToString)
