@@ -44,7 +44,7 @@ Friend Class AllDwell
 
                 ' A new dwell is appended after MD(NumberMotions), so the last motion must end at
                 ' zero velocity.
-                If NumberMotions > 0 Then
+                If NumberMotions >= 0 Then
                     tempvel = MD(NumberMotions).FinalVel
                     If tempvel <> 0 Then
                         Response = MsgBox(FailedMessages(34), MsgBoxStyle.OkOnly)
@@ -190,6 +190,8 @@ Friend Class AllDwell
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = DwellTime.Text.IndexOf(".")
             intCursorPositon = DwellTime.SelectionStart
@@ -248,8 +250,8 @@ Friend Class AllDwell
             ' F1 opens the help file's keyword index at "Add Dwell".
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath + "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, "Add Dwell")
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, System.Windows.Forms.HelpNavigator.KeywordIndex, "Add Dwell")
+            hlpevent.Handled = True
          Catch ex As Exception
             report_error("AllDwell.AllDwell_HelpRequested", "Exception", "Exception: " + ex.ToString)
          End Try
