@@ -307,10 +307,9 @@ Friend Class AllHDnF
                 boolBackSpace = True
             ElseIf boolEnterDot Then
                 'Check if dot key already entered before
-                If intCursorPositon > 0 AndAlso Fy.Text.IndexOf(".") <> 0 Then
+                If Fy.Text.IndexOf(".") >= 0 Then
                     ' A second "." is swallowed and acts as a jump to just after the existing dot.
-                    ' A "." gets through only at position 0, or when the dot is already the first
-                    ' character.
+                    ' A "." gets through only when the text holds no dot.
                     e.Handled = True
                     Fy.SelectionStart = intDotPosition + 1
                 End If
@@ -433,7 +432,7 @@ Friend Class AllHDnF
                 boolBackSpace = True
             ElseIf boolEnterDot Then
                 'Check if dot key already entered before
-                If intCursorPositon > 0 AndAlso Fz.Text.IndexOf(".") <> 0 Then
+                If Fz.Text.IndexOf(".") >= 0 Then
                     e.Handled = True
                     Fz.SelectionStart = intDotPosition + 1
                 End If
@@ -553,7 +552,7 @@ Friend Class AllHDnF
                 boolBackSpace = True
             ElseIf boolEnterDot Then
                 'Check if dot key already entered before
-                If intCursorPositon > 0 AndAlso Fx.Text.IndexOf(".") <> 0 Then
+                If Fx.Text.IndexOf(".") >= 0 Then
                     e.Handled = True
                     Fx.SelectionStart = intDotPosition + 1
                 End If
@@ -673,7 +672,7 @@ Friend Class AllHDnF
                 boolBackSpace = True
             ElseIf boolEnterDot Then
                 'Check if dot key already entered before
-                If intCursorPositon > 0 AndAlso CGFX.Text.IndexOf(".") <> 0 Then
+                If CGFX.Text.IndexOf(".") >= 0 Then
                     e.Handled = True
                     CGFX.SelectionStart = intDotPosition + 1
                 End If
@@ -792,7 +791,7 @@ Friend Class AllHDnF
                 boolBackSpace = True
             ElseIf boolEnterDot Then
                 'Check if dot key already entered before
-                If intCursorPositon > 0 AndAlso CGFY.Text.IndexOf(".") <> 0 Then
+                If CGFY.Text.IndexOf(".") >= 0 Then
                     e.Handled = True
                     CGFY.SelectionStart = intDotPosition + 1
                 End If
@@ -913,7 +912,7 @@ Friend Class AllHDnF
                 boolBackSpace = True
             ElseIf boolEnterDot Then
                 'Check if dot key already entered before
-                If intCursorPositon > 0 AndAlso CGFZ.Text.IndexOf(".") <> 0 Then
+                If CGFZ.Text.IndexOf(".") >= 0 Then
                     e.Handled = True
                     CGFZ.SelectionStart = intDotPosition + 1
                 End If
@@ -1291,6 +1290,8 @@ Friend Class AllHDnF
 
             'Start the logic for enter data into textbox
             If e.KeyCode = System.Windows.Forms.Keys.Delete Then
+                boolBackSpace = False
+                boolDot = False
                 ' Delete just left of the dot would remove it. Instead the key is swallowed and
                 ' the cursor steps past the dot. Example: "12.300" with the cursor at 2 leaves the
                 ' text unchanged and moves the cursor to 3.
@@ -1321,6 +1322,8 @@ Friend Class AllHDnF
 
             'Start the logic for enter data into textbox
             If e.KeyCode = System.Windows.Forms.Keys.Delete Then
+                boolBackSpace = False
+                boolDot = False
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     Fz.SelectionStart = intCursorPositon + 1
@@ -1348,6 +1351,8 @@ Friend Class AllHDnF
 
             'Start the logic for enter data into textbox
             If e.KeyCode = System.Windows.Forms.Keys.Delete Then
+                boolBackSpace = False
+                boolDot = False
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     Fx.SelectionStart = intCursorPositon + 1
@@ -1375,6 +1380,8 @@ Friend Class AllHDnF
 
             'Start the logic for enter data into textbox
             If e.KeyCode = System.Windows.Forms.Keys.Delete Then
+                boolBackSpace = False
+                boolDot = False
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     CGFX.SelectionStart = intCursorPositon + 1
@@ -1402,6 +1409,8 @@ Friend Class AllHDnF
 
             'Start the logic for enter data into textbox
             If e.KeyCode = System.Windows.Forms.Keys.Delete Then
+                boolBackSpace = False
+                boolDot = False
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     CGFY.SelectionStart = intCursorPositon + 1
@@ -1429,6 +1438,8 @@ Friend Class AllHDnF
 
             'Start the logic for enter data into textbox
             If e.KeyCode = System.Windows.Forms.Keys.Delete Then
+                boolBackSpace = False
+                boolDot = False
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     CGFZ.SelectionStart = intCursorPositon + 1
@@ -1450,9 +1461,9 @@ Friend Class AllHDnF
 
             'Sets the path of the help file
             HelpProviderFenlenex.HelpNamespace = Common.AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.KeywordIndex)
             ' Sets the keyword to display in the help index.
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, System.Windows.Forms.HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
         Catch ex As Exception
             modError.report_error("AllHDnF.AllHDnF_HelpRequested", "Exception", "Exception: " & ex.ToString)
         End Try
