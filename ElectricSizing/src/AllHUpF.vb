@@ -252,7 +252,9 @@ Friend Class AllHUpF
             ' stores 0.
             If boolNegative = True Then
                 boolNegative = False
-                If Val(Fy.Text) = 0 Then
+                If Fy.Text.StartsWith("--") Then
+                    Fy.Text = Fy.Text.Substring(1)
+                ElseIf Val(Fy.Text) = 0 Then
                     Fy.Text = "-0.000"
                 End If
                 MD(WhichSegment).LFD(EditWhichLoad).Force(1) = Val(Fy.Text)
@@ -327,7 +329,7 @@ Friend Class AllHUpF
                     ' In "0.000" with the caret at 0, the digit is moved after the leading zero.
                     ' "05.000" then reformats to "5.000".
                     Fy.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(Fy.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(Fy.Text) = 0 Then
                     ' In "-0.000" with the caret at 1, the digit goes after the zero: "-05.000"
                     ' becomes "-5.000".
                     Fy.SelectionStart = 2
@@ -343,9 +345,9 @@ Friend Class AllHUpF
                 End If
                 boolBackSpace = True
             ElseIf dot = True Then
-                ' When the caret is past position 0, a second dot is refused and the caret jumps
+                ' A second dot is refused and the caret jumps
                 ' to just after the existing dot. Example: "12.500" with caret 1 moves to 3.
-                If intCursorPositon > 0 AndAlso Fy.Text.IndexOf(".") <> 0 Then
+                If Fy.Text.IndexOf(".") >= 0 Then
                     e.Handled = True
                     Fy.SelectionStart = intDotPosition + 1
                 End If
@@ -375,7 +377,9 @@ Friend Class AllHUpF
         Try
             If boolNegative = True Then
                 boolNegative = False
-                If Val(Fz.Text) = 0 Then
+                If Fz.Text.StartsWith("--") Then
+                    Fz.Text = Fz.Text.Substring(1)
+                ElseIf Val(Fz.Text) = 0 Then
                     Fz.Text = "-0.000"
                 End If
                 MD(WhichSegment).LFD(EditWhichLoad).Force(2) = Val(Fz.Text)
@@ -433,7 +437,7 @@ Friend Class AllHUpF
                     e.Handled = True
                 ElseIf intCursorPositon = 0 And Val(Fz.Text) = 0 Then
                     Fz.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(Fz.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(Fz.Text) = 0 Then
                     Fz.SelectionStart = 2
                 End If
 
@@ -449,7 +453,7 @@ Friend Class AllHUpF
                 boolBackSpace = True
             ElseIf dot = True Then
 
-                If intCursorPositon > 0 AndAlso Fz.Text.IndexOf(".") <> 0 Then
+                If Fz.Text.IndexOf(".") >= 0 Then
                     e.Handled = True
                     Fz.SelectionStart = intDotPosition + 1
 
@@ -480,7 +484,9 @@ Friend Class AllHUpF
 
             If boolNegative = True Then
                 boolNegative = False
-                If Val(Fx.Text) = 0 Then
+                If Fx.Text.StartsWith("--") Then
+                    Fx.Text = Fx.Text.Substring(1)
+                ElseIf Val(Fx.Text) = 0 Then
                     Fx.Text = "-0.000"
                 End If
                 MD(WhichSegment).LFD(EditWhichLoad).Force(0) = Val(Fx.Text)
@@ -539,7 +545,7 @@ Friend Class AllHUpF
                     e.Handled = True
                 ElseIf intCursorPositon = 0 And Val(Fx.Text) = 0 Then
                     Fx.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(Fx.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(Fx.Text) = 0 Then
                     Fx.SelectionStart = 2
                 End If
 
@@ -552,7 +558,7 @@ Friend Class AllHUpF
                 boolBackSpace = True
             ElseIf dot = True Then
 
-                If intCursorPositon > 0 AndAlso Fx.Text.IndexOf(".") <> 0 Then
+                If Fx.Text.IndexOf(".") >= 0 Then
                     e.Handled = True
                     Fx.SelectionStart = intDotPosition + 1
                 End If
@@ -580,7 +586,9 @@ Friend Class AllHUpF
         Try
             If boolNegative = True Then
                 boolNegative = False
-                If Val(CGFX.Text) = 0 Then
+                If CGFX.Text.StartsWith("--") Then
+                    CGFX.Text = CGFX.Text.Substring(1)
+                ElseIf Val(CGFX.Text) = 0 Then
                     CGFX.Text = "-0.000"
                 End If
                 MD(WhichSegment).LFD(EditWhichLoad).COG(0) = Val(CGFX.Text)
@@ -639,7 +647,7 @@ Friend Class AllHUpF
                     e.Handled = True
                 ElseIf intCursorPositon = 0 And Val(CGFX.Text) = 0 Then
                     CGFX.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(CGFX.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(CGFX.Text) = 0 Then
                     CGFX.SelectionStart = 2
                 End If
 
@@ -652,7 +660,7 @@ Friend Class AllHUpF
                 boolBackSpace = True
             ElseIf dot = True Then
 
-                If intCursorPositon > 0 AndAlso CGFX.Text.IndexOf(".") <> 0 Then
+                If CGFX.Text.IndexOf(".") >= 0 Then
                     e.Handled = True
                     CGFX.SelectionStart = intDotPosition + 1
                 End If
@@ -681,7 +689,9 @@ Friend Class AllHUpF
         Try
             If boolNegative = True Then
                 boolNegative = False
-                If Val(CGFY.Text) = 0 Then
+                If CGFY.Text.StartsWith("--") Then
+                    CGFY.Text = CGFY.Text.Substring(1)
+                ElseIf Val(CGFY.Text) = 0 Then
                     CGFY.Text = "-0.000"
                 End If
                 MD(WhichSegment).LFD(EditWhichLoad).COG(1) = Val(CGFY.Text)
@@ -740,7 +750,7 @@ Friend Class AllHUpF
                     e.Handled = True
                 ElseIf intCursorPositon = 0 And Val(CGFY.Text) = 0 Then
                     CGFY.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(CGFY.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(CGFY.Text) = 0 Then
                     CGFY.SelectionStart = 2
 
                 End If
@@ -754,7 +764,7 @@ Friend Class AllHUpF
                 boolBackSpace = True
             ElseIf dot = True Then
 
-                If intCursorPositon > 0 AndAlso CGFY.Text.IndexOf(".") <> 0 Then
+                If CGFY.Text.IndexOf(".") >= 0 Then
                     e.Handled = True
                     CGFY.SelectionStart = intDotPosition + 1
                 End If
@@ -783,7 +793,9 @@ Friend Class AllHUpF
         Try
             If boolNegative = True Then
                 boolNegative = False
-                If Val(CGFZ.Text) = 0 Then
+                If CGFZ.Text.StartsWith("--") Then
+                    CGFZ.Text = CGFZ.Text.Substring(1)
+                ElseIf Val(CGFZ.Text) = 0 Then
                     CGFZ.Text = "-0.000"
                 End If
                 MD(WhichSegment).LFD(EditWhichLoad).COG(2) = Val(CGFZ.Text)
@@ -845,7 +857,7 @@ Friend Class AllHUpF
                     e.Handled = True
                 ElseIf intCursorPositon = 0 And Val(CGFZ.Text) = 0 Then
                     CGFZ.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(CGFZ.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(CGFZ.Text) = 0 Then
                     CGFZ.SelectionStart = 2
                 End If
 
@@ -858,7 +870,7 @@ Friend Class AllHUpF
                 boolBackSpace = True
             ElseIf dot = True Then
 
-                If intCursorPositon > 0 AndAlso CGFZ.Text.IndexOf(".") <> 0 Then
+                If CGFZ.Text.IndexOf(".") >= 0 Then
                     e.Handled = True
                     CGFZ.SelectionStart = intDotPosition + 1
 
