@@ -19,7 +19,8 @@ Friend Class AllLoading
 	Dim boolBackSpace, boolDot, boolDelete As Boolean
 	Dim boolNegative As Boolean
 	''' <summary>
-	''' Set by every KeyPress. TextChanged writes to ER only while it is set.
+	''' Set by every KeyPress and by an unrefused Delete in KeyDown. TextChanged writes to ER only
+	''' while it is set.
 	''' </summary>
 	Dim boolKeyPressed As Boolean
 	Dim boolFocused As Boolean	
@@ -325,8 +326,8 @@ Friend Class AllLoading
             ' AppPath with the keyword "Report Pages".
             HelpProviderFenlenex = New HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, "Report Pages")
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, "Report Pages")
+            hlpevent.Handled = True
 
         Catch ex As Exception
             report_error("AllLoadings.AllLoading_HelpRequested", "Exception", "Exception: " & ex.ToString)
@@ -349,6 +350,8 @@ Friend Class AllLoading
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     InclineRod.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
                 boolDelete = True
             End If
@@ -503,6 +506,8 @@ Friend Class AllLoading
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     ActuatorTilt.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
                 boolDelete = True
             End If
@@ -642,6 +647,8 @@ Friend Class AllLoading
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     Incline.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
                 boolDelete = True
             End If
