@@ -1145,6 +1145,8 @@ Friend Class AllVertF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = Fy.Text.IndexOf(".")
             intCursorPositon = Fy.SelectionStart
@@ -1171,6 +1173,8 @@ Friend Class AllVertF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = Fz.Text.IndexOf(".")
             intCursorPositon = Fz.SelectionStart
@@ -1195,6 +1199,8 @@ Friend Class AllVertF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = Fx.Text.IndexOf(".")
             intCursorPositon = Fx.SelectionStart
@@ -1219,6 +1225,8 @@ Friend Class AllVertF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = CGFX.Text.IndexOf(".")
             intCursorPositon = CGFX.SelectionStart
@@ -1244,6 +1252,8 @@ Friend Class AllVertF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = CGFY.Text.IndexOf(".")
             intCursorPositon = CGFY.SelectionStart
@@ -1269,6 +1279,8 @@ Friend Class AllVertF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = CGFZ.Text.IndexOf(".")
             intCursorPositon = CGFZ.SelectionStart
@@ -1293,8 +1305,8 @@ Friend Class AllVertF
         Try
             HelpProviderFenlenex = New HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, System.Windows.Forms.HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
 
         Catch ex As Exception
             report_error("AllVertF.AllVertF_HelpRequested", "Exception", "Exception: " & ex.ToString)
