@@ -58,11 +58,11 @@ Friend Class AllWhichisup
             'help file (HTML help file or WinHelp file).
             HelpProviderFenlenex = New HelpProvider()
             HelpProviderFenlenex.HelpNamespace = Common.AppPath & "\ElectricHelp.chm"
-            'Associate this form with the help provider and
-            'sets the Help navigator and keyword for this form
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
+            'Open the help file at this form's Help navigator
+            'and keyword, for this request alone
             ' The help keyword is the form title, so renaming the title changes the help lookup.
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
 
         Catch ex As Exception
 
