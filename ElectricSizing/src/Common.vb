@@ -440,6 +440,7 @@ Module Common
             originG = objControl.CreateGraphics ' The origin DC of the bitmap object of the window
             ctrlBounds = objControl.Size
             ' Create new Graphics object from the image. 
+            If actuatorImage IsNot Nothing Then actuatorImage.Dispose()
             actuatorImage = New Bitmap(ctrlBounds.Width, ctrlBounds.Height, originG)
             memoryG = Graphics.FromImage(actuatorImage)
             ' Get the device context from the Graphics object. 
@@ -465,6 +466,8 @@ Module Common
             ' Release the device contexts.
             originG.ReleaseHdc(hDC)
             memoryG.ReleaseHdc(mDC)
+            memoryG.Dispose()
+            originG.Dispose()
 
 
             ' Names are compared so that only the ARGB value matters. FromArgb yields an unnamed
