@@ -28,7 +28,7 @@ Module DataLookup
 
     ''' <summary>
     ''' Rows go in with Add. A repeated ID, or a second call without clearing the table, throws at
-    ''' that row. The inner catch closes the reader without reporting, so the remaining rows are not
+    ''' that row. The inner catch reports and closes the reader, so the remaining rows are not
     ''' loaded.
     ''' </summary>
     Public Sub GetAllMetaData()
@@ -61,6 +61,7 @@ Module DataLookup
                                       )
                         Loop
                     Catch ex As Exception
+                        report_error("DataLookup.GetAllMetaData", "Exception", "Exception: " & ex.ToString)
                         datareader.Close()
                     End Try
                 End If
@@ -124,6 +125,7 @@ Module DataLookup
                                       )
                         Loop
                     Catch ex As Exception
+                        report_error("DataLookup.GetAllMessages", "Exception", "Exception: " & ex.ToString)
                         datareader.Close()
                     End Try
                 End If
@@ -226,11 +228,13 @@ Module DataLookup
                     Try
                         ' The update runs on its own connection to the same file while the dbComp
                         ' connection is still open.
-                        Dim dbCmdLocal As OleDbCommand = New OleDbCommand(strSql, New OleDbConnection(strCon))
-                        dbCmdLocal.Parameters.AddWithValue("@VersionInfo", strVersionInfo.ToString)
-                        dbCmdLocal.Connection.Open()
-                        dbCmdLocal.ExecuteNonQuery()
-                        dbCmdLocal.Connection.Close()
+                        Using dbConLocal As OleDbConnection = New OleDbConnection(strCon)
+                            Dim dbCmdLocal As OleDbCommand = New OleDbCommand(strSql, dbConLocal)
+                            dbCmdLocal.Parameters.AddWithValue("@VersionInfo", strVersionInfo.ToString)
+                            dbCmdLocal.Connection.Open()
+                            dbCmdLocal.ExecuteNonQuery()
+                            dbCmdLocal.Connection.Close()
+                        End Using
                     Catch ex As Exception
                         report_error("DataLookup.IsAgree Sub", "Exception", "Exception: " & ex.ToString)
                     End Try
@@ -242,11 +246,13 @@ Module DataLookup
                         strSql = "Update AGREECONFIGURABLE set VersionInfo = ?, Agreed = 0, LoginDtTime = '" & DateTime.Now.ToString & "' where LoginID = " & Convert.ToInt32(dsLocal.Tables("AGREECONFIGURABLE").Rows(0).Item(0)) & " "
                         strCon = dbComp.strConElectricStoragePath
                         Try
-                            Dim dbCmdLocal As OleDbCommand = New OleDbCommand(strSql, New OleDbConnection(strCon))
-                            dbCmdLocal.Parameters.AddWithValue("@VersionInfo", strVersionInfo.ToString)
-                            dbCmdLocal.Connection.Open()
-                            dbCmdLocal.ExecuteNonQuery()
-                            dbCmdLocal.Connection.Close()
+                            Using dbConLocal As OleDbConnection = New OleDbConnection(strCon)
+                                Dim dbCmdLocal As OleDbCommand = New OleDbCommand(strSql, dbConLocal)
+                                dbCmdLocal.Parameters.AddWithValue("@VersionInfo", strVersionInfo.ToString)
+                                dbCmdLocal.Connection.Open()
+                                dbCmdLocal.ExecuteNonQuery()
+                                dbCmdLocal.Connection.Close()
+                            End Using
                         Catch ex As Exception
                             report_error("DataLookup.IsAgree Sub 2", "Exception", "Exception: " & ex.ToString)
                             ' A failed update returns False and leaves the stored count unchanged.
@@ -257,11 +263,13 @@ Module DataLookup
                         strSql = "Update AGREECONFIGURABLE set VersionInfo = ?, Agreed = " & liCounter & ", LoginDtTime = '" & DateTime.Now.ToString & "' where LoginID = " & Convert.ToInt32(dsLocal.Tables("AGREECONFIGURABLE").Rows(0).Item(0)) & " "
                         strCon = dbComp.strConElectricStoragePath
                         Try
-                            Dim dbCmdLocal As OleDbCommand = New OleDbCommand(strSql, New OleDbConnection(strCon))
-                            dbCmdLocal.Parameters.AddWithValue("@VersionInfo", strVersionInfo.ToString)
-                            dbCmdLocal.Connection.Open()
-                            dbCmdLocal.ExecuteNonQuery()
-                            dbCmdLocal.Connection.Close()
+                            Using dbConLocal As OleDbConnection = New OleDbConnection(strCon)
+                                Dim dbCmdLocal As OleDbCommand = New OleDbCommand(strSql, dbConLocal)
+                                dbCmdLocal.Parameters.AddWithValue("@VersionInfo", strVersionInfo.ToString)
+                                dbCmdLocal.Connection.Open()
+                                dbCmdLocal.ExecuteNonQuery()
+                                dbCmdLocal.Connection.Close()
+                            End Using
                         Catch ex As Exception
                             report_error("DataLookup.IsAgree Sub 3", "Exception", "Exception: " & ex.ToString)
                             Return False
