@@ -122,9 +122,9 @@ Friend Class ElActuatorSpecs
         Try
             HelpProviderFenlenex = New HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
             ' The help keyword is the window title, so renaming the form changes the help lookup.
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
         Catch excep As System.Exception
             report_error("ElActSpecs.ElActuatorSpecs_HelpRequested", "Exception", "Exception: " & excep.ToString)
         End Try
