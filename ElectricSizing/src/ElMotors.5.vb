@@ -515,8 +515,8 @@ Partial Friend Class ElMotors
 
                     BrushlessTM.Focus()
                     BrushlessTM.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -800,8 +800,8 @@ Partial Friend Class ElMotors
 
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, Windows.Forms.HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, "Motors")
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, Windows.Forms.HelpNavigator.KeywordIndex, "Motors")
+            hlpevent.Handled = True
         Catch ex As Exception
             Call report_error("ElMtrop.ElMotors_HelpRequested", "Exception", "Exception: " & ex.ToString)
 
