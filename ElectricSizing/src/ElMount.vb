@@ -932,8 +932,8 @@ Friend Class ElMount
             ' application folder at the keyword index entry "Tube Support Option".
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, "Tube Support Option")
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, "Tube Support Option")
+            hlpevent.Handled = True
 
         Catch ex As Exception
             report_error("ElMount.ElMount_HelpRequested", "Exception", "Exception: " & ex.ToString)
