@@ -441,6 +441,10 @@ Friend Class ElPrintOptions
             'Release the print form
             Printer = Nothing
 
+            'Restore the saved screen number and clear the printing flag
+            ER.CurrentScreen = intCurrentScreen
+            PrintingIt = False
+
             'Close the printoptions
             Me.Close()
             modError.report_error("ElPrOpt.PrintIt_Click", "Exception", "Exception: " & ex.ToString)
@@ -505,8 +509,8 @@ Friend Class ElPrintOptions
             HelpProviderFenlenex = New HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
 
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
         Catch ex As Exception
             modError.report_error("ElPrOpt.ElPrintOptions_HelpRequested", "Exception", "Exception: " & ex.ToString)
         End Try
