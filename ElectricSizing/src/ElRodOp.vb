@@ -983,6 +983,8 @@ Friend Class ElRodOp
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     Me.BackLashAllowed.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
                 boolDelete = True
             End If
@@ -1006,6 +1008,8 @@ Friend Class ElRodOp
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     Me.Deflect.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
                 boolDelete = True
             End If
@@ -1065,8 +1069,8 @@ Friend Class ElRodOp
         Try
             HelpProviderFenlenex = New HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
         Catch ex As Exception
             Call report_error("ElRdOpt.ElRodOp_HelpRequested", "Exception", "Exception: " & ex.ToString())
         End Try
