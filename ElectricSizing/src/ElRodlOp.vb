@@ -185,7 +185,7 @@ Friend Class ElRodlOp
             End If
 
             ' Boxes 4 to 9 are shown or hidden as a set.
-            If ER.Series(5) = 1 Or ER.Series(6) = 1 Or ER.SelSeries(7) = 1 Then
+            If ER.Series(5) = 1 Or ER.Series(6) = 1 Or ER.Series(7) = 1 Then
                 _chkSeries_4.Visible = True
                 _chkSeries_5.Visible = True
                 _chkSeries_6.Visible = True
