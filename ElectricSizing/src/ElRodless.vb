@@ -614,8 +614,8 @@ Friend Class ElRodless
                 End If
                 boolBackSpace = True
             ElseIf isDot Then
-                'We allow the decimal point if it is not the first number and if there is no other decimal point in the string
-                If (intCursorPositon > 0 AndAlso StrokeLength.Text.IndexOf(".") <> 0) Then
+                'The decimal point is not inserted; the cursor moves to the right of the existing decimal point
+                If (StrokeLength.Text.IndexOf(".") >= 0) Then
                     e.Handled = True
                     StrokeLength.SelectionStart = intDotPosition + 1
                 End If
@@ -671,8 +671,8 @@ Friend Class ElRodless
                 End If
                 boolBackSpace = True
             ElseIf isDot Then
-                'We allow the decimal point if it is not the first number and if there is no other decimal point in the string
-                If (intCursorPositon > 0 AndAlso Distance.Text.IndexOf(".") <> 0) Then
+                'The decimal point is not inserted; the cursor moves to the right of the existing decimal point
+                If (Distance.Text.IndexOf(".") >= 0) Then
                     e.Handled = True
                     Distance.SelectionStart = intDotPosition + 1
                 End If
@@ -773,6 +773,7 @@ Friend Class ElRodless
                     StrokeLength.SelectionStart = intCursorPositon + 1
                 End If
                 boolDelete = True
+                boolKeyPressed = True
             End If
         Catch excep As Exception
             report_error("ElRdlori.StrokeLength_KeyDown", "Exception", "Exception: " & excep.ToString)
@@ -798,6 +799,7 @@ Friend Class ElRodless
                     Distance.SelectionStart = intCursorPositon + 1
                 End If
                 boolDelete = True
+                boolKeyPressed = True
             End If
         Catch excep As Exception
             report_error("ElRdlori.Distance_KeyDown", "Exception", "Exception: " & excep.ToString)
@@ -811,8 +813,8 @@ Friend Class ElRodless
             ' Help opens ElectricHelp.chm in the application folder, keyed on the form caption.
             ' Changing Text changes the index entry looked up.
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
 
         Catch excep As Exception
 
