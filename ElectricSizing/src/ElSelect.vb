@@ -119,8 +119,8 @@ Friend Class ElSelect
             ' Help opens the keyword index of ElectricHelp.chm in AppPath at the keyword
             ' "English".
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, "English")
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, "English")
+            hlpevent.Handled = True
         Catch ex As Exception
             report_error("ElSelect.ElSelect_HelpRequested", "Exception", "Exception: " & ex.ToString)
         End Try
