@@ -332,7 +332,7 @@ Partial Friend Class ElSwandOpt
                 For i = 1 To ER.SSC.HowMany
                     If axisCfg(i).Text = "" Then
                         response = MsgBox(FailedMessages(61))
-                        Exit For
+                        Exit Sub
                     End If
                 Next i
 

@@ -69,4 +69,19 @@ Public Class SwitchOptionsTests
         Options.Close()
         Assert.Contains(" SW2Q ", GetRodConfigurator())
     End Sub
+    <Fact>
+    Public Sub NextWithAnAxisLeftUndescribedStaysOnTheOptions()
+        PrintTests.SizedRodJob()
+        Dim Options As ElSwandOpt = OpenOptions()
+        Options.optAxis(1).Checked = True
+        Dim Asked As New List(Of String)
+        Dim Answering As Timer = StartTests.AnswerMessageBox(DialogResult.OK, Asked)
+        Options.btnNext_Click()
+        Answering.Stop()
+        Assert.Equal(1, Asked.Count)
+        Assert.False(Options.IsDisposed)
+        Assert.True(Options.Visible)
+        Options.Close()
+    End Sub
+
 End Class
