@@ -63,8 +63,8 @@ Friend Class ElWhyFailed
 			HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
 			HelpProviderFenlenex.HelpNamespace = AppPath & "\" & "ElectricHelp.chm"
 			
-			HelpProviderFenlenex.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.KeywordIndex)
-			HelpProviderFenlenex.SetHelpKeyword(Me, "Why Failed")
+			Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, System.Windows.Forms.HelpNavigator.KeywordIndex, "Why Failed")
+			hlpevent.Handled = True
 		Catch ex As Exception
 			Call report_error("ElWhyFailed.ElWhyFailed_HelpRequested", "Exception", "Exception: " & ex.ToString())
 		End Try
