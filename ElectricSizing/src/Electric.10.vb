@@ -62,7 +62,7 @@ Partial Module Electric
 						'Calculate Thrust
 						MaxTmpThrust = SlopeA * Math.Abs(VelocityLoad) + InterceptA
 						' The comparison is strict, so a load exactly on the limit fails.
-						If TorqueLoad < MaxTmpThrust Then
+						If ThrustLoad < MaxTmpThrust Then
 							AOK = True
 						Else
 							AOK = False
@@ -75,7 +75,7 @@ Partial Module Electric
 						Else
 							MaxTmpThrust = SlopeB * Math.Abs(VelocityLoad) + InterceptB
 						End If
-						If TorqueLoad < MaxTmpThrust Then
+						If ThrustLoad < MaxTmpThrust Then
 							AOK = True
 						Else
 							AOK = False

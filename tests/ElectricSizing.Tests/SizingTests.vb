@@ -150,4 +150,32 @@ Public Class SizingTests
         Next I
     End Sub
 
+    <Fact>
+    Public Sub RodSizing_ICR_HoldsTheRMSThrustToTheContinuousLine()
+        ' ICR20's BN05 screw may carry 250 lb RMS below 2500 rpm (its CONTD row). The plain 10 lb job stays
+        ' under that line; an axial push of 300 lb goes over it, though its RMS torque stays small.
+        Dim Data As New ElectricData
+        For Each Push As Single In New Single() {0, 300}
+            PlainJob(True, 4)
+            ER.Series(3) = 1
+            If Push > 0 Then
+                ' A force element beside the load, pushing along the rod.
+                MD(0).NumberLoads = 1
+                ReDim Preserve MD(0).LFD(1)
+                MD(0).LFD(1).Initialize()
+                MD(0).LFD(1).Force(0) = Push
+            End If
+            RodSizing()
+            Dim Checked As Boolean = False
+            For I As Short = 0 To MatchedActuators
+                Data.FetchRod(DD(I).Match)
+                If SelectedRod.ScrewNut = "BN05" Then
+                    Assert.Equal(If(Push = 0, "Passed", "Failed") & " - Continuous Calc", SelectedRod.ContFailure)
+                    Checked = True
+                End If
+            Next I
+            Assert.True(Checked, "ICR20 BN05 was not sized")
+        Next
+    End Sub
+
 End Class

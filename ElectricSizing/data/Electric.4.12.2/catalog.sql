@@ -677,7 +677,7 @@ INSERT INTO BKD (Nema, ShaftDia, HoldingTorque, Weight, Inertia)
 INSERT INTO BKD (Nema, ShaftDia, HoldingTorque, Weight, Inertia)
     VALUES (34, 0.5, 45.0, 2.0, 0.08);
 
--- continuous-duty limits (ContData) for screws with ContCalc: RMS torque (lb-in) allowed against RMS speed (rpm):
+-- continuous-duty limits (ContData) for screws with ContCalc: RMS thrust (lb) allowed against RMS speed (rpm):
 -- a line up to FirstContBreak, then a second line (or Numerator / speed when its slope and intercept are 0) up to SecondContBreak
 CREATE TABLE CONTD (
     ActuatorCombo TEXT,
@@ -692,7 +692,7 @@ CREATE TABLE CONTD (
     SecondContBreak REAL
 );
 INSERT INTO CONTD (ActuatorCombo, Actuator, Screw, FirstContSlope, FirstContInt, FirstContBreak, SecondContSlope, SecondContInt, Numerator, SecondContBreak)
-    VALUES ('ICR20BN05', 'ICR20', 'BN05', 0.0, 6.0, 2500.0, 0.0, 0.0, 15000.0, 3000.0);
+    VALUES ('ICR20BN05', 'ICR20', 'BN05', 0.0, 250.0, 2500.0, 0.0, 0.0, 625000.0, 3000.0);
 
 -- price list (PriceData); its rows are in prices.sql
 CREATE TABLE PRD (
