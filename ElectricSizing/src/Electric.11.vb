@@ -381,12 +381,11 @@ Partial Module Electric
 
 
                             WorstBearReact = System.Math.Abs((x1 / (ElectricStructures.BD(WB).ShaftDia / 2) + y1 / ElectricStructures.ER.Stroke + z1 / ElectricStructures.ER.Stroke))
-                            If Common.MD(SeriesNum).LFD(LoadIndex).COG(1) = 0 And Common.MD(SeriesNum).LFD(LoadIndex).COG(1) = 0 Then
+                            If Common.MD(SeriesNum).LFD(LoadIndex).COG(1) = 0 And Common.MD(SeriesNum).LFD(LoadIndex).COG(2) = 0 Then
                                 WorstBearReact = Common.MD(SeriesNum).LFD(LoadIndex).Force(1) + Common.MD(SeriesNum).LFD(LoadIndex).Force(2)
                             End If
 
                             TotalLoad = TotalLoad + WorstBearReact
-                            TotalForce = x1 + y1 + z1
                         Else
                             TotalLoad = TotalLoad + Common.MD(SeriesNum).LFD(LoadIndex).Force(1) + Common.MD(SeriesNum).LFD(LoadIndex).Force(2)
                         End If
