@@ -14,7 +14,7 @@ Partial Module Electric
         Dim Nut() As Single
         Dim Type As String
         Try
-            Type = String.Empty
+            Type = SelectedEl.ScrewBeltType
 
             ReDim Nut(1)
 
