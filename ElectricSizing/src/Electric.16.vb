@@ -261,9 +261,9 @@ Partial Module Electric
             End If
 
             ' Only velocity and distance are converted, and only after all points are built; times
-            ' are left as they are. Any Units value other than exactly "English" triggers the
-            ' conversion.
-            If UserSettings.Units <> "English" Then
+            ' are left as they are. When motions are defined, any Units value other than exactly
+            ' "English" triggers the conversion.
+            If NumberMotions >= 0 AndAlso UserSettings.Units <> "English" Then
                 For J = 0 To PD.Numpoints
                     PD.VelocityData(J) = MMtoInch(PD.VelocityData(J))
                     PD.DistanceData(J) = MMtoInch(PD.DistanceData(J))
