@@ -4,8 +4,8 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Partial Module Electric
 
     Public Sub LoadElApp(ByRef fname As String)
+        Dim filNum As Short
         Try
-            Dim filNum As Short
             Dim NewVersion As String = String.Empty
             Dim OldVersion As Single
             Dim i As Short
@@ -432,9 +432,11 @@ Partial Module Electric
             Else
                 ' A version string that matches neither branch stops the load here, and the values
                 ' already read stay in ER and MD.
+                FileClose(filNum)
                 Exit Sub
             End If
             FileClose(filNum)
+            filNum = 0
             DefineUnits()
             ElMDIForm.Text = "Fenlenex Electric Sizing and Selection - " & fname
             ' Sizings that used B3B are sent back to the sizing screen so the replacement is sized
@@ -516,6 +518,7 @@ Partial Module Electric
             ' Any read failure, such as a field that does not fit its target type, is reported
             ' here instead of reaching the caller.
             report_error("Electric.LoadElApp", "Exception", "Exception: " & ex.ToString)
+            If filNum > 0 Then FileClose(filNum)
             Waiting.Dispose()
             Waiting.Close()
         End Try
