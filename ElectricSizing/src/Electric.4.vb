@@ -9,9 +9,9 @@ Partial Module Electric
     ''' same values in the same order, or every later field shifts.
     ''' </summary>
     Public Sub SaveElApp(ByRef fname As String)
+        Dim counter, F, i As Short
         Try
 
-            Dim counter, F, i As Short
 
             F = FreeFile()
 
@@ -179,6 +179,7 @@ Partial Module Electric
                 WriteLine(F, .SelSeries(14))
             End With
             FileClose(F)
+            F = 0
             ' The title is only updated after the whole file has been written and closed.
             ElMDIForm.Text = "Fenlenex Electric Sizing and Selection" & " - " & fname
 
@@ -197,6 +198,7 @@ Partial Module Electric
             ' Errors are reported here and not rethrown, so the caller gets no failure signal. On
             ' that path the title and backup are left unchanged.
             report_error("Electric.SaveElApp", "Exception", "Exception: " & ex.ToString)
+            If F > 0 Then FileClose(F)
         End Try
     End Sub
 #End Region
