@@ -606,10 +606,11 @@ Partial Module Electric
             coeff1 = SD(HS).BeltThrust(3)
 
 
-            ' This is a cubic in speed with the highest-order coefficient first. Any result whose
-            ' magnitude exceeds SD(HS).Thrust, negative ones included, becomes +Thrust.
+            ' This is a cubic in speed with the highest-order coefficient first. Any result above
+            ' SD(HS).Thrust becomes Thrust, and a negative result becomes zero.
             GetBeltThrust = coeff4 * System.Math.Pow(Speed, 3) + coeff3 * System.Math.Pow(Speed, 2) + coeff2 * Speed + coeff1
-            If System.Math.Abs(GetBeltThrust) > SD(HS).Thrust Then GetBeltThrust = SD(HS).Thrust
+            If GetBeltThrust > SD(HS).Thrust Then GetBeltThrust = SD(HS).Thrust
+            If GetBeltThrust < 0 Then GetBeltThrust = 0
 
 
         Catch ex As Exception
