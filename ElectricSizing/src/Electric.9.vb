@@ -140,12 +140,12 @@ Partial Module Electric
                                     ' SizeBacklash, any nut whose BackLash is at most ER.BackLash
                                     ' is taken instead. Roller single nuts (choice 4) are accepted
                                     ' in both modes.
-                                    If ElectricStructures.SD(n).Actuator = ElectricStructures.RAD(k).Actuator AndAlso (Not ElectricStructures.ER.SizeBacklash And (ElectricStructures.ER.NutChoices(0) And InStr(ElectricStructures.SD(n).Type, "Acme") And InStr(ElectricStructures.SD(n).Description, "Single") _
-                                        Or ElectricStructures.ER.NutChoices(1) And InStr(ElectricStructures.SD(n).Type, "Acme") And InStr(ElectricStructures.SD(n).Description, "Bronze") _
-                                        Or ElectricStructures.ER.NutChoices(2) And InStr(ElectricStructures.SD(n).Type, "Ball") And InStr(ElectricStructures.SD(n).Description, "Single") _
-                                        Or ElectricStructures.ER.NutChoices(3) And InStr(ElectricStructures.SD(n).Type, "Ball") And InStr(ElectricStructures.SD(n).Description, "Low-Backlash")) _
+                                    If ElectricStructures.SD(n).Actuator = ElectricStructures.RAD(k).Actuator AndAlso (Not ElectricStructures.ER.SizeBacklash And (ElectricStructures.ER.NutChoices(0) And InStr(ElectricStructures.SD(n).Type, "Acme") > 0 And InStr(ElectricStructures.SD(n).Description, "Single") > 0 _
+                                        Or ElectricStructures.ER.NutChoices(1) And InStr(ElectricStructures.SD(n).Type, "Acme") > 0 And InStr(ElectricStructures.SD(n).Description, "Bronze") > 0 _
+                                        Or ElectricStructures.ER.NutChoices(2) And InStr(ElectricStructures.SD(n).Type, "Ball") > 0 And InStr(ElectricStructures.SD(n).Description, "Single") > 0 _
+                                        Or ElectricStructures.ER.NutChoices(3) And InStr(ElectricStructures.SD(n).Type, "Ball") > 0 And InStr(ElectricStructures.SD(n).Description, "Low-Backlash") > 0) _
                                         Or (ElectricStructures.ER.SizeBacklash And ElectricStructures.SD(n).BackLash <= ElectricStructures.ER.BackLash) _
-                                        Or ElectricStructures.ER.NutChoices(4) And InStr(ElectricStructures.SD(n).Type, "Roller") And InStr(ElectricStructures.SD(n).Description, "Single")) Then
+                                        Or ElectricStructures.ER.NutChoices(4) And InStr(ElectricStructures.SD(n).Type, "Roller") > 0 And InStr(ElectricStructures.SD(n).Description, "Single") > 0) Then
 
                                         ElRod_Renamed(MatchedActuators).ScrewNut = ElectricStructures.SD(n).Option_Renamed
                                         ElRod_Renamed(MatchedActuators).Pitch = ElectricStructures.SD(n).Pitch
