@@ -410,7 +410,7 @@ Partial Module Electric
 			ER.CarrierSizing(0) = 1
 			ER.DefaultDistanceAux = True
 			If UserSettings.Units = "Metric" Then
-				ER.AuxCarrierDist = 2540
+				ER.AuxCarrierDist = 254
 			Else
 				ER.AuxCarrierDist = 10
 			End If
