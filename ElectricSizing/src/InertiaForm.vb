@@ -39,8 +39,8 @@ Friend Class InertiaForm
             Else
                 ' Reached only when the inner diameter reads as zero or less. Example: outer 2,
                 ' inner 0, length 10, density 0.284 gives TempInertia ≈ 35.69 and a stored value
-                ' of 35.69 × 4 ≈ 142.75.
-                ER.Gantry(5) = TempInertia * (Val(DiameterOut.Text) ^ 2)
+                ' of 0.5 × 35.69 × 4 ≈ 71.38.
+                ER.Gantry(5) = 0.5 * TempInertia * (Val(DiameterOut.Text) ^ 2)
             End If
 
             ' Only the result in slot 5 is scaled for metric; the four inputs are stored as
@@ -718,8 +718,8 @@ Friend Class InertiaForm
             ' AppPath, opened at the index entry matching the form caption, "Inertia".
             HelpProviderFenlenex = New HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
 
         Catch ex As Exception
             report_error("IntertiaForm.InertiaForm_HelpRequested", "Exception", "Exception: " & ex.ToString)
