@@ -83,10 +83,10 @@ Friend Class LogoDiscl
             ' folder.
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.KeywordIndex)
             ' The window title is the keyword looked up in the help index, so renaming the title
             ' changes the topic found.
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, System.Windows.Forms.HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
         Catch ex As Exception
             report_error("Intro.LogoDiscl_HelpRequested", "Exception", "Exception: " & ex.ToString)
         End Try
