@@ -76,7 +76,7 @@ Friend Class PrintLoads
 			
 			Loading = False
 			
-			If segmentno > 34 Then
+			If segmentno > 33 Then
 				' Each load row past 33 adds 225 twips to the panel and the grid, so the table is
 				' not clipped. For example, 40 rows add 7 * 225 = 1575 twips, which is 105 pixels
 				' at 15 twips per pixel. This must follow FillTableLoads, which sets segmentno.
