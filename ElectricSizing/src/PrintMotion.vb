@@ -216,8 +216,8 @@ Friend Class PrintMotion
             ' A new provider is built every time help is requested.
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, Windows.Forms.HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, "Report Pages")
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, Windows.Forms.HelpNavigator.KeywordIndex, "Report Pages")
+            hlpevent.Handled = True
         Catch ex As Exception
             report_error("PrintMotion.PrintMotion_HelpRequested", "Exception", "Exception: " & ex.ToString())
         End Try
