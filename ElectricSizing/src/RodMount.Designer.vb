@@ -557,7 +557,7 @@ Me.ICRGroup.Controls.Add(Me.ICRProg)
 Me.ICRGroup.Controls.Add(Me.ICRIP)
 Me.ICRGroup.Location = New System.Drawing.Point(2, 217)
 Me.ICRGroup.Name = "ICRGroup"
-Me.ICRGroup.Size = New System.Drawing.Size(200, 46)
+Me.ICRGroup.Size = New System.Drawing.Size(200, 70)
 Me.ICRGroup.TabIndex = 36
 Me.ICRGroup.TabStop = False
 Me.ICRGroup.Text = "ICR"
