@@ -145,8 +145,10 @@ Friend Class RodMount
                     ER.Rear = 0
                 End If
 
-                If ER.Front And Front.Enabled = True Then
+                If ER.Front = 1 And Front.Enabled = True Then
                     Front.CheckState = System.Windows.Forms.CheckState.Checked
+                ElseIf ER.Front = 2 And FrontTrunnion.Enabled = True Then
+                    FrontTrunnion.CheckState = System.Windows.Forms.CheckState.Checked
                 Else
                     ER.Front = 0
                 End If
@@ -237,8 +239,10 @@ Friend Class RodMount
                 Else
                     ER.Rear = 0
                 End If
-                If ER.Front And Front.Enabled = True Then
+                If ER.Front = 1 And Front.Enabled = True Then
                     Front.CheckState = System.Windows.Forms.CheckState.Checked
+                ElseIf ER.Front = 2 And FrontTrunnion.Enabled = True Then
+                    FrontTrunnion.CheckState = System.Windows.Forms.CheckState.Checked
                 Else
                     ER.Front = 0
                 End If
@@ -634,7 +638,9 @@ Friend Class RodMount
                 _Back_2.Checked = False
                 _Back_4.Checked = False 'Double Clevis
                 _Back_3.Checked = False
+                _Bottom_1.Checked = False
                 _Bottom_2.Checked = False
+                _Bottom_3.Checked = False
                 ER.Bottom = 0
                 Front.Checked = False
                 ' This must follow Front.Checked = False, because Front_CheckedChanged sets
