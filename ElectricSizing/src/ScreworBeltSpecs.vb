@@ -178,7 +178,11 @@ Friend Class ScreworBeltSpecs
 
                         ' In metric mode ER.Stroke is in mm, so it is turned into inches before
                         ' the critical speed is computed.
-                        CritSp = Electric.ScrewCriticalSpeed(ElectricStructures.GD.Diameter, Electric.SelectedEl.DeadLength, Electric.SelectedEl.Pitch, Electric.SelectedEl.DistanceBetween, Common.MMtoInch(ElectricStructures.ER.Stroke))
+                        If ((InStr(Electric.SelectedEl.Family, "TK") > 0) And ElectricStructures.ER.Bellows) Then
+                            CritSp = Electric.ScrewCriticalSpeed(ElectricStructures.GD.Diameter, Electric.SelectedEl.DeadLength, Electric.SelectedEl.Pitch, Electric.SelectedEl.DistanceBetween, Common.MMtoInch(ElectricStructures.ER.Stroke * 1.254))
+                        Else
+                            CritSp = Electric.ScrewCriticalSpeed(ElectricStructures.GD.Diameter, Electric.SelectedEl.DeadLength, Electric.SelectedEl.Pitch, Electric.SelectedEl.DistanceBetween, Common.MMtoInch(ElectricStructures.ER.Stroke))
+                        End If
 
                         If CritSp > ElectricStructures.GD.MaxSpeed Then
                             ' Rounding to 0.1 before a two-decimal format always leaves a trailing
@@ -379,8 +383,8 @@ Friend Class ScreworBeltSpecs
             ' the keyword index.
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, System.Windows.Forms.HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
 
         Catch ex As Exception
 
