@@ -365,11 +365,13 @@ Friend Class SizingOptions
 
     Private Sub OptInertia_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles OptInertia.KeyDown
         Try
-            ' KeyDown runs before KeyPress and clears only boolDelete. boolDot and boolBackSpace
-            ' are cleared in KeyPress, which the Delete key does not raise.
+            ' KeyDown runs before KeyPress and clears boolDelete, boolDot and boolBackSpace, since
+            ' the Delete key does not raise KeyPress.
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolDot = False
+            boolBackSpace = False
             intDotPosition = OptInertia.Text.IndexOf(".")
 
             intCursorPositon = OptInertia.SelectionStart
@@ -444,10 +446,10 @@ Friend Class SizingOptions
         Try
             HelpProviderFenlenex = New HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
             ' The help keyword is the form caption, so changing Me.Text changes the index entry
             ' looked up in ElectricHelp.chm.
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
         Catch ex As Exception
             report_error("SizingOptions.SizingOptions_HelpRequested", "Exception", "Exception: " & ex.ToString)
         End Try
