@@ -30,9 +30,9 @@ Partial Class SystemSettings
 		Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(SystemSettings))
 		Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
 		Me.Done = New System.Windows.Forms.Button
-		Me.Equiv = New System.Windows.Forms.TextBox
+		Me.Equiv = New System.Windows.Forms.TextBox With {.Text = "1.000"}
 		Me.MonetaryFrame = New System.Windows.Forms.GroupBox
-		Me.Monetary = New System.Windows.Forms.TextBox
+		Me.Monetary = New System.Windows.Forms.TextBox With {.Text = "US Dollar"}
 		Me.OneDollar = New System.Windows.Forms.Label
 		Me.MonetaryFrame.SuspendLayout()
 		Me.SuspendLayout()
@@ -62,7 +62,6 @@ Partial Class SystemSettings
 		Me.Equiv.ShortcutsEnabled = False
 		Me.Equiv.Size = New System.Drawing.Size(50, 20)
 		Me.Equiv.TabIndex = 0
-		Me.Equiv.Text = "1.000"
 		Me.ToolTip1.SetToolTip(Me.Equiv, "Load Supported by Actuator")
 		'
 		'MonetaryFrame
@@ -94,7 +93,6 @@ Partial Class SystemSettings
 		Me.Monetary.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.Monetary.Size = New System.Drawing.Size(65, 20)
 		Me.Monetary.TabIndex = 1
-		Me.Monetary.Text = "US Dollar"
 		'
 		'OneDollar
 		'
