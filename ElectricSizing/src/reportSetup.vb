@@ -100,7 +100,10 @@ Friend Class reportSetup
 			CommonDialog1Open.ShowDialog()
 			' The dialog result is not checked. LogoFile is assigned only after FromFile succeeds,
 			' so a failed load leaves the previous logo setting in place.
-			DistLogo.Image = System.Drawing.Image.FromFile(CommonDialog1Open.FileName)
+			Dim newLogo As System.Drawing.Image = System.Drawing.Image.FromFile(CommonDialog1Open.FileName)
+			Dim oldLogo As System.Drawing.Image = DistLogo.Image
+			DistLogo.Image = newLogo
+			If oldLogo IsNot Nothing Then oldLogo.Dispose()
 			UserSettings.LogoFile = CommonDialog1Open.FileName
 		Catch ex As Exception
 			report_error("RPTSETUP.GetPicture_Click", "Exception, cancel button", "Exception: " & ex.ToString)
@@ -303,8 +306,8 @@ Friend Class reportSetup
             ' changing Text changes which help index entry opens.
             Me.HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             Me.HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            Me.HelpProviderFenlenex.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.KeywordIndex)
-            Me.HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text.ToString)
+            Help.ShowHelp(Me, Me.HelpProviderFenlenex.HelpNamespace, System.Windows.Forms.HelpNavigator.KeywordIndex, Me.Text.ToString)
+            hlpevent.Handled = True
         Catch ex As Exception
             report_error("RPTSETUP.reportSetup_HelpRequested", "Exception", "Exception: " & ex.ToString)
         End Try
