@@ -38,8 +38,8 @@ Public NotInheritable Class splashFenlenex
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
 
             ' Opens the keyword index at the product keyword.
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, "Electric Actuator Sizing and Selection")
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, "Electric Actuator Sizing and Selection")
+            hlpevent.Handled = True
         Catch ex As System.Exception
             report_error("splashFenlenex.splashFenlenex_HelpRequested", "Exception", "Exception: " & ex.ToString)
 
