@@ -756,8 +756,8 @@ Friend Class AllAddSeg
             ' AppPath. It opens the keyword index at "Add Segment".
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, "Add Segment")
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, System.Windows.Forms.HelpNavigator.KeywordIndex, "Add Segment")
+            hlpevent.Handled = True
 
         Catch ex As Exception
             report_error("AllAddSeg.AllAddSeg_HelpRequested", "Exception", "Exception: " & ex.ToString)

@@ -1884,8 +1884,8 @@ Friend Class AllAdvPrf
             ' The form caption is used as the keyword in the help file's index.
             HelpProviderFenlenex = New HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
         Catch ex As Exception
             report_error("AllAdvPrf.AllAdvPrf_HelpRequested", "Exception", "Exception: " & ex.ToString)
         End Try

@@ -1636,8 +1636,8 @@ Friend Class AllBasPrf
         Try
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider()
             HelpProviderFenlenex.HelpNamespace = Common.AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, "Add Profile")
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, "Add Profile")
+            hlpevent.Handled = True
         Catch ex As Exception
             report_error("AllBasPrf.AllBasPrf_HelpRequested", "Exception", "Exception: " & ex.ToString)
         End Try

@@ -1415,10 +1415,10 @@ Friend Class AllHUpF
             ' A new HelpProvider is created on every help request.
             HelpProviderFenlenex = New HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.KeywordIndex)
             ' The keyword is the form caption, "Forces " with its trailing space. Changing the
             ' caption changes the topic looked up.
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, System.Windows.Forms.HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
 
 
         Catch ex As Exception

@@ -141,8 +141,8 @@ Friend Class AllHUpL
 		Try
 			HelpProviderFenlenex = New HelpProvider
 			HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-			HelpProviderFenlenex.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.KeywordIndex)
-			HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+			Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, System.Windows.Forms.HelpNavigator.KeywordIndex, Me.Text)
+			hlpevent.Handled = True
 		Catch ex As Exception
 			report_error("AllHUpL.AllHUpL_HelpRequested", "Exception", "Exception: " & ex.ToString)
 		End Try

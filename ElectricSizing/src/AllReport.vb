@@ -226,8 +226,8 @@ Friend Class AllReport
 		Try
 			HelpProviderFenlenex = New HelpProvider()
 			HelpProviderFenlenex.HelpNamespace = Common.AppPath & "\ElectricHelp.chm"
-			HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-			HelpProviderFenlenex.SetHelpKeyword(Me, "Report Pages")
+			Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, "Report Pages")
+			hlpevent.Handled = True
 		Catch ex As Exception
 			report_error("AllReport.AllReport_HelpRequested", "Exception", "Exception: " & ex.ToString)
 		End Try

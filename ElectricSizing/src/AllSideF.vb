@@ -1838,8 +1838,8 @@ Friend Class AllSideF
             HelpProviderFenlenex = New HelpProvider
 
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
 
         Catch ex As Exception
 

@@ -293,9 +293,9 @@ Friend Class AllTestPrf
         Try
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\" & "ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, Windows.Forms.HelpNavigator.KeywordIndex)
             ' The form title is used as the index keyword looked up in ElectricHelp.chm.
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, Windows.Forms.HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
 
         Catch ex As Exception
             report_error("AllTstPrf.AllTestPrf_HelpRequested", "Exception", "Exception: " & ex.ToString)

@@ -83,10 +83,10 @@ Friend Class ELMotorReq
             'Precondition: AppPath must be populated w/ path to directory containing ElectricHelp.chm.
             HelpProviderFenlenex = New HelpProvider
             HelpProviderFenlenex.HelpNamespace = Common.AppPath & "\" & "ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
             ' The keyword is the form caption, so changing Me.Text changes which help topic is
             ' looked up.
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
 
         Catch ex As Exception
             modError.report_error("ElMotorReq.ELMotorReq_HelpRequested", "Exception", "Exception: " & ex.ToString)

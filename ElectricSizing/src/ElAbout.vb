@@ -34,10 +34,10 @@ Friend Class ElAbout
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             ' The help file is expected beside the application, in AppPath.
             HelpProviderFenlenex.HelpNamespace = AppPath & "\" & "ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
             ' The form caption is the index keyword, so changing Me.Text changes which help index
             ' entry opens.
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
         Catch excep As Exception
             report_error("ElAbout.ElAbout_HelpRequested", "Exception", "Exception: " & excep.ToString)
         End Try

@@ -102,10 +102,10 @@ Friend Class ElCustom
 
             HelpProviderFenlenex = New HelpProvider()
             HelpProviderFenlenex.HelpNamespace = Common.AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
             ' The keyword is the form caption, "Custom Motor Mount"; renaming the caption changes
             ' the help topic looked up.
-            HelpProviderFenlenex.SetHelpKeyword(Me, Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Text)
+            hlpevent.Handled = True
         Catch ex As Exception
             report_error("ElCustom.ElCustom_HelpRequested", "Exception", "Exception: " & ex.ToString())
         End Try

@@ -1780,8 +1780,8 @@ Friend Class ElResult
 			' the form at the "Rod Mounting" keyword.
 			HelpProviderFenlenex = New HelpProvider()
 			HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-			HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-			HelpProviderFenlenex.SetHelpKeyword(Me, "Rod Mounting")
+			Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, "Rod Mounting")
+			hlpevent.Handled = True
 		Catch excep As System.Exception
 			report_error("ElResults.ElResult_HelpRequested", "Exception", "Exception: " & excep.ToString)
 		End Try

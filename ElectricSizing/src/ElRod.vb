@@ -765,8 +765,8 @@ Friend Class ElRod
 
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, "Rod Actuators")
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, System.Windows.Forms.HelpNavigator.KeywordIndex, "Rod Actuators")
+            hlpevent.Handled = True
 
         Catch ex As Exception
 

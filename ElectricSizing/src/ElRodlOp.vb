@@ -1067,8 +1067,8 @@ Friend Class ElRodlOp
         Try
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider()
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, System.Windows.Forms.HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
 
         Catch excep As Exception
             report_error("ElRdlOpt.ElRodlOp_HelpRequested", "Exception", "Exception: " & excep.ToString)

@@ -585,8 +585,8 @@ Partial Friend Class ElSwandOpt
             'Gives help topic when ? is clicked then form control
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\" & "ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, "Switches")
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, System.Windows.Forms.HelpNavigator.KeywordIndex, "Switches")
+            hlpevent.Handled = True
         Catch ex As Exception
             report_error("ElSwOpt.ElSwandOpt_HelpRequested", "Exception", "Exception: " & ex.ToString)
         End Try

@@ -420,8 +420,8 @@ Friend Class InLineSizing
 		Try
 			HelpProviderFenlenex = New HelpProvider()
 			HelpProviderFenlenex.HelpNamespace = Common.AppPath & "\ElectricHelp.chm"
-			HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-			HelpProviderFenlenex.SetHelpKeyword(Me, Text)
+			Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Text)
+			hlpevent.Handled = True
 		Catch ex As Exception
 			report_error("InLineSizing.InLineSizing_HelpRequested", "Exception", "Exception: " & ex.ToString)
 		End Try

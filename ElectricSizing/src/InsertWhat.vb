@@ -42,8 +42,8 @@ Friend Class InsertWhat
 		Try
 			HelpProviderFenlenex = New HelpProvider
 			HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-			HelpProviderFenlenex.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.KeywordIndex)
-			HelpProviderFenlenex.SetHelpKeyword(Me, "Motion Profile")
+			Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, System.Windows.Forms.HelpNavigator.KeywordIndex, "Motion Profile")
+			hlpevent.Handled = True
 		Catch ex As Exception
 			report_error("InsertWhat.InsertWhat_HelpRequested", "Exception", "Exception: " & ex.ToString)
 		End Try

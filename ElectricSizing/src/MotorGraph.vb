@@ -633,10 +633,10 @@ Friend Class MotorGraph
 
             HelpProviderFenlenex = New HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
             ' The help keyword is the form caption, so changing Me.Text changes which help index
             ' entry opens. A new HelpProvider is created on every request.
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
 
             Exit Sub
         Catch ex As Exception

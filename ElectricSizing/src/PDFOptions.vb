@@ -613,8 +613,8 @@ Friend Class PDFOptions
             ' changing Text changes the help topic looked up.
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             HelpProviderFenlenex.HelpNamespace = Common.AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Text)
+            hlpevent.Handled = True
         Catch ex As Exception
             report_error("PDFOptions.PDFOptions_HelpRequested", "Exception", "Exception: " & ex.ToString)
         End Try

@@ -381,8 +381,8 @@ Friend Class PrintLoads
             ' AppPath, opened by keyword index at "Report Pages".
             Me.HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             Me.HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            Me.HelpProviderFenlenex.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.KeywordIndex)
-            Me.HelpProviderFenlenex.SetHelpKeyword(Me, "Report Pages")
+            Help.ShowHelp(Me, Me.HelpProviderFenlenex.HelpNamespace, System.Windows.Forms.HelpNavigator.KeywordIndex, "Report Pages")
+            hlpevent.Handled = True
 
         Catch excep As Exception
             report_error("PrintLoads.PrintLoads_HelpRequested", "Exception", "Exception: " & excep.ToString)

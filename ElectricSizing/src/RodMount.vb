@@ -861,10 +861,10 @@ Friend Class RodMount
         Try
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             HelpProviderFenlenex.HelpNamespace = Common.AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.KeywordIndex)
             ' The help keyword is the form caption, so changing Me.Text changes the index entry
             ' looked up in ElectricHelp.chm.
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, System.Windows.Forms.HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
         Catch ex As Exception
             report_error("RodMount.RodMount_HelpRequested", "Exception", "Exception: " & ex.ToString)
         End Try

@@ -386,10 +386,10 @@ Friend Class SystemSettings
         Try
             HelpProviderFenlenex = New System.Windows.Forms.HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
             ' The keyword is the form caption, so renaming the title changes which help topic is
             ' found.
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
 
         Catch ex As Exception
 

@@ -313,8 +313,8 @@ Friend Class ThrustSpecs
             ' A new provider is made on every help request, keyed on the form title.
             HelpProviderFenlenex = New HelpProvider
             HelpProviderFenlenex.HelpNamespace = AppPath & "\ElectricHelp.chm"
-            HelpProviderFenlenex.SetHelpNavigator(Me, HelpNavigator.KeywordIndex)
-            HelpProviderFenlenex.SetHelpKeyword(Me, Me.Text)
+            Help.ShowHelp(Me, HelpProviderFenlenex.HelpNamespace, HelpNavigator.KeywordIndex, Me.Text)
+            hlpevent.Handled = True
         Catch ex As Exception
 
             Call report_error("ThrustSpecs.ThrustSpecs_HelpRequested", "Exception", "Exception: " & ex.ToString)
