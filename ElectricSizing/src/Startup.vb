@@ -15,6 +15,9 @@ Module Startup
             Application.SetCompatibleTextRenderingDefault(False)
             If Type.GetType("Mono.Runtime") IsNot Nothing Then AddHandler Application.Idle, AddressOf FitCaptionlessForms
             AddHandler Application.ThreadException, AddressOf ReportThreadException
+            ' Val reads a number with a decimal point whatever the culture, so the texts that Format
+            ' writes for it to read back, and the stored texts, use the invariant culture too.
+            System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.InvariantCulture
             InitializeGlobals()
             ' A new, empty job (no motions yet), titled Untitled.
             InitializeER()
