@@ -277,12 +277,9 @@ Friend Class AllAddSeg
                 ' There is already a dot, so a typed period only moves the caret into the
                 ' decimals. For example, "12.000" with the caret at 1 moves it to 3. A second dot
                 ' is never inserted there.
-                If intCursorPositon > 0 Then
-                    If ElapsedTime.Text.IndexOf(".") = 0 Then
-                    Else
-                        e.Handled = True
-                        ElapsedTime.SelectionStart = intDotPosition + 1
-                    End If
+                If ElapsedTime.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    ElapsedTime.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf boolDash = True Then
@@ -328,12 +325,9 @@ Friend Class AllAddSeg
                 End If
                 boolBackSpace = True
             ElseIf boolPeriod = True Then
-                If intCursorPositon > 0 Then
-                    If FinalVel.Text.IndexOf(".") = 0 Then
-                    Else
-                        e.Handled = True
-                        FinalVel.SelectionStart = intDotPosition + 1
-                    End If
+                If FinalVel.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    FinalVel.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf boolDash = True Then
@@ -375,12 +369,9 @@ Friend Class AllAddSeg
                 End If
                 boolBackSpace = True
             ElseIf boolPeriod = True Then
-                If intCursorPositon > 0 Then
-                    If FinalDist.Text.IndexOf(".") = 0 Then
-                    Else
-                        e.Handled = True
-                        FinalDist.SelectionStart = intDotPosition + 1
-                    End If
+                If FinalDist.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    FinalDist.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf boolDash = True Then
@@ -423,12 +414,9 @@ Friend Class AllAddSeg
                 End If
                 boolBackSpace = True
             ElseIf boolPeriod = True Then
-                If intCursorPositon > 0 Then
-                    If AccDecel.Text.IndexOf(".") = 0 Then
-                    Else
-                        e.Handled = True
-                        AccDecel.SelectionStart = intDotPosition + 1
-                    End If
+                If AccDecel.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    AccDecel.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf boolDash = True Then

@@ -805,7 +805,7 @@ Friend Class AllBasPrf
             ElseIf IsDecimal Then
                 ' A second dot is refused and the caret jumps to just after the existing one, so
                 ' "." works as a move to the decimals.
-                If intCursorPositon > 0 AndAlso MoveDistance.Text.IndexOf(".") <> 0 Then          'Check that the "." is not the first character and the cursor is not at the beginning.
+                If MoveDistance.Text.IndexOf(".") >= 0 Then          'Check that the text already holds a ".".
                     e.Handled = True  'And dont allow it
                     MoveDistance.SelectionStart = intDotPosition + 1
                 End If
@@ -897,7 +897,7 @@ Friend Class AllBasPrf
                 boolBackSpace = True
                 'Test for decimal input
             ElseIf IsDecimal Then
-                If intCursorPositon > 0 AndAlso MoveTime.Text.IndexOf(".") <> 0 Then          'Check that the "." is not the first character and the cursor is not at the beginning.
+                If MoveTime.Text.IndexOf(".") >= 0 Then          'Check that the text already holds a ".".
                     e.Handled = True  'And dont allow it
                     MoveTime.SelectionStart = intDotPosition + 1
                 End If
@@ -983,7 +983,7 @@ Friend Class AllBasPrf
                 'Test for decimal input
             ElseIf IsDecimal Then
 
-                If intCursorPositon > 0 AndAlso AccDecTime.Text.IndexOf(".") <> 0 Then          'Check that the "." is not the first character and the cursor is not at the beginning.
+                If AccDecTime.Text.IndexOf(".") >= 0 Then          'Check that the text already holds a ".".
                     e.Handled = True  'And dont allow it
                     AccDecTime.SelectionStart = intDotPosition + 1
                 End If
@@ -1068,7 +1068,7 @@ Friend Class AllBasPrf
                 boolBackSpace = True
                 'Test for decimal input
             ElseIf IsDecimal Then
-                If intCursorPositon > 0 AndAlso MaxVel.Text.IndexOf(".") <> 0 Then          'Check that the "." is not the first character and the cursor is not at the beginning.
+                If MaxVel.Text.IndexOf(".") >= 0 Then          'Check that the text already holds a ".".
                     e.Handled = True  'And dont allow it
                     MaxVel.SelectionStart = intDotPosition + 1
                 End If
@@ -1154,7 +1154,7 @@ Friend Class AllBasPrf
                 boolBackSpace = True
                 'Test for decimal input
             ElseIf IsDecimal Then
-                If intCursorPositon > 0 AndAlso ConstantVel.Text.IndexOf(".") <> 0 Then          'Check that the "." is not the first character and the cursor is not at the beginning.
+                If ConstantVel.Text.IndexOf(".") >= 0 Then          'Check that the text already holds a ".".
                     e.Handled = True  'And dont allow it
                     ConstantVel.SelectionStart = intDotPosition + 1
                 End If

@@ -164,13 +164,11 @@ Friend Class AllDwell
                 End If
                 boolBackSpace = True
             ElseIf bool_IsPeriod Then
-                ' A period typed anywhere except the start only moves the caret past the existing
-                ' dot.
-                If intCursorPositon > 0 Then
-                    If DwellTime.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        DwellTime.SelectionStart = intDotPosition + 1
-                    End If
+                ' When the text already holds a dot, a period typed anywhere only moves the caret
+                ' past the existing dot.
+                If DwellTime.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    DwellTime.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf boolIsSign Then

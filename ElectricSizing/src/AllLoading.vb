@@ -400,13 +400,11 @@ Friend Class AllLoading
                 boolBackSpace = True
             ElseIf boolIsDot Then
                 'don't allow any more dots if a dot exists already. Min in * .400. I only want one dot!!!
-                If intCursorPositon > 0 Then
-                    ' A dot typed after the first character is refused and the caret jumps to just
-                    ' after the existing dot, so "." moves into the decimals.
-                    If InclineRod.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        InclineRod.SelectionStart = intDotPosition + 1
-                    End If
+                ' A second dot is refused wherever the caret is, and the caret jumps to just
+                ' after the existing dot, so "." moves into the decimals.
+                If InclineRod.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    InclineRod.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf boolIsNegative Then
@@ -553,11 +551,9 @@ Friend Class AllLoading
                 boolBackSpace = True
             ElseIf boolIsDot Then
                 'don't allow any more dots if a dot exists already. Min in * .400. I only want one dot!!!
-                If intCursorPositon > 0 Then
-                    If ActuatorTilt.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        ActuatorTilt.SelectionStart = intDotPosition + 1
-                    End If
+                If ActuatorTilt.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    ActuatorTilt.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf boolIsNegative Then
@@ -694,11 +690,9 @@ Friend Class AllLoading
                 boolBackSpace = True
             ElseIf boolIsDot Then
                 'don't allow any more dots if a dot exists already. Min in * .400. I only want one dot!!!
-                If intCursorPositon > 0 Then
-                    If Incline.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        Incline.SelectionStart = intDotPosition + 1
-                    End If
+                If Incline.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    Incline.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf boolIsNegative Then

@@ -307,10 +307,10 @@ Friend Class AllSideF
 
             ElseIf boolIsDot = True Then
 
-                ' Unless the caret is at 0 or the text starts with a dot, '.' is swallowed and
+                ' When the text already holds a dot, '.' is swallowed wherever the caret is and
                 ' only moves the caret to just after the existing dot, e.g. "12.500" with the
-                ' caret at 1 ends at 3. With no dot, IndexOf gives -1 and the caret goes to 0.
-                If intCursorPositon > 0 AndAlso Fy.Text.IndexOf(".") <> 0 Then
+                ' caret at 1 ends at 3. With no dot in the text, the '.' is inserted.
+                If Fy.Text.IndexOf(".") >= 0 Then
                     e.Handled = True
                     Fy.SelectionStart = intDotPosition + 1
                 End If
@@ -455,7 +455,7 @@ Friend Class AllSideF
 
             ElseIf boolIsDot = True Then
 
-                If intCursorPositon > 0 AndAlso Fz.Text.IndexOf(".") <> 0 Then
+                If Fz.Text.IndexOf(".") >= 0 Then
 
                     e.Handled = True
 
@@ -601,7 +601,7 @@ Friend Class AllSideF
 
             ElseIf boolIsDot = True Then
 
-                If intCursorPositon > 0 AndAlso Fx.Text.IndexOf(".") <> 0 Then
+                If Fx.Text.IndexOf(".") >= 0 Then
 
                     e.Handled = True
 
@@ -748,7 +748,7 @@ Friend Class AllSideF
 
             ElseIf boolIsDot = True Then
 
-                If intCursorPositon > 0 AndAlso CGFX.Text.IndexOf(".") <> 0 Then
+                If CGFX.Text.IndexOf(".") >= 0 Then
 
                     e.Handled = True
 
@@ -893,7 +893,7 @@ Friend Class AllSideF
 
             ElseIf boolIsDot = True Then
 
-                If intCursorPositon > 0 AndAlso CGFY.Text.IndexOf(".") <> 0 Then
+                If CGFY.Text.IndexOf(".") >= 0 Then
 
                     e.Handled = True
 
@@ -1039,7 +1039,7 @@ Friend Class AllSideF
 
             ElseIf boolIsDot = True Then
 
-                If intCursorPositon > 0 AndAlso CGFZ.Text.IndexOf(".") <> 0 Then
+                If CGFZ.Text.IndexOf(".") >= 0 Then
 
                     e.Handled = True
 

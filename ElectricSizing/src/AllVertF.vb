@@ -311,13 +311,11 @@ Friend Class AllVertF
                 End If
                 boolBackSpace = True
             ElseIf blnDot Then
-                ' Past the first character a dot is not inserted. Instead the caret jumps just
+                ' A second dot is not inserted, wherever the caret is. Instead the caret jumps just
                 ' after the existing dot, so '.' moves the user into the decimals.
-                If intCursorPositon > 0 Then
-                    If Fy.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        Fy.SelectionStart = intDotPosition + 1
-                    End If
+                If Fy.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    Fy.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf blnNegative Then
@@ -408,11 +406,9 @@ Friend Class AllVertF
                 End If
                 boolBackSpace = True
             ElseIf blnDot Then
-                If intCursorPositon > 0 Then
-                    If Fz.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        Fz.SelectionStart = intDotPosition + 1
-                    End If
+                If Fz.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    Fz.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf blnNegative Then
@@ -502,11 +498,9 @@ Friend Class AllVertF
                 End If
                 boolBackSpace = True
             ElseIf blnDot Then
-                If intCursorPositon > 0 Then
-                    If Fx.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        Fx.SelectionStart = intDotPosition + 1
-                    End If
+                If Fx.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    Fx.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf blnNegative Then
@@ -597,11 +591,9 @@ Friend Class AllVertF
                 End If
                 boolBackSpace = True
             ElseIf blnDot Then
-                If intCursorPositon > 0 Then
-                    If CGFX.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        CGFX.SelectionStart = intDotPosition + 1
-                    End If
+                If CGFX.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    CGFX.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf blnNegative Then
@@ -692,11 +684,9 @@ Friend Class AllVertF
                 End If
                 boolBackSpace = True
             ElseIf blnDot Then
-                If intCursorPositon > 0 Then
-                    If CGFY.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        CGFY.SelectionStart = intDotPosition + 1
-                    End If
+                If CGFY.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    CGFY.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf blnNegative Then
@@ -788,11 +778,9 @@ Friend Class AllVertF
                 End If
                 boolBackSpace = True
             ElseIf blnDot Then
-                If intCursorPositon > 0 Then
-                    If CGFZ.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        CGFZ.SelectionStart = intDotPosition + 1
-                    End If
+                If CGFZ.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    CGFZ.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf blnNegative Then

@@ -460,14 +460,12 @@ Partial Friend Class ElMotors
                 End If
                 boolBackSpace = True
             ElseIf boolIsDot = True Then 
-                ' A dot typed anywhere but the start is swallowed and the caret jumps to the first
+                ' A second dot is swallowed wherever the caret is, and the caret jumps to the first
                 ' decimal place. This keeps a single dot, and typing "." simply moves into the
                 ' fraction.
-                If intCursorPositon > 0 Then
-                    If BrushlessTM.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        BrushlessTM.SelectionStart = intDotPosition + 1
-                    End If
+                If BrushlessTM.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    BrushlessTM.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf boolIsMinus = True Then
@@ -545,11 +543,9 @@ Partial Friend Class ElMotors
                 End If
                 boolBackSpace = True
             ElseIf boolIsDot = True Then 
-                If intCursorPositon > 0 Then
-                    If StepperTM.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        StepperTM.SelectionStart = intDotPosition + 1
-                    End If
+                If StepperTM.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    StepperTM.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf boolIsMinus = True Then
@@ -627,11 +623,9 @@ Partial Friend Class ElMotors
                 End If
                 boolBackSpace = True
             ElseIf boolIsDot = True Then 
-                If intCursorPositon > 0 Then
-                    If BrushTM.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        BrushTM.SelectionStart = intDotPosition + 1
-                    End If
+                If BrushTM.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    BrushTM.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf boolIsMinus = True Then
@@ -709,11 +703,9 @@ Partial Friend Class ElMotors
                 End If
                 boolBackSpace = True
             ElseIf boolIsDot = True Then 
-                If intCursorPositon > 0 Then
-                    If ICRTM.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        ICRTM.SelectionStart = intDotPosition + 1
-                    End If
+                If ICRTM.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    ICRTM.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf boolIsMinus = True Then

@@ -38,9 +38,9 @@ Partial Friend Class ElMotors
 				End If
 				Me.boolBackSpace = True
 			ElseIf boolDot Then
-				' When the caret is not at the start, a typed dot is never inserted; the caret
-				' jumps to just after the existing dot so the integer part ends there.
-				If intCursorPositon > 0 AndAlso LowServoIM.Text.IndexOf(".") <> 0 Then
+				' When the text holds a dot, a typed dot is never inserted, wherever the caret is;
+				' the caret jumps to just after the existing dot so the integer part ends there.
+				If LowServoIM.Text.IndexOf(".") >= 0 Then
 					eventArgs.Handled = True
 					LowServoIM.SelectionStart = intDotPosition + 1
 				End If
@@ -136,7 +136,7 @@ Partial Friend Class ElMotors
 				End If
 				Me.boolBackSpace = True
 			ElseIf boolDot Then
-				If intCursorPositon > 0 AndAlso LowStepIM.Text.IndexOf(".") <> 0 Then
+				If LowStepIM.Text.IndexOf(".") >= 0 Then
 					eventArgs.Handled = True
 					LowStepIM.SelectionStart = intDotPosition + 1
 				End If
@@ -215,7 +215,7 @@ Partial Friend Class ElMotors
 				End If
 				Me.boolBackSpace = True
 			ElseIf boolDot Then
-				If intCursorPositon > 0 AndAlso HighStepIM.Text.IndexOf(".") <> 0 Then
+				If HighStepIM.Text.IndexOf(".") >= 0 Then
 					eventArgs.Handled = True
 					HighStepIM.SelectionStart = intDotPosition + 1
 				End If
@@ -292,7 +292,7 @@ Partial Friend Class ElMotors
 				End If
 				Me.boolBackSpace = True
 			ElseIf boolDot Then
-				If intCursorPositon > 0 AndAlso HighServoIM.Text.IndexOf(".") <> 0 Then
+				If HighServoIM.Text.IndexOf(".") >= 0 Then
 					eventArgs.Handled = True
 					HighServoIM.SelectionStart = intDotPosition + 1
 				End If

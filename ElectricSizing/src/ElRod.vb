@@ -466,16 +466,14 @@ Friend Class ElRod
 
             ElseIf isDot = True Then
 
-                ' A dot typed after the start, when the text is not already dot-first, is refused
-                ' and jumps the caret into the decimals instead. This holds even when the text has
-                ' no dot, because IndexOf then gives -1.
-                If intCursorPositon > 0 Then
-                    If StrokeLength.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        StrokeLength.SelectionStart = intDotPosition + 1
-                    End If
-
+                ' A dot typed when the text already holds one is refused, wherever the caret is,
+                ' and jumps the caret into the decimals instead. With no dot in the text, the dot
+                ' is inserted.
+                If StrokeLength.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    StrokeLength.SelectionStart = intDotPosition + 1
                 End If
+
 
                 boolDot = True
 
@@ -538,13 +536,11 @@ Friend Class ElRod
 
             ElseIf isDot = True Then
 
-                If intCursorPositon > 0 Then
-                    If PlateTilt.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        PlateTilt.SelectionStart = intDotPosition + 1
-                    End If
-
+                If PlateTilt.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    PlateTilt.SelectionStart = intDotPosition + 1
                 End If
+
 
                 boolDot = True
 

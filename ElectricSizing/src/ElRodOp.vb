@@ -449,11 +449,9 @@ Friend Class ElRodOp
                 End If
                 boolBackSpace = True
             ElseIf IsDot = True Then
-                If intCursorPositon > 0 Then
-                    If Not Me.Deflect.Text.IndexOf(".") = 0 Then
-                        e.Handled = True
-                        Me.Deflect.SelectionStart = intDotPosition + 1
-                    End If
+                If Me.Deflect.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    Me.Deflect.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf IsDash = True Then
@@ -526,11 +524,9 @@ Friend Class ElRodOp
                 End If
                 boolBackSpace = True
             ElseIf IsDot = True Then
-                If intCursorPositon > 0 Then
-                    If Not BackLashAllowed.Text.IndexOf(".") = 0 Then
-                        e.Handled = True
-                        BackLashAllowed.SelectionStart = intDotPosition + 1
-                    End If
+                If BackLashAllowed.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    BackLashAllowed.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf IsDash = True Then

@@ -473,10 +473,10 @@ Friend Class ElRodlOp
                 End If
                 boolBackSpace = True
             ElseIf boolIsDot Then
-                ' A dot typed anywhere past position 0 is not inserted. Instead the caret jumps to
+                ' A second dot is not inserted, wherever the caret is. Instead the caret jumps to
                 ' just after the existing point; for example, "12.500" with the caret at 1 moves
                 ' it to 3.
-                If intCursorPositon > 0 And GantryInertia.Text.IndexOf(".") <> 0 Then
+                If GantryInertia.Text.IndexOf(".") >= 0 Then
                     e.Handled = True
                     GantryInertia.SelectionStart = intDotPosition + 1
                 End If
@@ -922,7 +922,7 @@ Friend Class ElRodlOp
                 End If
                 boolBackSpace = True
             ElseIf boolIsDot Then
-                If intCursorPositon > 0 And BackLashAllowed.Text.IndexOf(".") <> 0 Then
+                If BackLashAllowed.Text.IndexOf(".") >= 0 Then
                     e.Handled = True
                     BackLashAllowed.SelectionStart = intDotPosition + 1
                 End If

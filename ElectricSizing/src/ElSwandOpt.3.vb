@@ -501,14 +501,11 @@ Partial Friend Class ElSwandOpt
                 ' Dot key
             ElseIf boolIsDot Then
                 ' Move cursor to the right of '.' and delete the '0's
-                'MESSES IT UP IF TWO DOTS ARE TYPED IN
-                If intCursorPositon > 0 Then
-                    If Not PriceAdj.Text.IndexOf(".") = 0 Then
-                        e.Handled = True
-                        ' The typed dot is dropped and the caret jumps past the existing dot, so
-                        ' the value keeps a single decimal point.
-                        PriceAdj.SelectionStart = intDotPosition + 1
-                    End If
+                If PriceAdj.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    ' The typed dot is dropped and the caret jumps past the existing dot, so
+                    ' the value keeps a single decimal point.
+                    PriceAdj.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
 

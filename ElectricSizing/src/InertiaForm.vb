@@ -135,9 +135,9 @@ Friend Class InertiaForm
 
                 ElseIf dot Then
 
-                    ' Away from position 0, "." is never inserted; the caret jumps just after the
-                    ' existing dot instead.
-                    If intCursorPositon > 0 AndAlso Me.DiameterOut.Text.IndexOf(".") <> 0 Then
+                    ' When the text already holds a dot, "." is never inserted, wherever the caret
+                    ' is; the caret jumps just after the existing dot instead.
+                    If Me.DiameterOut.Text.IndexOf(".") >= 0 Then
                         e.Handled = True
                         Me.DiameterOut.SelectionStart = intDotPosition + 1
                     End If
@@ -198,7 +198,7 @@ Friend Class InertiaForm
                     End If
                     boolBackSpace = True
                 ElseIf dot Then
-                    If intCursorPositon > 0 AndAlso Me.DiameterIn.Text.IndexOf(".") <> 0 Then
+                    If Me.DiameterIn.Text.IndexOf(".") >= 0 Then
                         e.Handled = True
                         Me.DiameterIn.SelectionStart = intDotPosition + 1
                     End If
@@ -253,7 +253,7 @@ Friend Class InertiaForm
                     End If
                     boolBackSpace = True
                 ElseIf dot Then
-                    If intCursorPositon > 0 AndAlso Me.Length.Text.IndexOf(".") <> 0 Then
+                    If Me.Length.Text.IndexOf(".") >= 0 Then
                         e.Handled = True
                         Me.Length.SelectionStart = intDotPosition + 1
                     End If
@@ -308,7 +308,7 @@ Friend Class InertiaForm
                     End If
                     boolBackSpace = True
                 ElseIf dot Then
-                    If intCursorPositon > 0 AndAlso Me.Density.Text.IndexOf(".") <> 0 Then
+                    If Me.Density.Text.IndexOf(".") >= 0 Then
                         e.Handled = True
                         Me.Density.SelectionStart = intDotPosition + 1
                     End If

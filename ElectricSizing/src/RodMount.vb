@@ -520,14 +520,12 @@ Friend Class RodMount
                 boolBackSpace = True
 
             ElseIf boolIsDecimal Then
-                ' A "." at any index but 0 is not inserted; it moves the caret past the existing
-                ' dot into the decimals. IndexOf returns -1 when there is no dot, which also
-                ' passes this test.
-                If intCursorPositon > 0 Then
-                    If Not RodExtLength.Text.IndexOf(".") = 0 Then
-                        e.Handled = True
-                        RodExtLength.SelectionStart = intDotPosition + 1
-                    End If
+                ' When the text already holds a dot, a "." is not inserted, wherever the caret
+                ' is; it moves the caret past the existing dot into the decimals. With no dot in
+                ' the text, the "." is inserted.
+                If RodExtLength.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    RodExtLength.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
 

@@ -343,13 +343,11 @@ Friend Class SizingOptions
                 End If
                 boolBackSpace = True
             ElseIf blnDot Then
-                If intCursorPositon > 0 Then
-                    ' Once the caret is past the start, a second dot is not inserted. The caret
-                    ' jumps into the decimals instead.
-                    If OptInertia.Text.IndexOf(".") <> 0 Then
-                        e.Handled = True
-                        OptInertia.SelectionStart = intDotPosition + 1
-                    End If
+                ' Wherever the caret is, a second dot is not inserted. The caret
+                ' jumps into the decimals instead.
+                If OptInertia.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    OptInertia.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf blnIsMinus Then

@@ -175,13 +175,11 @@ Friend Class SystemSettings
                 End If
                 boolBackSpace = True
             ElseIf blnDot = True Then
-                ' A dot typed anywhere but the start only moves the caret into the decimals, so
-                ' the text keeps a single dot.
-                If Not intCursorPositon <= 0 Then
-                    If Not Equiv.Text.IndexOf(".") = 0 Then
-                        e.Handled = True
-                        Equiv.SelectionStart = intDotPosition + 1
-                    End If
+                ' When the text already holds a dot, a dot typed anywhere only moves the caret
+                ' into the decimals, so the text keeps a single dot.
+                If Equiv.Text.IndexOf(".") >= 0 Then
+                    e.Handled = True
+                    Equiv.SelectionStart = intDotPosition + 1
                 End If
                 boolDot = True
             ElseIf blnMinus = True Then
