@@ -438,7 +438,7 @@ Friend Class AllAddSeg
     ''' </summary>
     Private Sub ElapsedTime_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ElapsedTime.KeyDown
         Try
-            intCursorPositon = 0 : intDotPosition = 0 : boolDelete = False
+            intCursorPositon = 0 : intDotPosition = 0 : boolDelete = False : boolBackSpace = False : boolDot = False
 
             intDotPosition = ElapsedTime.Text.IndexOf(".")
             intCursorPositon = ElapsedTime.SelectionStart
@@ -457,7 +457,7 @@ Friend Class AllAddSeg
 
     Private Sub FinalVel_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles FinalVel.KeyDown
         Try
-            intCursorPositon = 0 : intDotPosition = 0 : boolDelete = False
+            intCursorPositon = 0 : intDotPosition = 0 : boolDelete = False : boolBackSpace = False : boolDot = False
 
             intDotPosition = FinalVel.Text.IndexOf(".")
             intCursorPositon = FinalVel.SelectionStart
@@ -476,7 +476,7 @@ Friend Class AllAddSeg
 
     Private Sub FinalDist_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles FinalDist.KeyDown
         Try
-            intCursorPositon = 0 : intDotPosition = 0 : boolDelete = False
+            intCursorPositon = 0 : intDotPosition = 0 : boolDelete = False : boolBackSpace = False : boolDot = False
 
             intDotPosition = FinalDist.Text.IndexOf(".")
             intCursorPositon = FinalDist.SelectionStart
@@ -495,7 +495,7 @@ Friend Class AllAddSeg
 
     Private Sub AccDecel_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles AccDecel.KeyDown
         Try
-            intCursorPositon = 0 : intDotPosition = 0 : boolDelete = False
+            intCursorPositon = 0 : intDotPosition = 0 : boolDelete = False : boolBackSpace = False : boolDot = False
 
             intDotPosition = AccDecel.Text.IndexOf(".")
             intCursorPositon = AccDecel.SelectionStart

@@ -1301,6 +1301,8 @@ Friend Class AllBasPrf
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = MoveDistance.Text.IndexOf(".") 'Check for a dot in the beginning.
             intCursorPositon = MoveDistance.SelectionStart 'Get Cursor Position.
@@ -1329,6 +1331,8 @@ Friend Class AllBasPrf
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = MaxVel.Text.IndexOf(".") 'Check for a dot in the beginning.
             intCursorPositon = MaxVel.SelectionStart 'Get Cursor Position.
@@ -1354,6 +1358,8 @@ Friend Class AllBasPrf
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = ConstantVel.Text.IndexOf(".") 'Check for a dot in the beginning.
             intCursorPositon = ConstantVel.SelectionStart 'Get Cursor Position.
@@ -1380,6 +1386,8 @@ Friend Class AllBasPrf
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = MoveTime.Text.IndexOf(".") 'Check for a dot in the beginning.
             intCursorPositon = MoveTime.SelectionStart 'Get Cursor Position.
@@ -1405,6 +1413,8 @@ Friend Class AllBasPrf
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = AccDecTime.Text.IndexOf(".") 'Check for a dot in the beginning.
             intCursorPositon = AccDecTime.SelectionStart 'Get Cursor Position.

@@ -1227,12 +1227,14 @@ Friend Class AllHUpF
 	'UPGRADE_WARNING: Event Fy.KeyDown may fire when form is initialized.
 	Private Sub Fy_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Fy.KeyDown
         ' The Delete key raises KeyDown but no KeyPress, so it is handled here. KeyDown also
-        ' resets boolDelete before every other key.
+        ' resets boolDelete, boolBackSpace and boolDot before every other key.
         Dim delete As Boolean
         Try
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             'get dot position to restrict user from typing more than one dot
             intDotPosition = Fy.Text.IndexOf(".")
@@ -1265,6 +1267,8 @@ Friend Class AllHUpF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             'get dot position to restrict user from typing more than one dot
             intDotPosition = Fz.Text.IndexOf(".")
@@ -1296,6 +1300,8 @@ Friend Class AllHUpF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             'get dot position to restrict user from typing more than one dot
             intDotPosition = Fx.Text.IndexOf(".")
 
@@ -1325,6 +1331,8 @@ Friend Class AllHUpF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             'get dot position to restrict user from typing more than one dot
             intDotPosition = CGFX.Text.IndexOf(".")
@@ -1355,6 +1363,8 @@ Friend Class AllHUpF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             'get dot position to restrict user from typing more than one dot
             intDotPosition = CGFY.Text.IndexOf(".")
@@ -1384,6 +1394,8 @@ Friend Class AllHUpF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             'get dot position to restrict user from typing more than one dot
             intDotPosition = CGFZ.Text.IndexOf(".")

@@ -340,6 +340,8 @@ Friend Class AllLoading
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = InclineRod.Text.IndexOf(".")
             intCursorPositon = InclineRod.SelectionStart
@@ -496,6 +498,8 @@ Friend Class AllLoading
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = ActuatorTilt.Text.IndexOf(".")
             intCursorPositon = ActuatorTilt.SelectionStart
@@ -635,6 +639,8 @@ Friend Class AllLoading
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = Incline.Text.IndexOf(".")
             intCursorPositon = Incline.SelectionStart

@@ -1619,6 +1619,8 @@ Friend Class AllSideF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = Fy.Text.IndexOf(".")
             intCursorPositon = Fy.SelectionStart
@@ -1657,6 +1659,8 @@ Friend Class AllSideF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = Fz.Text.IndexOf(".")
             intCursorPositon = Fz.SelectionStart
@@ -1693,6 +1697,8 @@ Friend Class AllSideF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = Fx.Text.IndexOf(".")
             intCursorPositon = Fx.SelectionStart
@@ -1729,6 +1735,8 @@ Friend Class AllSideF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = CGFX.Text.IndexOf(".")
             intCursorPositon = CGFX.SelectionStart
@@ -1765,6 +1773,8 @@ Friend Class AllSideF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = CGFY.Text.IndexOf(".")
             intCursorPositon = CGFY.SelectionStart
@@ -1801,6 +1811,8 @@ Friend Class AllSideF
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = CGFZ.Text.IndexOf(".")
             intCursorPositon = CGFZ.SelectionStart

@@ -303,6 +303,8 @@ Partial Friend Class ElMotors
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             intDotPosition = BrushlessTM.Text.IndexOf(".")
 
             intCursorPositon = BrushlessTM.SelectionStart
@@ -333,6 +335,8 @@ Partial Friend Class ElMotors
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             intDotPosition = StepperTM.Text.IndexOf(".")
 
             intCursorPositon = StepperTM.SelectionStart
@@ -360,6 +364,8 @@ Partial Friend Class ElMotors
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             intDotPosition = BrushTM.Text.IndexOf(".")
 
             intCursorPositon = BrushTM.SelectionStart
@@ -387,6 +393,8 @@ Partial Friend Class ElMotors
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             intDotPosition = LowServoIM.Text.IndexOf(".")
 
             intCursorPositon = LowServoIM.SelectionStart
@@ -414,6 +422,8 @@ Partial Friend Class ElMotors
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             intDotPosition = HighServoIM.Text.IndexOf(".")
 
             intCursorPositon = HighServoIM.SelectionStart
@@ -441,6 +451,8 @@ Partial Friend Class ElMotors
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             intDotPosition = LowStepIM.Text.IndexOf(".")
 
             intCursorPositon = LowStepIM.SelectionStart
@@ -467,6 +479,8 @@ Partial Friend Class ElMotors
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             intDotPosition = HighStepIM.Text.IndexOf(".")
 
             intCursorPositon = HighStepIM.SelectionStart

@@ -601,6 +601,8 @@ Friend Class ElRod
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             intDotPosition = StrokeLength.Text.IndexOf(".")
             intCursorPositon = StrokeLength.SelectionStart
             If e.KeyCode = Keys.Delete Then
@@ -690,6 +692,8 @@ Friend Class ElRod
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             intDotPosition = PlateTilt.Text.IndexOf(".")
             intCursorPositon = PlateTilt.SelectionStart
             If e.KeyCode = Keys.Delete Then

@@ -973,6 +973,8 @@ Friend Class ElRodOp
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             intDotPosition = Me.BackLashAllowed.Text.IndexOf(".")
             intCursorPositon = Me.BackLashAllowed.SelectionStart
             If e.KeyCode = Keys.Delete Then
@@ -998,6 +1000,8 @@ Friend Class ElRodOp
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             intDotPosition = Me.Deflect.Text.IndexOf(".")
             intCursorPositon = Me.Deflect.SelectionStart
             If e.KeyCode = Keys.Delete Then

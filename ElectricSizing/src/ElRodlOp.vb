@@ -944,6 +944,8 @@ Friend Class ElRodlOp
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             intDotPosition = BackLashAllowed.Text.IndexOf(".")
             intCursorPositon = BackLashAllowed.SelectionStart
             ' Delete raises no KeyPress, so it is handled here. With the caret just before the
@@ -1042,6 +1044,8 @@ Friend Class ElRodlOp
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             intDotPosition = GantryInertia.Text.IndexOf(".")
             intCursorPositon = GantryInertia.SelectionStart
             ' Delete raises no KeyPress, so it is handled here. With the caret just before the

@@ -760,6 +760,8 @@ Friend Class ElRodless
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             intDotPosition = StrokeLength.Text.IndexOf(".")
             intCursorPositon = StrokeLength.SelectionStart
 
@@ -787,6 +789,8 @@ Friend Class ElRodless
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             intDotPosition = Distance.Text.IndexOf(".")
             intCursorPositon = Distance.SelectionStart
 

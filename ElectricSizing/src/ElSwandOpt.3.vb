@@ -426,6 +426,8 @@ Partial Friend Class ElSwandOpt
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
             intDotPosition = PriceAdj.Text.IndexOf(".")
             intCursorPositon = PriceAdj.SelectionStart
 

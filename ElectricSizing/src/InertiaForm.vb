@@ -458,6 +458,8 @@ Friend Class InertiaForm
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = Me.DiameterOut.Text.IndexOf(".")
             intCursorPositon = Me.DiameterOut.SelectionStart
@@ -485,6 +487,8 @@ Friend Class InertiaForm
         intCursorPositon = 0
         intDotPosition = 0
         boolDelete = False
+        boolBackSpace = False
+        boolDot = False
 
         intDotPosition = Me.DiameterIn.Text.IndexOf(".")
         intCursorPositon = Me.DiameterIn.SelectionStart
@@ -509,6 +513,8 @@ Friend Class InertiaForm
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = Me.Length.Text.IndexOf(".")
             intCursorPositon = Me.Length.SelectionStart
@@ -532,6 +538,8 @@ Friend Class InertiaForm
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = Me.Density.Text.IndexOf(".")
             intCursorPositon = Me.Density.SelectionStart

@@ -546,6 +546,8 @@ Friend Class RodMount
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             intDotPosition = RodExtLength.Text.IndexOf(".")
             intCursorPositon = RodExtLength.SelectionStart

@@ -211,6 +211,8 @@ Friend Class SystemSettings
             intCursorPositon = 0
             intDotPosition = 0
             boolDelete = False
+            boolBackSpace = False
+            boolDot = False
 
             'to know dot position
             intDotPosition = Equiv.Text.IndexOf(".")
