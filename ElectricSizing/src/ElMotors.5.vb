@@ -293,7 +293,8 @@ Partial Friend Class ElMotors
     ''' <summary>
     ''' Guards the decimal point when Delete is pressed. If the caret sits just before the dot, the
     ''' key is marked handled and the caret moves one place right, past the dot. With no dot in the
-    ''' text, IndexOf gives -1, which SelectionStart never equals, so only boolDelete is set.
+    ''' text, IndexOf gives -1, which SelectionStart never equals. Any Delete that is let through
+    ''' also sets boolKeyPressed, so TextChanged stores the shortened text.
     ''' </summary>
     Private Sub BrushlessTM_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles BrushlessTM.KeyDown
 
@@ -312,6 +313,8 @@ Partial Friend Class ElMotors
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     BrushlessTM.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
                 ' Set for every Delete, wherever the caret is. intCursorPositon, intDotPosition
                 ' and boolDelete are form fields shared by all six numeric boxes, so they always
@@ -344,6 +347,8 @@ Partial Friend Class ElMotors
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     StepperTM.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
                 boolDelete = True
             End If
@@ -373,6 +378,8 @@ Partial Friend Class ElMotors
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     BrushTM.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
                 boolDelete = True
             End If
@@ -402,6 +409,8 @@ Partial Friend Class ElMotors
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     LowServoIM.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
                 boolDelete = True
             End If
@@ -431,6 +440,8 @@ Partial Friend Class ElMotors
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     HighServoIM.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
                 boolDelete = True
             End If
@@ -460,6 +471,8 @@ Partial Friend Class ElMotors
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     LowStepIM.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
                 boolDelete = True
             End If
@@ -488,6 +501,8 @@ Partial Friend Class ElMotors
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     HighStepIM.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
                 boolDelete = True
             End If

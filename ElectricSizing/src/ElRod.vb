@@ -322,8 +322,9 @@ Friend Class ElRod
 #Region "Stroke Length"
     ''' <summary>
     ''' Typing is the only way this box's text reaches ER.Stroke, because boolKeyPressed is set only
-    ''' by StrokeLength_KeyPress and paste shortcuts are disabled. The flag is cleared before the
-    ''' text is rewritten, so the TextChanged raised by that rewrite only reformats from ER.Stroke.
+    ''' by StrokeLength_KeyPress and by Delete in StrokeLength_KeyDown, and paste shortcuts are
+    ''' disabled. The flag is cleared before the text is rewritten, so the TextChanged raised by
+    ''' that rewrite only reformats from ER.Stroke.
     ''' Example: text "12.500" with the caret at 2, typing "3" gives "123.500", ER.Stroke becomes
     ''' 123.5, and the caret goes back to 3.
     ''' </summary>
@@ -613,6 +614,8 @@ Friend Class ElRod
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     StrokeLength.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
 
                 boolDelete = True
@@ -702,6 +705,8 @@ Friend Class ElRod
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     PlateTilt.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
 
                 boolDelete = True

@@ -954,6 +954,8 @@ Friend Class ElRodlOp
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     BackLashAllowed.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
                 boolDelete = True
             End If
@@ -1054,6 +1056,8 @@ Friend Class ElRodlOp
                 If intCursorPositon = intDotPosition Then
                     e.Handled = True
                     GantryInertia.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
                 boolDelete = True
             End If

@@ -437,6 +437,8 @@ Partial Friend Class ElSwandOpt
                     e.Handled = True
                     ' Delete at the dot moves the caret past it, so the dot itself is not removed.
                     PriceAdj.SelectionStart = intCursorPositon + 1
+                Else
+                    boolKeyPressed = True
                 End If
                 boolDelete = True
             End If
