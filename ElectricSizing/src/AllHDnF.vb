@@ -181,7 +181,9 @@ Friend Class AllHDnF
                 boolNegative = False
 
                 'Check if Value is 0
-                If Val(Fy.Text) = 0 Then
+                If Fy.Text.StartsWith("--") Then
+                    Fy.Text = Fy.Text.Substring(1)
+                ElseIf Val(Fy.Text) = 0 Then
                     ' Setting the text re-enters this handler. This time it takes the "-0.000"
                     ' branch and puts the cursor behind the minus.
                     Fy.Text = "-0.000"
@@ -342,7 +344,9 @@ Friend Class AllHDnF
                 boolNegative = False
 
                 'Check if Value is 0
-                If Val(Fz.Text) = 0 Then
+                If Fz.Text.StartsWith("--") Then
+                    Fz.Text = Fz.Text.Substring(1)
+                ElseIf Val(Fz.Text) = 0 Then
                     Fz.Text = "-0.000"
                 End If
 
@@ -462,7 +466,9 @@ Friend Class AllHDnF
                 boolNegative = False
 
                 'Check if Value is 0
-                If Val(Fx.Text) = 0 Then
+                If Fx.Text.StartsWith("--") Then
+                    Fx.Text = Fx.Text.Substring(1)
+                ElseIf Val(Fx.Text) = 0 Then
                     Fx.Text = "-0.000"
                 End If
 
@@ -582,7 +588,9 @@ Friend Class AllHDnF
                 boolNegative = False
 
                 'Check if Value is 0
-                If Val(CGFX.Text) = 0 Then
+                If CGFX.Text.StartsWith("--") Then
+                    CGFX.Text = CGFX.Text.Substring(1)
+                ElseIf Val(CGFX.Text) = 0 Then
                     CGFX.Text = "-0.000"
                 End If
 
@@ -702,7 +710,9 @@ Friend Class AllHDnF
                 boolNegative = False
 
                 'Check if Value is 0
-                If Val(CGFY.Text) = 0 Then
+                If CGFY.Text.StartsWith("--") Then
+                    CGFY.Text = CGFY.Text.Substring(1)
+                ElseIf Val(CGFY.Text) = 0 Then
                     CGFY.Text = "-0.000"
                 End If
 
@@ -822,7 +832,9 @@ Friend Class AllHDnF
                 boolNegative = False
 
                 'Check if Value is 0
-                If Val(CGFZ.Text) = 0 Then
+                If CGFZ.Text.StartsWith("--") Then
+                    CGFZ.Text = CGFZ.Text.Substring(1)
+                ElseIf Val(CGFZ.Text) = 0 Then
                     CGFZ.Text = "-0.000"
                 End If
 

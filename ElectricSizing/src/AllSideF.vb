@@ -185,6 +185,7 @@ Friend Class AllSideF
                 ' A minus in front of a zero value still gives Val 0, so the text is set to
                 ' "-0.000" to keep the sign visible. A nonzero value such as "-2.500" is stored as
                 ' -2.5, and the text is neither reformatted nor has its caret moved.
+                If Fy.Text.StartsWith("--") Then Fy.Text = Fy.Text.Substring(1)
                 If Val(Fy.Text) = 0 Then Fy.Text = "-0.000"
 
                 MD(WhichSegment).LFD(EditWhichLoad).Force(1) = Val(Fy.Text)
@@ -356,6 +357,7 @@ Friend Class AllSideF
 
                 boolNegative = False
 
+                If Fz.Text.StartsWith("--") Then Fz.Text = Fz.Text.Substring(1)
                 If Val(Fz.Text) = 0 Then Fz.Text = "-0.000"
 
                 MD(WhichSegment).LFD(EditWhichLoad).Force(2) = Val(Fz.Text)
@@ -502,6 +504,7 @@ Friend Class AllSideF
 
                 boolNegative = False
 
+                If Fx.Text.StartsWith("--") Then Fx.Text = Fx.Text.Substring(1)
                 If Val(Fx.Text) = 0 Then Fx.Text = "-0.000"
 
                 MD(WhichSegment).LFD(EditWhichLoad).Force(0) = Val(Fx.Text)
@@ -648,6 +651,7 @@ Friend Class AllSideF
 
                 boolNegative = False
 
+                If CGFX.Text.StartsWith("--") Then CGFX.Text = CGFX.Text.Substring(1)
                 If Val(CGFX.Text) = 0 Then CGFX.Text = "-0.000"
 
                 MD(WhichSegment).LFD(EditWhichLoad).COG(0) = Val(CGFX.Text)
@@ -795,6 +799,7 @@ Friend Class AllSideF
 
                 boolNegative = False
 
+                If CGFY.Text.StartsWith("--") Then CGFY.Text = CGFY.Text.Substring(1)
                 If Val(CGFY.Text) = 0 Then CGFY.Text = "-0.000"
 
                 MD(WhichSegment).LFD(EditWhichLoad).COG(1) = Val(CGFY.Text)
@@ -940,6 +945,7 @@ Friend Class AllSideF
 
                 boolNegative = False
 
+                If CGFZ.Text.StartsWith("--") Then CGFZ.Text = CGFZ.Text.Substring(1)
                 If Val(CGFZ.Text) = 0 Then CGFZ.Text = "-0.000"
 
                 MD(WhichSegment).LFD(EditWhichLoad).COG(2) = Val(CGFZ.Text)

@@ -231,6 +231,7 @@ Friend Class AllVertF
             ' takes the "-0.000" branch.
             If boolNegative Then
                 boolNegative = False
+                If Fy.Text.StartsWith("--") Then Fy.Text = Fy.Text.Substring(1)
                 If Val(Fy.Text) = 0 Then Fy.Text = "-0.000"
 
                 MD(WhichSegment).LFD(EditWhichLoad).Force(1) = Val(Fy.Text)
@@ -340,6 +341,7 @@ Friend Class AllVertF
         Try
             If boolNegative Then
                 boolNegative = False
+                If Fz.Text.StartsWith("--") Then Fz.Text = Fz.Text.Substring(1)
                 If Val(Fz.Text) = 0 Then Fz.Text = "-0.000"
 
                 MD(WhichSegment).LFD(EditWhichLoad).Force(2) = Val(Fz.Text)
@@ -432,6 +434,7 @@ Friend Class AllVertF
         Try
             If boolNegative Then
                 boolNegative = False
+                If Fx.Text.StartsWith("--") Then Fx.Text = Fx.Text.Substring(1)
                 If Val(Fx.Text) = 0 Then Fx.Text = "-0.000"
 
                 MD(WhichSegment).LFD(EditWhichLoad).Force(0) = Val(Fx.Text)
@@ -525,6 +528,7 @@ Friend Class AllVertF
         Try
             If boolNegative Then
                 boolNegative = False
+                If CGFX.Text.StartsWith("--") Then CGFX.Text = CGFX.Text.Substring(1)
                 If Val(CGFX.Text) = 0 Then CGFX.Text = "-0.000"
 
                 MD(WhichSegment).LFD(EditWhichLoad).COG(0) = Val(CGFX.Text)
@@ -617,6 +621,7 @@ Friend Class AllVertF
         Try
             If boolNegative Then
                 boolNegative = False
+                If CGFY.Text.StartsWith("--") Then CGFY.Text = CGFY.Text.Substring(1)
                 If Val(CGFY.Text) = 0 Then CGFY.Text = "-0.000"
 
                 MD(WhichSegment).LFD(EditWhichLoad).COG(1) = Val(CGFY.Text)
@@ -711,6 +716,7 @@ Friend Class AllVertF
         Try
             If boolNegative Then
                 boolNegative = False
+                If CGFZ.Text.StartsWith("--") Then CGFZ.Text = CGFZ.Text.Substring(1)
                 If Val(CGFZ.Text) = 0 Then CGFZ.Text = "-0.000"
 
                 MD(WhichSegment).LFD(EditWhichLoad).COG(2) = Val(CGFZ.Text)

@@ -399,6 +399,7 @@ Friend Class ElRodlOp
         Try
             If boolNegative Then
                 boolNegative = False
+                If GantryInertia.Text.StartsWith("--") Then GantryInertia.Text = GantryInertia.Text.Substring(1)
                 If Val(GantryInertia.Text) = 0 Then GantryInertia.Text = "-0.000"
                 ER.Gantry(5) = Val(GantryInertia.Text)
             Else

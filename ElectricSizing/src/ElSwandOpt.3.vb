@@ -541,6 +541,7 @@ Partial Friend Class ElSwandOpt
                 boolNegative = False
                 ' Val reads "-" and "-0.000" as 0, and formatting 0 would lose the sign. So the
                 ' text stays "-0.000" until a digit is typed.
+                If PriceAdj.Text.StartsWith("--") Then PriceAdj.Text = PriceAdj.Text.Substring(1)
                 If Val(PriceAdj.Text) = 0 Then PriceAdj.Text = "-0.000"
                 ER.SpecialPrice = Val(PriceAdj.Text)
 
