@@ -288,7 +288,7 @@ Friend Class AllHDnF
                 ElseIf intCursorPositon = 0 And Val(Fy.Text) = 0 Then
                     'If string value is 0 and cursor is at beginning, move cursor to the end of the string
                     Fy.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(Fy.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(Fy.Text) = 0 Then
                     'If string value is only one integer, and cursor is between 0 and "."
                     'Move cursor one digin to the right
                     Fy.SelectionStart = 2
@@ -421,7 +421,7 @@ Friend Class AllHDnF
                 ElseIf intCursorPositon = 0 And Val(Fz.Text) = 0 Then
                     'If string value is 0 and cursor is at beginning, move cursor to the end of the string
                     Fz.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(Fz.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(Fz.Text) = 0 Then
                     'If string value is only one integer, and cursor is between 0 and "."
                     'Move cursor one digin to the right
                     Fz.SelectionStart = 2
@@ -543,7 +543,7 @@ Friend Class AllHDnF
                 ElseIf intCursorPositon = 0 And Val(Fx.Text) = 0 Then
                     'If string value is 0 and cursor is at beginning, move cursor to the end of the string
                     Fx.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(Fx.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(Fx.Text) = 0 Then
                     'If string value is only one integer, and cursor is between 0 and "."
                     'Move cursor one digin to the right
                     Fx.SelectionStart = 2
@@ -665,7 +665,7 @@ Friend Class AllHDnF
                 ElseIf intCursorPositon = 0 And Val(CGFX.Text) = 0 Then
                     'If string value is 0 and cursor is at beginning, move cursor to the end of the string
                     CGFX.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(CGFX.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(CGFX.Text) = 0 Then
                     'If string value is only one integer, and cursor is between 0 and "."
                     'Move cursor one digin to the right
                     CGFX.SelectionStart = 2
@@ -786,7 +786,7 @@ Friend Class AllHDnF
                 ElseIf intCursorPositon = 0 And Val(CGFY.Text) = 0 Then
                     'If string value is 0 and cursor is at beginning, move cursor to the end of the string
                     CGFY.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(CGFY.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(CGFY.Text) = 0 Then
                     'If string value is only one integer, and cursor is between 0 and "."
                     'Move cursor one digin to the right
                     CGFY.SelectionStart = 2
@@ -909,7 +909,7 @@ Friend Class AllHDnF
                 ElseIf intCursorPositon = 0 And Val(CGFZ.Text) = 0 Then
                     'If string value is 0 and cursor is at beginning, move cursor to the end of the string
                     CGFZ.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(CGFZ.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(CGFZ.Text) = 0 Then
                     'If string value is only one integer, and cursor is between 0 and "."
                     'Move cursor one digin to the right
                     CGFZ.SelectionStart = 2

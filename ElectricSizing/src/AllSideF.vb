@@ -285,9 +285,9 @@ Friend Class AllSideF
                     ' 0 takes a 5 as "05.000", which becomes "5.000".
                     Fy.SelectionStart = 1
 
-                ElseIf intCursorPositon = 1 And Val(Fy.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(Fy.Text) = 0 Then
 
-                    ' With a zero or negative value, position 1 is skipped. "-0.000" with the
+                    ' With a zero value, position 1 is skipped. "-0.000" with the
                     ' caret after the minus takes a 5 as "-05.000", which is shown as "-5.000".
                     Fy.SelectionStart = 2
 
@@ -437,7 +437,7 @@ Friend Class AllSideF
 
                     Fz.SelectionStart = 1
 
-                ElseIf intCursorPositon = 1 And Val(Fz.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(Fz.Text) = 0 Then
 
                     Fz.SelectionStart = 2
 
@@ -584,7 +584,7 @@ Friend Class AllSideF
 
                     Fx.SelectionStart = 1
 
-                ElseIf intCursorPositon = 1 And Val(Fx.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(Fx.Text) = 0 Then
 
                     Fx.SelectionStart = 2
 
@@ -732,7 +732,7 @@ Friend Class AllSideF
 
                     CGFX.SelectionStart = 1
 
-                ElseIf intCursorPositon = 1 And Val(CGFX.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(CGFX.Text) = 0 Then
 
                     CGFX.SelectionStart = 2
 
@@ -878,7 +878,7 @@ Friend Class AllSideF
 
                     CGFY.SelectionStart = 1
 
-                ElseIf intCursorPositon = 1 And Val(CGFY.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(CGFY.Text) = 0 Then
 
                     CGFY.SelectionStart = 2
 
@@ -1025,7 +1025,7 @@ Friend Class AllSideF
 
                     CGFZ.SelectionStart = 1
 
-                ElseIf intCursorPositon = 1 And Val(CGFZ.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(CGFZ.Text) = 0 Then
 
                     CGFZ.SelectionStart = 2
 

@@ -299,7 +299,7 @@ Friend Class AllVertF
                     e.Handled = True
                 ElseIf intCursorPositon = 0 And Val(Fy.Text) = 0 Then
                     Fy.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(Fy.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(Fy.Text) = 0 Then
                     Fy.SelectionStart = 2
                 End If
 
@@ -397,7 +397,7 @@ Friend Class AllVertF
                     e.Handled = True
                 ElseIf intCursorPositon = 0 And Val(Fz.Text) = 0 Then
                     Fz.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(Fz.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(Fz.Text) = 0 Then
                     Fz.SelectionStart = 2
                 End If
 
@@ -490,7 +490,7 @@ Friend Class AllVertF
                     e.Handled = True
                 ElseIf intCursorPositon = 0 And Val(Fx.Text) = 0 Then
                     Fx.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(Fx.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(Fx.Text) = 0 Then
                     Fx.SelectionStart = 2
                 End If
 
@@ -584,7 +584,7 @@ Friend Class AllVertF
                     e.Handled = True
                 ElseIf intCursorPositon = 0 And Val(CGFX.Text) = 0 Then
                     CGFX.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(CGFX.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(CGFX.Text) = 0 Then
                     CGFX.SelectionStart = 2
                 End If
 
@@ -678,7 +678,7 @@ Friend Class AllVertF
                     e.Handled = True
                 ElseIf intCursorPositon = 0 And Val(CGFY.Text) = 0 Then
                     CGFY.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(CGFY.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(CGFY.Text) = 0 Then
                     CGFY.SelectionStart = 2
                 End If
 
@@ -773,7 +773,7 @@ Friend Class AllVertF
                     e.Handled = True
                 ElseIf intCursorPositon = 0 And Val(CGFZ.Text) = 0 Then
                     CGFZ.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(CGFZ.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(CGFZ.Text) = 0 Then
                     CGFZ.SelectionStart = 2
                 End If
 

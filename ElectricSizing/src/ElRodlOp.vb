@@ -462,7 +462,7 @@ Friend Class ElRodlOp
                     e.Handled = True
                 ElseIf intCursorPositon = 0 And Val(GantryInertia.Text) = 0 Then
                     GantryInertia.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(GantryInertia.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(GantryInertia.Text) = 0 Then
                     GantryInertia.SelectionStart = 2
                 End If
             ElseIf boolIsBackSpace Then

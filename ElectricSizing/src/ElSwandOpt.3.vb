@@ -487,7 +487,7 @@ Partial Friend Class ElSwandOpt
                     ' On a zero value, the caret is moved past the leading 0 so the digit replaces
                     ' it: typing 5 gives "05.000", then "5.000".
                     PriceAdj.SelectionStart = 1
-                ElseIf intCursorPositon = 1 And Val(PriceAdj.Text) <= 0 Then
+                ElseIf intCursorPositon = 1 And Val(PriceAdj.Text) = 0 Then
                     ' Same idea for "-0.000": typing 5 becomes "-05.000", then "-5.000".
                     PriceAdj.SelectionStart = 2
                 End If
