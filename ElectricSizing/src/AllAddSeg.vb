@@ -531,8 +531,8 @@ Friend Class AllAddSeg
                 If ElapsedTime.SelectionLength = 0 Then
                     ElapsedTime.Focus()
                     ElapsedTime.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -564,8 +564,8 @@ Friend Class AllAddSeg
                 If FinalVel.SelectionLength = 0 Then
                     FinalVel.Focus()
                     FinalVel.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -596,8 +596,8 @@ Friend Class AllAddSeg
                 If FinalDist.SelectionLength = 0 Then
                     FinalDist.Focus()
                     FinalDist.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -628,8 +628,8 @@ Friend Class AllAddSeg
                 If AccDecel.SelectionLength = 0 Then
                     AccDecel.Focus()
                     AccDecel.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

@@ -1463,8 +1463,8 @@ Friend Class AllBasPrf
                 If MoveDistance.SelectionLength = 0 Then
                     MoveDistance.Focus()
                     MoveDistance.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1502,8 +1502,8 @@ Friend Class AllBasPrf
                 If MaxVel.SelectionLength = 0 Then
                     MaxVel.Focus()
                     MaxVel.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1541,8 +1541,8 @@ Friend Class AllBasPrf
                 If ConstantVel.SelectionLength = 0 Then
                     ConstantVel.Focus()
                     ConstantVel.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1581,8 +1581,8 @@ Friend Class AllBasPrf
                 If AccDecTime.SelectionLength = 0 Then
                     AccDecTime.Focus()
                     AccDecTime.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1620,8 +1620,8 @@ Friend Class AllBasPrf
                 If MoveTime.SelectionLength = 0 Then
                     MoveTime.Focus()
                     MoveTime.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

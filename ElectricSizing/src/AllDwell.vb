@@ -227,8 +227,8 @@ Friend Class AllDwell
                 If DwellTime.SelectionLength = 0 Then
                     DwellTime.Focus()
                     DwellTime.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

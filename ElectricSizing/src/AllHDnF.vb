@@ -1012,8 +1012,8 @@ Friend Class AllHDnF
                 If BrDescription.SelectionLength = 0 Then
                     BrDescription.Focus()
                     BrDescription.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1060,8 +1060,8 @@ Friend Class AllHDnF
                 If Fy.SelectionLength = 0 Then
                     Fy.Focus()
                     Fy.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1101,8 +1101,8 @@ Friend Class AllHDnF
                 If Fz.SelectionLength = 0 Then
                     Fz.Focus()
                     Fz.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1142,8 +1142,8 @@ Friend Class AllHDnF
                 If Fx.SelectionLength = 0 Then
                     Fx.Focus()
                     Fx.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1183,8 +1183,8 @@ Friend Class AllHDnF
                 If CGFX.SelectionLength = 0 Then
                     CGFX.Focus()
                     CGFX.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1224,8 +1224,8 @@ Friend Class AllHDnF
                 If CGFY.SelectionLength = 0 Then
                     CGFY.Focus()
                     CGFY.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1265,8 +1265,8 @@ Friend Class AllHDnF
                 If CGFZ.SelectionLength = 0 Then
                     CGFZ.Focus()
                     CGFZ.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

@@ -959,8 +959,8 @@ Friend Class AllHUpF
                 If BrDescription.SelectionLength = 0 Then
                     BrDescription.Focus()
                     BrDescription.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1006,8 +1006,8 @@ Friend Class AllHUpF
                 If Fy.SelectionLength = 0 Then
                     Fy.Focus()
                     Fy.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1046,8 +1046,8 @@ Friend Class AllHUpF
                 If Fz.SelectionLength = 0 Then
                     Fz.Focus()
                     Fz.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1086,8 +1086,8 @@ Friend Class AllHUpF
                 If Fx.SelectionLength = 0 Then
                     Fx.Focus()
                     Fx.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1125,8 +1125,8 @@ Friend Class AllHUpF
                 If CGFX.SelectionLength = 0 Then
                     CGFX.Focus()
                     CGFX.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1164,8 +1164,8 @@ Friend Class AllHUpF
                 If CGFY.SelectionLength = 0 Then
                     CGFY.Focus()
                     CGFY.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1204,8 +1204,8 @@ Friend Class AllHUpF
                     CGFZ.Focus()
                     CGFZ.SelectAll()
 
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

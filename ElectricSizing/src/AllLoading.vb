@@ -441,8 +441,8 @@ Friend Class AllLoading
                 If InclineRod.SelectionLength = 0 Then
                     InclineRod.Focus()
                     InclineRod.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -587,8 +587,8 @@ Friend Class AllLoading
                 If ActuatorTilt.SelectionLength = 0 Then
                     ActuatorTilt.Focus()
                     ActuatorTilt.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -728,8 +728,8 @@ Friend Class AllLoading
                 If Incline.SelectionLength = 0 Then
                     Incline.Focus()
                     Incline.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

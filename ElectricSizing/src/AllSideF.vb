@@ -1186,9 +1186,9 @@ Friend Class AllSideF
                     BrDescription.Focus()
                     BrDescription.SelectAll()
 
-                    boolFocused = True
 
                 End If
+                boolFocused = True
 
             Else
 
@@ -1257,9 +1257,9 @@ Friend Class AllSideF
                     Fy.Focus()
                     Fy.SelectAll()
 
-                    boolFocused = True
 
                 End If
+                boolFocused = True
 
             Else
 
@@ -1322,9 +1322,9 @@ Friend Class AllSideF
                     Fz.Focus()
                     Fz.SelectAll()
 
-                    boolFocused = True
 
                 End If
+                boolFocused = True
 
             Else
 
@@ -1387,9 +1387,9 @@ Friend Class AllSideF
                     Fx.Focus()
                     Fx.SelectAll()
 
-                    boolFocused = True
 
                 End If
+                boolFocused = True
 
             Else
 
@@ -1452,9 +1452,9 @@ Friend Class AllSideF
                     CGFX.Focus()
                     CGFX.SelectAll()
 
-                    boolFocused = True
 
                 End If
+                boolFocused = True
 
             Else
 
@@ -1517,9 +1517,9 @@ Friend Class AllSideF
                     CGFY.Focus()
                     CGFY.SelectAll()
 
-                    boolFocused = True
 
                 End If
+                boolFocused = True
 
             Else
 
@@ -1582,9 +1582,9 @@ Friend Class AllSideF
                     CGFZ.Focus()
                     CGFZ.SelectAll()
 
-                    boolFocused = True
 
                 End If
+                boolFocused = True
 
             Else
 

@@ -871,8 +871,8 @@ Friend Class AllVertF
                 If BrDescription.SelectionLength = 0 Then
                     BrDescription.Focus()
                     BrDescription.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -914,8 +914,8 @@ Friend Class AllVertF
                 If Fy.SelectionLength = 0 Then
                     Fy.Focus()
                     Fy.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -953,8 +953,8 @@ Friend Class AllVertF
                 If Fz.SelectionLength = 0 Then
                     Fz.Focus()
                     Fz.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -993,8 +993,8 @@ Friend Class AllVertF
                 If Fx.SelectionLength = 0 Then
                     Fx.Focus()
                     Fx.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1033,8 +1033,8 @@ Friend Class AllVertF
                 If CGFX.SelectionLength = 0 Then
                     CGFX.Focus()
                     CGFX.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1072,8 +1072,8 @@ Friend Class AllVertF
                 If CGFY.SelectionLength = 0 Then
                     CGFY.Focus()
                     CGFY.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1111,8 +1111,8 @@ Friend Class AllVertF
                 If CGFZ.SelectionLength = 0 Then
                     CGFZ.Focus()
                     CGFZ.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

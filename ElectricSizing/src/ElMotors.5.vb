@@ -589,8 +589,8 @@ Partial Friend Class ElMotors
 
                     StepperTM.Focus()
                     StepperTM.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -629,8 +629,8 @@ Partial Friend Class ElMotors
 
                     BrushTM.Focus()
                     BrushTM.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -671,8 +671,8 @@ Partial Friend Class ElMotors
 
                     LowServoIM.Focus()
                     LowServoIM.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -713,8 +713,8 @@ Partial Friend Class ElMotors
 
                     HighServoIM.Focus()
                     HighServoIM.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -756,8 +756,8 @@ Partial Friend Class ElMotors
 
                     LowStepIM.Focus()
                     LowStepIM.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -798,8 +798,8 @@ Partial Friend Class ElMotors
 
                     HighStepIM.Focus()
                     HighStepIM.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

@@ -756,9 +756,9 @@ Friend Class ElMount
 
                     TNuts.Focus()
                     TNuts.SelectAll()
-                    boolFocused = True
 
                 End If
+                boolFocused = True
             Else
 
                 boolFocused = True
@@ -805,9 +805,9 @@ Friend Class ElMount
 
                     MP.Focus()
                     MP.SelectAll()
-                    boolFocused = True
 
                 End If
+                boolFocused = True
             Else
 
                 boolFocused = True
@@ -853,9 +853,9 @@ Friend Class ElMount
 
                     TS.Focus()
                     TS.SelectAll()
-                    boolFocused = True
 
                 End If
+                boolFocused = True
             Else
 
                 boolFocused = True

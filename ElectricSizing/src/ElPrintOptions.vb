@@ -479,8 +479,8 @@ Friend Class ElPrintOptions
                 If HowMany.SelectionLength = 0 Then
                     HowMany.Focus()
                     HowMany.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

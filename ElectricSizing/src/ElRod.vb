@@ -665,8 +665,8 @@ Friend Class ElRod
                     If StrokeLength.SelectionLength = 0 Then
                         StrokeLength.Focus()
                         StrokeLength.SelectAll()
-                        boolFocused = True
                     End If
+                    boolFocused = True
                 Else
                     boolFocused = True
                 End If
@@ -742,8 +742,8 @@ Friend Class ElRod
                 If PlateTilt.SelectionLength = 0 Then
                     PlateTilt.Focus()
                     PlateTilt.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

@@ -940,8 +940,8 @@ Friend Class ElRodOp
                 If Me.BackLashAllowed.SelectionLength = 0 Then
                     Me.BackLashAllowed.Focus()
                     Me.BackLashAllowed.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1041,8 +1041,8 @@ Friend Class ElRodOp
                 If Me.Deflect.SelectionLength = 0 Then
                     Me.Deflect.Focus()
                     Me.Deflect.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

@@ -988,8 +988,8 @@ Friend Class ElRodlOp
                 If BackLashAllowed.SelectionLength = 0 Then
                     BackLashAllowed.Focus()
                     BackLashAllowed.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -1022,8 +1022,8 @@ Friend Class ElRodlOp
                 If GantryInertia.SelectionLength = 0 Then
                     GantryInertia.Focus()
                     GantryInertia.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

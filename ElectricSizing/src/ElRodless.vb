@@ -845,8 +845,8 @@ Friend Class ElRodless
                     If StrokeLength.SelectionLength = 0 Then
                         StrokeLength.Focus()
                         StrokeLength.SelectAll()
-                        boolFocused = True
                     End If
+                    boolFocused = True
                 Else
                     boolFocused = True
                 End If
@@ -885,8 +885,8 @@ Friend Class ElRodless
                     If Distance.SelectionLength = 0 Then
                         Distance.Focus()
                         Distance.SelectAll()
-                        boolFocused = True
                     End If
+                    boolFocused = True
                 Else
                     boolFocused = True
                 End If

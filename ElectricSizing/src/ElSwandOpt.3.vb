@@ -408,8 +408,8 @@ Partial Friend Class ElSwandOpt
                 If PriceAdj.SelectionLength = 0 Then
                     PriceAdj.Focus()
                     PriceAdj.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

@@ -580,8 +580,8 @@ Friend Class InertiaForm
                 If Me.Density.SelectionLength = 0 Then
                     Me.Density.Focus()
                     Me.Density.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -621,8 +621,8 @@ Friend Class InertiaForm
                 If Me.DiameterIn.SelectionLength = 0 Then
                     Me.DiameterIn.Focus()
                     Me.DiameterIn.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -660,8 +660,8 @@ Friend Class InertiaForm
                 If Me.Length.SelectionLength = 0 Then
                     Me.Length.Focus()
                     Me.Length.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -699,8 +699,8 @@ Friend Class InertiaForm
                 If Me.DiameterOut.SelectionLength = 0 Then
                     Me.DiameterOut.Focus()
                     Me.DiameterOut.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

@@ -588,8 +588,8 @@ Friend Class RodMount
                 If RodExtLength.SelectionLength = 0 Then
                     RodExtLength.Focus()
                     RodExtLength.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

@@ -129,8 +129,8 @@ Friend Class SizingOptions
                 If Me.FirstSoMany.SelectionLength = 0 Then
                     Me.FirstSoMany.Focus()
                     Me.FirstSoMany.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -406,8 +406,8 @@ Friend Class SizingOptions
                 If Me.OptInertia.SelectionLength = 0 Then
                     Me.OptInertia.Focus()
                     Me.OptInertia.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

@@ -276,8 +276,8 @@ Friend Class SystemSettings
                 If Equiv.SelectionLength = 0 Then
                     Equiv.Focus()
                     Equiv.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If
@@ -344,8 +344,8 @@ Friend Class SystemSettings
                 If Monetary.SelectionLength = 0 Then
                     Monetary.Focus()
                     Monetary.SelectAll()
-                    boolFocused = True
                 End If
+                boolFocused = True
             Else
                 boolFocused = True
             End If

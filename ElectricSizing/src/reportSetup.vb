@@ -173,8 +173,8 @@ Friend Class reportSetup
 				If txtCustomer.SelectionLength = 0 Then
 					txtCustomer.Focus()
 					txtCustomer.SelectAll()
-					boolFocused = True
 				End If
+				boolFocused = True
 			Else
 				boolFocused = True
 			End If
@@ -210,8 +210,8 @@ Friend Class reportSetup
 				If txtDescript.SelectionLength = 0 Then
 					txtDescript.Focus()
 					txtDescript.SelectAll()
-					boolFocused = True
 				End If
+				boolFocused = True
 			Else
 				boolFocused = True
 			End If
@@ -246,8 +246,8 @@ Friend Class reportSetup
 				If txtDistributor.SelectionLength = 0 Then
 					txtDistributor.Focus()
 					txtDistributor.SelectAll()
-					boolFocused = True
 				End If
+				boolFocused = True
 			Else
 				boolFocused = True
 			End If
@@ -282,8 +282,8 @@ Friend Class reportSetup
 				If txtEngineer.SelectionLength = 0 Then
 					txtEngineer.Focus()
 					txtEngineer.SelectAll()
-					boolFocused = True
 				End If
+				boolFocused = True
 			Else
 				boolFocused = True
 			End If
