@@ -358,4 +358,54 @@ Public Class FormsTests
         Assert.StartsWith("Contact Technical Sales", Sizing.lblOutcome.Text)
         Sizing.Close()
     End Sub
+    <Fact>
+    Public Sub SettingsOpenOnTheStoredExchangeRateAndCurrency()
+        UserSettings.Equiv = 1.25
+        UserSettings.Monetary = "Euro"
+        Dim Settings As New SystemSettings
+        Settings.Show()
+        Application.DoEvents()
+        Assert.Equal("1.250", Settings.Equiv.Text)
+        Assert.Equal("Euro", Settings.Monetary.Text)
+        Settings.Close()
+        Assert.Equal(1.25!, UserSettings.Equiv)
+        UserSettings.Equiv = 1
+        UserSettings.Monetary = "US Dollar"
+    End Sub
+
+    <Fact>
+    Public Sub InertiaOfASolidCylinderIsTheHollowOnesWithNoBore()
+        NewJob(1, True)
+        Dim Inertia As New InertiaForm
+        Inertia.Show()
+        Application.DoEvents()
+        Inertia.DiameterOut.Text = "2"
+        Inertia.DiameterIn.Text = "1"
+        Inertia.Length.Text = "10"
+        Inertia.Density.Text = "0.284"
+        Inertia.Calc.PerformClick()
+        Dim Hollow As Single = ER.Gantry(5)
+        Inertia = New InertiaForm
+        Inertia.Show()
+        Application.DoEvents()
+        Inertia.DiameterIn.Text = "0"
+        Inertia.Calc.PerformClick()
+        ' pi x 0.284 x 10 x (4 - 1) x (4 + 1) / 2, and with no bore pi x 0.284 x 10 x 4 x 4 / 2.
+        Assert.Equal(66.92, Hollow, 2)
+        Assert.Equal(71.38, ER.Gantry(5), 2)
+    End Sub
+
+    <Fact>
+    Public Sub RodMountBringsBackASavedFrontTrunnion()
+        PrintTests.SizedRodJob()
+        ER.Front = 2
+        Dim Mount As New RodMount
+        Mount.Show()
+        Application.DoEvents()
+        Assert.True(Mount.FrontTrunnion.Checked)
+        Assert.False(Mount.Front.Checked)
+        Assert.Equal(2, ER.Front)
+        Mount.Close()
+    End Sub
+
 End Class
