@@ -35,7 +35,7 @@ Partial Class SizingOptions
         Me.Done = New System.Windows.Forms.Button
         Me.OptInertia = New System.Windows.Forms.TextBox
         Me.OptTorque = New System.Windows.Forms.TextBox
-        Me.FirstSoMany = New System.Windows.Forms.TextBox
+        Me.FirstSoMany = New System.Windows.Forms.TextBox With {.Text = "25"}
         Me.DisplayItems = New System.Windows.Forms.CheckBox
         Me.Frame2 = New System.Windows.Forms.Panel
         Me.fpNoSpecials = New System.Windows.Forms.CheckBox
@@ -101,7 +101,6 @@ Partial Class SizingOptions
         Me.FirstSoMany.ShortcutsEnabled = False
         Me.FirstSoMany.Size = New System.Drawing.Size(50, 20)
         Me.FirstSoMany.TabIndex = 2
-        Me.FirstSoMany.Text = "25"
         Me.ToolTip1.SetToolTip(Me.FirstSoMany, "Matching Actuators")
         '
         'DisplayItems
