@@ -299,8 +299,9 @@ Friend Class AllAdvPrf
                     For Si = 0 To PrData.Items.Count - 1
                         PrData.Items.Item(Si).Selected = False
                         PrData.Items(Si).Focused = False
-                        MD(PD.WhatSeries(Si)).SelSegs = False
+                        MD(PD.WhatSeries(Si + 1)).SelSegs = False
                     Next Si
+                    NoSelSegs = 0
                 End If
                 ' The menu opens on a right click whether or not rows are selected. The menu
                 ' actions check the selection themselves.
@@ -312,8 +313,9 @@ Friend Class AllAdvPrf
                     For dd = 0 To PrData.Items.Count - 1
                         PrData.Items(dd).Selected = False
                         PrData.Items(dd).Focused = False
-                        MD(PD.WhatSeries(dd)).SelSegs = False
+                        MD(PD.WhatSeries(dd + 1)).SelSegs = False
                     Next dd
+                    NoSelSegs = 0
                 End If
             End If
         Catch ex As Exception
@@ -1107,7 +1109,8 @@ Friend Class AllAdvPrf
                     WarnMotion.Visible = False
                 End If
 
-                ' FromGraph is True only while PrData_Click runs on behalf of a chart click.
+                ' FromGraph is True only while PrData_Click runs on behalf of a chart click, so it
+                ' keeps the ChosenItem set here.
                 FromGraph = True
 
                 ' List row ii - 1 shows point ii. The counter is shifted back before the loop
@@ -1142,6 +1145,7 @@ Friend Class AllAdvPrf
                     WarnMotion.Visible = False
                 End If
 
+                FromGraph = True
                 For ii = 1 To PD.Numpoints
                     'to get the number of segments
                     If PD.WhatSeries(ii) = (eventArgs.series - 1) / 2 Then
@@ -1159,6 +1163,7 @@ Friend Class AllAdvPrf
                     End If
                 Next ii
                 PrData.Refresh()
+                FromGraph = False
 
                 'in the if condition if the user click a lable the
                 'corresponding data in the list will highlighted
@@ -1215,7 +1220,7 @@ Friend Class AllAdvPrf
 
             If mouseButtonClicked = 1 Then
 
-                ChosenItem = PrData.SelectedItems.Item(0)
+                If Not FromGraph Then ChosenItem = PrData.SelectedItems.Item(0)
                 GotOne = True
 
                 'starts to do formating and change the colors of selected and non selected elements
@@ -1224,7 +1229,7 @@ Friend Class AllAdvPrf
                     XY = Val(ChosenItem.Text)
                     'selecting the data in 2-d graph while selecting the data in velocity profile
                     'makes transparent selected element
-                    PrData.FocusedItem.Focused = False
+                    If PrData.FocusedItem IsNot Nothing Then PrData.FocusedItem.Focused = False
 
                     'by clicking the lists the corresponding line segments will change color
                     If MD(PD.WhatSeries(XY)).SelSegs = True Then
@@ -1462,7 +1467,7 @@ Friend Class AllAdvPrf
 
 
             LoadProfile()
-            PrData.FocusedItem.Focused = False
+            If PrData.FocusedItem IsNot Nothing Then PrData.FocusedItem.Focused = False
             PrData.Refresh()
             GotOne = False
         Catch ex As Exception
@@ -1484,6 +1489,7 @@ Friend Class AllAdvPrf
             Dim Mtion As MotionData
             Dim QQQ As Short
             Dim AddMotion As Short
+            Dim Shifted As Short
 
 
             ' Checking to see if one is selected to breakapart
@@ -1497,7 +1503,9 @@ Friend Class AllAdvPrf
             If AnySelected Then
                 III = MsgBox(FailedMessages(48), MsgBoxStyle.OkCancel)
                 If III = MsgBoxResult.Ok Then
-                    For III = 0 To NumberMotions
+                    ' NumberMotions grows as profiles break apart, so the bound is read on every pass.
+                    III = 0
+                    Do While III <= NumberMotions
                         AddMotion = 0
                         If MD(III).IsProfile And MD(III).SelSegs Then
                             'rearanging the profiles
@@ -1524,11 +1532,14 @@ Friend Class AllAdvPrf
 
                             '--------------create first Segment-----------------------
                             'search for the proper MoveNo for this segmet
-                            MoveNo = 1
-                            ' Finds the first PD point recorded for motion III.
-                            While PD.WhatSeries(MoveNo) <> III
+                            MoveNo = MoveNo + 1
+                            ' Finds the first PD point recorded for motion III. PD still holds the
+                            ' indices from before this pass, and the profiles broken apart so far have
+                            ' moved it up by Shifted places; the search starts after their points.
+                            While PD.WhatSeries(MoveNo) <> III - Shifted
                                 MoveNo = MoveNo + 1
                             End While
+                            Shifted = Shifted + AddMotion - 1
 
                             MD(III).Limiter = 2
                             MD(III).IsProfile = False
@@ -1571,8 +1582,9 @@ Friend Class AllAdvPrf
                                 PD.WhatSeries(MoveNo) = III
                             End If
                         End If
-                    Next III
-                    PrData.FocusedItem.Focused = False
+                        III = III + 1
+                    Loop
+                    If PrData.FocusedItem IsNot Nothing Then PrData.FocusedItem.Focused = False
                     ' Selections are cleared because motion indices in MD have moved.
                     For III = 0 To NumberMotions
                         MD(III).SelSegs = False
@@ -1785,7 +1797,7 @@ Friend Class AllAdvPrf
 
                         'finally reload the profile
                         LoadProfile()
-                        PrData.FocusedItem.Focused = False
+                        If PrData.FocusedItem IsNot Nothing Then PrData.FocusedItem.Focused = False
                         PrData.Refresh()
                     Else
                         ff = MsgBox(FailedMessages(49))
@@ -1911,8 +1923,9 @@ Friend Class AllAdvPrf
             For ssz = 0 To PrData.Items.Count - 1
                 PrData.Items.Item(ssz).Selected = False
                 PrData.Items(ssz).Focused = False
-                MD(PD.WhatSeries(ssz)).SelSegs = False
+                MD(PD.WhatSeries(ssz + 1)).SelSegs = False
             Next ssz
+            NoSelSegs = 0
         Catch ex As Exception
             report_error("AllAdvPrf.RefreshAllListMsChart", "Exception", "Exception: " & ex.ToString)
         End Try
