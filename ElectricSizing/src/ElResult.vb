@@ -734,9 +734,11 @@ Friend Class ElResult
 					WhyNoGood.Visible = True
 					ELNonMatches.Visible = True
 					ELMatches.Visible = False
-					ELNonMatches.FocusedItem = ELNonMatches.Items.Item(0)
-					ELNonMatches.Items(0).Selected = True
-					ELNonMatches_Click(ELNonMatches, New System.EventArgs())
+					If ELNonMatches.Items.Count > 0 Then
+						ELNonMatches.FocusedItem = ELNonMatches.Items.Item(0)
+						ELNonMatches.Items(0).Selected = True
+						ELNonMatches_Click(ELNonMatches, New System.EventArgs())
+					End If
 				Else
 					ELMatches.Visible = True
 					ELNonMatches.Visible = False
@@ -754,7 +756,7 @@ Friend Class ElResult
 					
 					' After the loop Count is MatchedActuators + 1. The row chosen before is
 					' reselected by its saved index in ELMatches.
-					If Count >= 0 And ER.ActuatorSelected <= ELMatches.Items.Count Then
+					If Count >= 0 And ER.ActuatorSelected >= 0 And ER.ActuatorSelected < ELMatches.Items.Count Then
 						ELMatches.FocusedItem = ELMatches.Items.Item(ER.ActuatorSelected)
 						ELMatches.Items(ER.ActuatorSelected).Selected = True
 						
@@ -804,9 +806,11 @@ Friend Class ElResult
 					WhyNoGood.Visible = True
 					ELNonMatches.Visible = True
 					ELMatches.Visible = False
-					ELNonMatches.FocusedItem = ELNonMatches.Items.Item(0)
-					ELNonMatches.Items(0).Selected = True
-					ELNonMatches_Click(ELNonMatches, New System.EventArgs())
+					If ELNonMatches.Items.Count > 0 Then
+						ELNonMatches.FocusedItem = ELNonMatches.Items.Item(0)
+						ELNonMatches.Items(0).Selected = True
+						ELNonMatches_Click(ELNonMatches, New System.EventArgs())
+					End If
 				Else
 					ViewNoMatch.Visible = True
 					ViewMatching.Visible = False
@@ -820,21 +824,21 @@ Friend Class ElResult
 					
 					ELMatches_Click(ELMatches, New System.EventArgs())
 				End If
-				' NumPassed ends as one plus the number of Passed = True entries before the DD
-				' entry whose ConfigString equals ER.LatestAct, and it is used as the row index in
+				' NumPassed ends as the number of Passed = True entries before the DD
+				' entry whose ConfigString equals the trimmed ER.LatestAct, and it is the row index in
 				' ELMatches. If no entry matches, Count ends at MatchedActuators + 1. When the
 				' match sits at a DD index below FirstSoMany, that row is selected, CurrentScreen
 				' is set to 80, exitform is set, and AllReport opens.
-				NumPassed = 1 ' to find the index of the latest selected
+				NumPassed = 0 ' to find the index of the latest selected
 				For Count = 0 To MatchedActuators
-					If DD(Count).ConfigString = ER.LatestAct And DD(Count).Passed = True Then
+					If DD(Count).ConfigString = Trim(ER.LatestAct) And DD(Count).Passed = True Then
 						Exit For
 					ElseIf DD(Count).Passed = True Then 
 						NumPassed = NumPassed + 1
 					End If
 				Next Count
 				' want to not select anything unless needed, go to accuracy if failed, offer extrapolation option
-				If Count >= 0 And Count < UserSettings.FirstSoMany Then ' found the latest choice on excess screen AND on list of possible latests
+				If Count <= MatchedActuators And Count < UserSettings.FirstSoMany Then ' found the latest choice on excess screen AND on list of possible latests
 					'show as selected but not highligted then move to extrap screen
 					ELMatches.FocusedItem = ELMatches.Items.Item(NumPassed)
 					ELMatches.Items(NumPassed).Selected = True
@@ -916,6 +920,12 @@ Friend Class ElResult
 			
 		Catch excep As System.Exception
 			report_error("ElResults.ElResult_Load", "Exception", "Exception: " & excep.ToString)
+			' The window and the flags set at the start are given back, as at the end of the load.
+			Waiting.Close()
+			Loading = False
+			Sizing = False
+			ElMDIForm.Enabled = True
+			If WasSI Then ER.StepDS = False
 		End Try
 	End Sub
 	
@@ -1223,9 +1233,14 @@ Friend Class ElResult
                         ' distance from UserSettings.OptInertia counts twice as much as Price's
                         ' distance from ER.LowestPrice. Example: Inertia 3 with OptInertia 5 gives
                         ' 2 * 0.4 = 0.8, and Price 1100 with LowestPrice 1000 gives 0.1, so
-                        ' Difference = 0.9. Price is read as DD holds it at this point, which
-                        ' after ElResult_Load is the percent figure when not for internal use.
-                        DD(Count).Difference = 2 * Math.Abs(1 - DD(Count).Inertia / UserSettings.OptInertia) + Math.Abs(1 - DD(Count).Price / ER.LowestPrice)
+                        ' Difference = 0.9. When not for internal use, ElResult_Load has already
+                        ' turned Price into its percent above the lowest (10 here), so that
+                        ' percent over 100 is the same distance.
+                        If forInternalUseOnly Then
+                            DD(Count).Difference = 2 * Math.Abs(1 - DD(Count).Inertia / UserSettings.OptInertia) + Math.Abs(1 - DD(Count).Price / ER.LowestPrice)
+                        Else
+                            DD(Count).Difference = 2 * Math.Abs(1 - DD(Count).Inertia / UserSettings.OptInertia) + Math.Abs(DD(Count).Price / 100)
+                        End If
                     Next Count
 
                     ' In this mode the last tie-break pass is SortReduction, so it sets the order
