@@ -239,6 +239,11 @@ Partial Module Electric
                     RLy = AL
                     RLx = LRy
                     RLz = LFy
+                    ' The load acts at its centre of gravity, so its moment arms are the ones the
+                    ' forces use beside it.
+                    LJC = CGX
+                    CCTorque = CGZ
+                    AddTiltMoment = CGY
 
                     If ElectricStructures.RAD(Here).Family = "GSA" Then
 

@@ -230,7 +230,7 @@ Partial Module Electric
                 ThrustSum = ThrustSum + ((Abs(CD.ThrustSegs(J - 1)) ^ 2)) * (PD.Timedata(J) - LastT)
 
                 'UPGRADE_WARNING: Couldn't resolve default property of object PD.DistanceData(J). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-                EquivLoad = EquivLoad + (PD.DistanceData(J) / ER.TotalMovement * (Abs(Thrust) ^ 3))
+                EquivLoad = EquivLoad + (Abs(PD.DistanceData(J) - PD.DistanceData(J - 1)) / ER.TotalMovement * (Abs(Thrust) ^ 3))
                 LastV = PD.Velocitydata(J)
                 LastT = PD.Timedata(J)
                 If CD.InertiaSegs(J - 1) < SelectedRod.InertiaMatch(0) Then SelectedRod.InertiaMatch(0) = CD.InertiaSegs(J - 1) : SelectedRod.InertiaMatch(1) = J
@@ -289,7 +289,7 @@ Partial Module Electric
             SelectedRod.TorqueRMS = CSng(TorqueSum / PD.Timedata(J - 1)) ^ 0.5
             SelectedRod.VelRMS = CSng(SpeedSum / PD.Timedata(J - 1)) ^ 0.5
             SelectedRod.ThrustRMS = CSng(ThrustSum / PD.Timedata(J - 1)) ^ 0.5
-            ' Point loads are cubed, weighted by DistanceData / TotalMovement, and then
+            ' Point loads are cubed, weighted by each step's distance / TotalMovement, and then
             ' cube-rooted. For example, weights 0.5 and 0.5 on 100 and 200 give (4,500,000)^(1/3)
             ' ≈ 165.1.
             SelectedRod.EquivLoad = EquivLoad ^ (1 / 3)

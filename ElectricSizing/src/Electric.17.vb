@@ -297,12 +297,13 @@ Partial Module Electric
         AvgSpeedFactor = Temp
     End Function
     ''' <summary>
-    ''' Adds up DistanceData(1) through DistanceData(Numpoints) as stored, sign included. A negative
-    ''' entry lowers the total. Index 0 is skipped, and if Numpoints is below 1 the result is 0.
+    ''' Adds up the distance travelled from each point to the next, DistanceData(1) through
+    ''' DistanceData(Numpoints) less the point before, each taken positive. DistanceData holds
+    ''' positions, so a move out and back counts both ways. If Numpoints is below 1 the result is 0.
     ''' </summary>
     Public Function TotalMovement() As Single
 
-        'GOES THROUGH THE DISTANCE ARRAY AND ADDS UP ALL THE VALUES.
+        'GOES THROUGH THE DISTANCE ARRAY AND ADDS UP THE DISTANCE BETWEEN THE VALUES.
         'THIS IS SO WE CAN COMPARE AGAINST THE MODEL'S MAX STROKE
 
         Dim SumDistance As Single
@@ -313,7 +314,7 @@ Partial Module Electric
             ' Numpoints must not exceed the upper bound of DistanceData. If it does, the index
             ' error is caught below.
             For Ctr = 1 To PD.Numpoints
-                SumDistance = SumDistance + PD.DistanceData(Ctr)
+                SumDistance = SumDistance + Math.Abs(PD.DistanceData(Ctr) - PD.DistanceData(Ctr - 1))
             Next Ctr
             TotalMovement = SumDistance
         Catch ex As Exception

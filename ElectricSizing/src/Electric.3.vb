@@ -90,7 +90,7 @@ Partial Module Electric
             Input(filNum, ER.AddTNuts)
             Input(filNum, ER.DriveChosen)
             Input(filNum, ER.Controller)
-            If ER.Controller = 2 And Not InStr(ER.ActuatorSelected, "MRS") Then OP.MSC = True
+            If ER.Controller = 2 And InStr(ER.LatestAct, "MRS") = 0 Then OP.MSC = True
             Input(filNum, ER.TubeSupport)
             Input(filNum, ER.FloatMount)
             Input(filNum, ER.FootMount)

@@ -550,7 +550,7 @@ Partial Module Electric
             ' If the search finds no match, CarNum ends one past MatchedActuators. This block is
             ' then skipped and LatestAct keeps its trimmed value.
             If MatchedActuators >= CarNum Then
-                If CarNum < MatchedActuators And DD(CarNum).Passed Then
+                If CarNum <= MatchedActuators And DD(CarNum).Passed Then
                     ' This loads the stored candidate into SelectedEl, so the remembered
                     ' configuration is replaced with the stored string.
                     ED.FetchSpecfic(CarNum)
@@ -579,6 +579,7 @@ Partial Module Electric
             ED = Nothing
 		Catch ex As Exception
 			report_error("Electric.RodlessSizing", "Exception", "Exception: " & ex.ToString)
+			ElMDIForm.Enabled = True
 		End Try
 	End Sub
 End Module
