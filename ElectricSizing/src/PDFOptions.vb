@@ -35,6 +35,8 @@ Friend Class PDFOptions
             ' mount and an actuator name without "TK". InStr returns 0 when the text is absent.
             If ER.IncludeMotor = False And (ER.NoMotorMount = 1 Or ER.NoMotorMount = 0) And SelectedEl.MotorMount = "LMI" And InStr(SelectedEl.Actuator, "TK") = 0 Then
                 fpCustom.Visible = True
+            Else
+                fpCustom.CheckState = System.Windows.Forms.CheckState.Unchecked
             End If
         Catch ex As Exception
             report_error("PDFOptions.PDFOptions_Load", "Exception", "Exception: " & ex.ToString)
@@ -276,8 +278,7 @@ Friend Class PDFOptions
                     End If
                 End If
                 Waiting.BringToFront()
-                ' fpCustom starts checked even while hidden, so this test depends only on
-                ' CheckState and ER.IncludeMotor.
+                ' fpCustom starts checked, and Load clears it when the option is not offered.
                 If fpCustom.CheckState = System.Windows.Forms.CheckState.Checked And ER.IncludeMotor = False Then
                     HowManyPages = HowManyPages + 1
                     thisForm = New ElCustom
@@ -591,10 +592,11 @@ Friend Class PDFOptions
                 ' before Quit runs.
                 WordApp.ActiveDocument.PrintOut(False, , Word.WdPrintOutRange.wdPrintAllDocument, , , , Word.WdPrintOutItem.wdPrintDocumentContent, 1, , , , , "FenlenexPDFCreator")
             Catch ex As Exception
-                ' On failure the document is closed unsaved and Word quits without an error
-                ' report. The caller then goes on to restore the default printer.
+                ' On failure the error is reported, the document, if it opened, is closed unsaved
+                ' and Word quits. The caller then goes on to restore the default printer.
+                report_error("PDFOptions.GeneratePDFDocument", "Exception", "Exception: " & ex.ToString)
                 Me.Cursor = System.Windows.Forms.Cursors.Default
-                WordApp.ActiveDocument.Close(False)
+                If WordApp.Documents.Count > 0 Then WordApp.ActiveDocument.Close(False)
                 WordApp.Quit(False)
                 Exit Sub
             End Try

@@ -61,6 +61,13 @@ Namespace Microsoft.Office.Interop.Word
             Me.app = app
         End Sub
 
+        ''' <summary>The active document is the only one kept open.</summary>
+        Public ReadOnly Property Count As Integer
+            Get
+                Return If(app.Active Is Nothing, 0, 1)
+            End Get
+        End Property
+
         Public Function Add(Optional ByRef Template As Object = Nothing, Optional ByRef Arg2 As Object = Nothing, Optional ByRef Arg3 As Object = Nothing, Optional ByRef Visible As Object = Nothing) As Document
             app.Active = New Document("")
             Return app.Active
