@@ -38,15 +38,22 @@ Public Class FormsTests
         PD.SpeedFactor = New Single() {1, 1, 1, 1}
     End Sub
 
-    ''' <summary>Runs Act on the first shown form of type T, from the modal loop that shows it.</summary>
+    ''' <summary>
+    ''' Runs Act on the first shown form of type T, from the modal loop that shows it, once its Load is done: the
+    ''' form is seen on one tick and taken on a later one with Loading clear (a Load lets events run while the
+    ''' form comes to the front, with Loading set until it ends).
+    ''' </summary>
     Private Sub WhenShown(Of T As Form)(ByVal Act As Action(Of T))
         Dim Tick As New Timer With {.Interval = 50}
+        Dim Seen As T = Nothing
         AddHandler Tick.Tick, Sub()
                                   Dim Found As T = Nothing
                                   For Each F As Form In Application.OpenForms
                                       If TypeOf F Is T AndAlso F.Visible Then Found = F
                                   Next
-                                  If Found IsNot Nothing Then
+                                  If Found IsNot Seen Then
+                                      Seen = Found
+                                  ElseIf Found IsNot Nothing AndAlso Not Loading Then
                                       Tick.Stop()
                                       Act(Found)
                                   End If
@@ -210,6 +217,101 @@ Public Class FormsTests
         Assert.Equal(1.0!, MD(0).DwellTime)
         Assert.Equal(2.0!, MD(1).DwellTime)
         Assert.False(Cancelling)
+        Profile.Close()
+    End Sub
+
+    ''' <summary>Three dwells of 1, 2 and 3 s, one list row each, on the profile screen.</summary>
+    Private Function ProfileOfThreeDwells() As AllAdvPrf
+        NewJob(1, False)
+        NumberMotions = 2
+        ReDim MD(2)
+        For i As Short = 0 To 2
+            MD(i).Limiter = 2
+            MD(i).DwellTime = i + 1
+            MD(i).TotalTime = i + 1
+            MD(i).NumberLoads = -1
+        Next
+        Dim Profile As New AllAdvPrf
+        Profile.Show()
+        Application.DoEvents()
+        Return Profile
+    End Function
+
+    ''' <summary>Raises one of the list's mouse events, as a press on it would.</summary>
+    Private Sub OnTheList(ByVal Profile As AllAdvPrf, ByVal Name As String, ByVal Args As EventArgs)
+        GetType(Control).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Profile.PrData, New Object() {Args})
+    End Sub
+
+    <Fact>
+    Public Sub ProfileClickOnEmptyListSpaceLeavesNothingToDelete()
+        Dim Profile As AllAdvPrf = ProfileOfThreeDwells()
+        ' The last dwell is chosen in the list, then a click on empty list space lets it go.
+        Profile.PrData.Items(2).Selected = True
+        OnTheList(Profile, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 40, 0))
+        OnTheList(Profile, "OnClick", EventArgs.Empty)
+        Assert.True(MD(2).SelSegs)
+        Profile.PrData.SelectedItems.Clear()
+        OnTheList(Profile, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 80, 0))
+        Dim Asked As New List(Of String)
+        Dim Answering As Timer = StartTests.AnswerMessageBox(DialogResult.OK, Asked)
+        Profile.btnDeleteMotion()
+        Answering.Stop()
+
+        Assert.Equal(2, NumberMotions)
+        Assert.Equal(3.0!, MD(2).DwellTime)
+        Profile.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ProfileChartClicksToggleEachMotionClicked()
+        Dim Profile As AllAdvPrf = ProfileOfThreeDwells()
+        ' Chart series n * 2 + 1 is motion n: the first dwell's curve is clicked, then the last one's, then the
+        ' first one's again, which lets it go.
+        Dim SeriesSelected As [Delegate] = GetType(AxMSChart20Lib.AxMSChart).GetField("SeriesSelectedEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Profile.Profile)
+        For Each Series As Short In New Short() {1, 5, 1}
+            SeriesSelected.DynamicInvoke(Profile.Profile, New AxMSChart20Lib._DMSChartEvents_SeriesSelectedEvent(Series, 0, 0))
+        Next
+
+        Assert.False(MD(0).SelSegs)
+        Assert.False(MD(1).SelSegs)
+        Assert.True(MD(2).SelSegs)
+        Assert.Equal(1, NoSelSegs)
+        Profile.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ProfileBreakApartSplitsEverySelectedProfile()
+        NewJob(1, False)
+        ' Two triangle moves, of 2 in at 4 in/s and 6 in at 6 in/s, both selected.
+        NumberMotions = 1
+        ReDim MD(1)
+        For i As Short = 0 To 1
+            MD(i).IsProfile = True
+            MD(i).Method = 1
+            MD(i).Distance = 2 + 4 * i
+            MD(i).Cap = 4 + 2 * i
+            MD(i).NumberLoads = -1
+        Next
+        Dim Profile As New AllAdvPrf
+        Profile.Show()
+        Application.DoEvents()
+        MD(0).SelSegs = True
+        MD(1).SelSegs = True
+        Dim Asked As New List(Of String)
+        Dim Answering As Timer = StartTests.AnswerMessageBox(DialogResult.OK, Asked)
+        Profile.btnBreakApart()
+        Answering.Stop()
+
+        ' Each becomes an accelerating and a decelerating segment, and nothing stays selected.
+        Assert.Equal(3, NumberMotions)
+        For i As Short = 0 To 3
+            Assert.False(MD(i).IsProfile)
+            Assert.False(MD(i).SelSegs)
+        Next
+        Assert.Equal(2.0, MD(0).DistTraveled + MD(1).DistTraveled, 3)
+        Assert.Equal(6.0, MD(2).DistTraveled + MD(3).DistTraveled, 3)
+        Assert.Equal(6.0, MD(2).FinalVel, 3)
+        Assert.Equal(4, PD.Numpoints)
         Profile.Close()
     End Sub
 

@@ -75,4 +75,32 @@ Public Class OpenJobTests
         Assert.False(Anychange())
         Main.ActiveMdiChild.Close()
     End Sub
+
+    <Fact>
+    Public Sub Open_TakesTheMotionControllerOptionOnlyWithoutAnMRSMotor()
+        Dim JobFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "OpenJobTests.mrs.job")
+        Dim Main As Object = Global.ElectricSizing.My.MyProject.Forms.ElMDIForm
+        InitializeGlobals()
+        FromWhat = 1
+        UserSettings.Units = "English"
+        DefineUnits()
+        InitializeER()
+        ER.Stroke = 6
+        ER.Orientation = 1
+        NumberMotions = -1
+        ' Saved on the geometry screen, with the MSC controller and an actuator driven by an MRS motor.
+        ER.CurrentScreen = 10
+        ER.FurthestScreen = 10
+        ER.Controller = 2
+        ER.LatestAct = "RSA32 BN05 SK6.000 LMI MRS23-A"
+        Main.Show()
+        SaveElApp(JobFile)
+        LoadElApp(JobFile)
+        Application.DoEvents()
+        IO.File.Delete(JobFile)
+
+        Assert.Equal(2, ER.Controller)
+        Assert.False(OP.MSC)
+        Main.ActiveMdiChild.Close()
+    End Sub
 End Class

@@ -77,4 +77,27 @@ Public Class PrintTests
         Next
         Report.Close()
     End Sub
+
+    <Fact>
+    Public Sub PDFHoldsOnlyTheTickedPages()
+        ' Without a motor, but on a rod actuator, so the customer motor mount page is not offered.
+        SizedRodJob()
+        ER.IncludeMotor = False
+        SelectedEl = New ElSizedActuators
+        Dim Report As New AllReport
+        Report.Show()
+        Application.DoEvents()
+        Dim Options As New PDFOptions
+        Options.Show()
+        Application.DoEvents()
+        For Each Box As CheckBox In {Options.DataOption, Options.GraphOption, Options.MotionOption, Options.LoadOption, Options.ThrustGraph, Options.VelocityGraph}
+            Box.CheckState = CheckState.Unchecked
+        Next
+        Options.ReportOption.CheckState = CheckState.Checked
+        Options.PDFIt.PerformClick()
+        Application.DoEvents()
+
+        Assert.Equal(1, HowManyPages)
+        Report.Close()
+    End Sub
 End Class

@@ -178,4 +178,65 @@ Public Class SizingTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub RodSizing_AForceHeldThroughADwellAddsNothingToTheEquivalentLoad()
+        ' The plain move, then a 1 s dwell at the end of it: first holding nothing, then pressing 200 lb along
+        ' the rod. The rod does not travel during the dwell, so the load it wears under stays the same.
+        Dim Data As New ElectricData
+        Dim Held As New List(Of Single)
+        For Each Press As Single In New Single() {0, 200}
+            PlainJob(True, 12)
+            ER.Series(0) = 1
+            NumberMotions = 1
+            ReDim Preserve MD(1)
+            MD(1).NumberLoads = 0
+            ReDim MD(1).LFD(0)
+            MD(1).LFD(0).Initialize()
+            MD(1).LFD(0).Force(0) = Press
+            PD.Numpoints = 4
+            PD.Timedata = New Single() {0, 1 / 3.0F, 2 / 3.0F, 1, 2}
+            PD.Velocitydata = New Single() {0, 18, 18, 0, 0}
+            PD.DistanceData = New Single() {0, 3, 9, 12, 12}
+            PD.WhatSeries = New Short() {0, 0, 0, 0, 1}
+            PD.SpeedFactor = New Single() {1, 1, 1, 1, 1}
+            RodSizing()
+            Data.FetchRod(DD(0).Match)
+            Held.Add(SelectedRod.EquivLoad)
+        Next
+        Assert.True(Held(0) > 0)
+        Assert.Equal(Held(0), Held(1))
+    End Sub
+
+    <Fact>
+    Public Sub RodSizing_GSA_ALoadFartherOutLoadsTheBearingsMore()
+        ' The plain 10 lb load, first over the guide rods' end, then 6 in farther out along the stroke.
+        Dim Data As New ElectricData
+        Dim Reaction As New List(Of Single)
+        For Each Out As Single In New Single() {0, 6}
+            PlainJob(True, 12)
+            ER.Series(1) = 1
+            MD(0).LFD(0).COG(0) = Out
+            RodSizing()
+            Data.FetchRod(DD(0).Match)
+            Assert.Equal("GSA", SelectedRod.Family)
+            Reaction.Add(SelectedRod.MaxBearingReact(0))
+        Next
+        Assert.True(Reaction(1) > Reaction(0), Reaction(1) & " <= " & Reaction(0))
+    End Sub
+
+    <Fact>
+    Public Sub RodlessSizing_FindsTheChosenActuatorAgainWhenItIsTheLastCandidate()
+        ' A slow move (4.5 in/s), so even the last BC candidate passes.
+        PlainJob(False, 3)
+        ER.Series(0) = 1
+        RodlessSizing()
+        Assert.True(DD(MatchedActuators).Passed, "the last BC candidate failed")
+        Dim Chosen As String = Trim(DD(MatchedActuators).ConfigString)
+        ER.LatestAct = Chosen
+
+        RodlessSizing()
+
+        Assert.Equal(Chosen, Trim(ER.LatestAct))
+    End Sub
+
 End Class

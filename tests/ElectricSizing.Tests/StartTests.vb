@@ -170,6 +170,128 @@ Public Class StartTests
         Main.ActiveMdiChild.Close()
     End Sub
 
+    ''' <summary>The 6 in RSA rod job above, sized from its motors screen: the main window shows its results.</summary>
+    Private Shared Function RodJobOnTheSizingResults() As Object
+        Dim Main As Object
+        InitializeGlobals()
+        FromWhat = 1
+        UserSettings.Units = "English"
+        DefineUnits()
+        InitializeER()
+        Array.Clear(ER.Series, 0, ER.Series.Length)
+        ER.Series(0) = 1
+        ER.Stroke = 6
+        ER.Orientation = 1
+        ER.MotorType(1) = 1
+        NumberMotions = 0
+        ReDim MD(0)
+        MD(0).Distance = 6
+        MD(0).NumberLoads = 0
+        ReDim MD(0).LFD(0)
+        MD(0).LFD(0).Initialize()
+        MD(0).LFD(0).IsLoad = True
+        MD(0).LFD(0).ActLoad = 10
+        MD(0).LFD(0).PercentLoad = 100
+        PD.Numpoints = 3
+        PD.Timedata = New Single() {0, 1 / 3.0F, 2 / 3.0F, 1}
+        PD.Velocitydata = New Single() {0, 9, 9, 0}
+        PD.DistanceData = New Single() {0, 1.5F, 4.5F, 6}
+        PD.WhatSeries = New Short() {0, 0, 0, 0}
+        PD.SpeedFactor = New Single() {1, 1, 1, 1}
+        ER.CurrentScreen = 40
+        ER.FurthestScreen = 40
+        Main = Forms.ElMDIForm
+        Main.Show()
+        Main.ElToolbar.Visible = True
+        Main.mnuSizing_Click(Nothing, EventArgs.Empty)
+        Return Main
+    End Function
+
+    <Fact>
+    Public Sub SizingResultsShownAgainFromTheMountLeaveTheMainWindowInUse()
+        Dim Asked As New List(Of String), Answering As Timer
+        Dim Main As Object = RodJobOnTheSizingResults()
+        ' Back from the mounting screen (Sizing Steps, Sizing Results): the job is sized again, and as no row
+        ' was kept the first is chosen, with a word to the user.
+        ER.CurrentScreen = 60
+        Answering = AnswerMessageBox(DialogResult.OK, Asked)
+        Main.mnuSizing_Click(Nothing, EventArgs.Empty)
+        Answering.Stop()
+        Assert.True(Main.Enabled)
+        Assert.Equal(1, Asked.Count)
+        Assert.Equal(1, Main.ActiveMdiChild.ELMatches.SelectedItems.Count)
+
+        ' Then with a load no actuator carries, and the failed ones not listed: both lists are empty.
+        MD(0).LFD(0).ActLoad = 100000
+        UserSettings.FailedOnes = 0
+        ER.CurrentScreen = 60
+        Answering = AnswerMessageBox(DialogResult.OK, Asked)
+        Main.mnuSizing_Click(Nothing, EventArgs.Empty)
+        Answering.Stop()
+        Assert.True(Main.Enabled)
+        Assert.Equal(2, Asked.Count)
+        Assert.Equal(0, Main.ActiveMdiChild.ELMatches.Items.Count)
+        Main.ActiveMdiChild.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SizingResultsAtTheReportStepChooseTheActuatorChosenBefore()
+        Dim Asked As New List(Of String), Answering As Timer
+        Dim Main As Object = RodJobOnTheSizingResults()
+        ' The second row was chosen; the job comes back to the sizing at the report step (as an opened job does).
+        UserSettings.FirstSoMany = 100
+        Dim Chosen As String = Nothing, Row As Integer = 0
+        For I As Integer = 0 To MatchedActuators
+            If DD(I).Passed Then
+                If Row = 1 Then Chosen = Trim(DD(I).ConfigString)
+                Row += 1
+            End If
+        Next
+        ER.LatestAct = Chosen
+        ER.CurrentScreen = 200
+        Answering = AnswerMessageBox(DialogResult.OK, Asked)
+        Main.mnuSizing_Click(Nothing, EventArgs.Empty)
+        Application.DoEvents()
+        Answering.Stop()
+        Assert.Empty(Asked)
+        Assert.Equal(Chosen, Trim(SelectedRod.ConfigString))
+        Assert.True(Main.Enabled)
+
+        ' One no longer among the matches is not taken for found: the first row is chosen, with a word to the user.
+        ER.LatestAct = "RSA99 gone"
+        ER.CurrentScreen = 200
+        Answering = AnswerMessageBox(DialogResult.OK, Asked)
+        Main.mnuSizing_Click(Nothing, EventArgs.Empty)
+        Answering.Stop()
+        Assert.True(Main.Enabled)
+        Assert.Equal(1, Asked.Count)
+        Assert.Equal("ElResult", Main.ActiveMdiChild.Name)
+        Main.ActiveMdiChild.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SortingByMotorPerformanceWeighsThePriceAsTheListShowsIt()
+        Dim Main As Object = RodJobOnTheSizingResults()
+        Dim Results As ElResult = Main.ActiveMdiChild
+        ' Two listed actuators: one matching the ideal inertia ratio at 50 % above the lowest price, one
+        ' 10 % off it at the lowest price. 2 * 0.1 is less than 0.5, so the second ranks first.
+        Dim Pair As New List(Of DisplayData)
+        For I As Integer = 0 To MatchedActuators
+            If DD(I).Passed And Pair.Count < 2 Then Pair.Add(DD(I))
+        Next
+        DD(0) = Pair(0)
+        DD(0).Inertia = UserSettings.OptInertia
+        DD(0).Price = 50
+        DD(1) = Pair(1)
+        DD(1).Inertia = UserSettings.OptInertia * 0.9F
+        DD(1).Price = 0
+        MatchedActuators = 1
+        UserSettings.SortOption = 1
+        Results.LoadEls()
+        Assert.Equal("n" & Pair(1).Match, Results.ELMatches.Items(0).Name)
+        Results.Close()
+    End Sub
+
     <Fact>
     Public Sub Exit_Cancel_KeepsTheChangedJob()
         Dim Asked As New List(Of String)
