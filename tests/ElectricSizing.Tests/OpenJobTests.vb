@@ -10,36 +10,7 @@ Public Class OpenJobTests
     <Fact>
     Public Sub Open_BringsBackTheChosenActuator()
         Dim JobFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "OpenJobTests.job")
-        Dim Main As Object = Global.ElectricSizing.My.MyProject.Forms.ElMDIForm
-        InitializeGlobals()
-        FromWhat = 1
-        UserSettings.Units = "English"
-        DefineUnits()
-        InitializeER()
-        Array.Clear(ER.Series, 0, ER.Series.Length)
-        ER.Series(0) = 1
-        ER.Stroke = 6
-        ER.Orientation = 1
-        ER.MotorType(1) = 1
-        NumberMotions = 0
-        ReDim MD(0)
-        MD(0).Distance = 6
-        MD(0).NumberLoads = 0
-        ReDim MD(0).LFD(0)
-        MD(0).LFD(0).Initialize()
-        MD(0).LFD(0).IsLoad = True
-        MD(0).LFD(0).ActLoad = 10
-        MD(0).LFD(0).PercentLoad = 100
-        PD.Numpoints = 3
-        PD.Timedata = New Single() {0, 1 / 3.0F, 2 / 3.0F, 1}
-        PD.Velocitydata = New Single() {0, 9, 9, 0}
-        PD.DistanceData = New Single() {0, 1.5F, 4.5F, 6}
-        PD.WhatSeries = New Short() {0, 0, 0, 0}
-        PD.SpeedFactor = New Single() {1, 1, 1, 1}
-        ER.CurrentScreen = 40
-        ER.FurthestScreen = 40
-        Main.Show()
-        Main.ElToolbar.Visible = True
+        Dim Main As Object = StartTests.RodJobOnTheMotorsScreen()
         ' Sized and the first match chosen (an RSA with an RP reduction), mounted on a rear flange,
         ' one switch added, then on to the report.
         Main.mnuSizing_Click(Nothing, EventArgs.Empty)

@@ -119,59 +119,11 @@ Public Class StartTests
         Assert.Equal(New String() {"Electric Sizing"}, Asked.ToArray())
     End Sub
 
-    <Fact>
-    Public Sub Next_WalksFromTheSizingThroughTheReportPages()
-        Dim Main As Object, Walked As New List(Of String)
-        InitializeGlobals()
-        ' A 6 in RSA rod job with one 9 in/s move carrying 10 lb, its motors chosen (screen 40).
-        FromWhat = 1
-        UserSettings.Units = "English"
-        DefineUnits()
-        InitializeER()
-        Array.Clear(ER.Series, 0, ER.Series.Length)
-        ER.Series(0) = 1
-        ER.Stroke = 6
-        ER.Orientation = 1
-        ER.MotorType(1) = 1
-        NumberMotions = 0
-        ReDim MD(0)
-        MD(0).Distance = 6
-        MD(0).NumberLoads = 0
-        ReDim MD(0).LFD(0)
-        MD(0).LFD(0).Initialize()
-        MD(0).LFD(0).IsLoad = True
-        MD(0).LFD(0).ActLoad = 10
-        MD(0).LFD(0).PercentLoad = 100
-        PD.Numpoints = 3
-        PD.Timedata = New Single() {0, 1 / 3.0F, 2 / 3.0F, 1}
-        PD.Velocitydata = New Single() {0, 9, 9, 0}
-        PD.DistanceData = New Single() {0, 1.5F, 4.5F, 6}
-        PD.WhatSeries = New Short() {0, 0, 0, 0}
-        PD.SpeedFactor = New Single() {1, 1, 1, 1}
-        ER.CurrentScreen = 40
-        ER.FurthestScreen = 40
-        Main = Forms.ElMDIForm
-        Main.Show()
-        Main.ElToolbar.Visible = True
-        ' Sizing Results runs the sizing and lists the first so many matches (Sorting Options); from there Next goes
-        ' on until the last page hides it.
-        UserSettings.FirstSoMany = 3
-        Main.mnuSizing_Click(Nothing, EventArgs.Empty)
-        Assert.Equal(3, Main.ActiveMdiChild.ELMatches.Items.Count)
-        Do While Main.btnNext.Visible AndAlso Walked.Count < 12
-            Application.DoEvents()
-            Walked.Add(Main.ActiveMdiChild.Name & " " & Main.mnuPrint.Enabled)
-            Main.btnNext.PerformClick()
-        Loop
-        Walked.Add(Main.ActiveMdiChild.Name & " " & Main.mnuPrint.Enabled)
-        Assert.Equal(New String() {"ElResult False", "RodMount False", "ElSwandOpt False", "AllReport True", "AllData True",
-                                   "PrintMotion True", "PrintLoads True", "ThrustSpecs True", "ScreworBeltSpecs True",
-                                   "MotorGraph True"}, Walked.ToArray())
-        Main.ActiveMdiChild.Close()
-    End Sub
-
-    ''' <summary>The 6 in RSA rod job above, sized from its motors screen: the main window shows its results.</summary>
-    Private Shared Function RodJobOnTheSizingResults() As Object
+    ''' <summary>
+    ''' A 6 in RSA rod job with one 9 in/s move carrying 10 lb, its motors chosen (screen 40), on the main window
+    ''' (OpenJobTests too).
+    ''' </summary>
+    Friend Shared Function RodJobOnTheMotorsScreen() As Object
         Dim Main As Object
         InitializeGlobals()
         FromWhat = 1
@@ -203,14 +155,36 @@ Public Class StartTests
         Main = Forms.ElMDIForm
         Main.Show()
         Main.ElToolbar.Visible = True
-        Main.mnuSizing_Click(Nothing, EventArgs.Empty)
         Return Main
     End Function
 
     <Fact>
+    Public Sub Next_WalksFromTheSizingThroughTheReportPages()
+        Dim Main As Object, Walked As New List(Of String)
+        Main = RodJobOnTheMotorsScreen()
+        ' Sizing Results runs the sizing and lists the first so many matches (Sorting Options); from there Next goes
+        ' on until the last page hides it.
+        UserSettings.FirstSoMany = 3
+        Main.mnuSizing_Click(Nothing, EventArgs.Empty)
+        Assert.Equal(3, Main.ActiveMdiChild.ELMatches.Items.Count)
+        Do While Main.btnNext.Visible AndAlso Walked.Count < 12
+            Application.DoEvents()
+            Walked.Add(Main.ActiveMdiChild.Name & " " & Main.mnuPrint.Enabled)
+            Main.btnNext.PerformClick()
+        Loop
+        Walked.Add(Main.ActiveMdiChild.Name & " " & Main.mnuPrint.Enabled)
+        Assert.Equal(New String() {"ElResult False", "RodMount False", "ElSwandOpt False", "AllReport True", "AllData True",
+                                   "PrintMotion True", "PrintLoads True", "ThrustSpecs True", "ScreworBeltSpecs True",
+                                   "MotorGraph True"}, Walked.ToArray())
+        Main.ActiveMdiChild.Close()
+    End Sub
+
+
+    <Fact>
     Public Sub SizingResultsShownAgainFromTheMountLeaveTheMainWindowInUse()
         Dim Asked As New List(Of String), Answering As Timer
-        Dim Main As Object = RodJobOnTheSizingResults()
+        Dim Main As Object = RodJobOnTheMotorsScreen()
+        Main.mnuSizing_Click(Nothing, EventArgs.Empty)
         ' Back from the mounting screen (Sizing Steps, Sizing Results): the job is sized again, and as no row
         ' was kept the first is chosen, with a word to the user.
         ER.CurrentScreen = 60
@@ -237,7 +211,8 @@ Public Class StartTests
     <Fact>
     Public Sub SizingResultsAtTheReportStepChooseTheActuatorChosenBefore()
         Dim Asked As New List(Of String), Answering As Timer
-        Dim Main As Object = RodJobOnTheSizingResults()
+        Dim Main As Object = RodJobOnTheMotorsScreen()
+        Main.mnuSizing_Click(Nothing, EventArgs.Empty)
         ' The second row was chosen; the job comes back to the sizing at the report step (as an opened job does).
         UserSettings.FirstSoMany = 100
         Dim Chosen As String = Nothing, Row As Integer = 0
@@ -271,7 +246,8 @@ Public Class StartTests
 
     <Fact>
     Public Sub SortingByMotorPerformanceWeighsThePriceAsTheListShowsIt()
-        Dim Main As Object = RodJobOnTheSizingResults()
+        Dim Main As Object = RodJobOnTheMotorsScreen()
+        Main.mnuSizing_Click(Nothing, EventArgs.Empty)
         Dim Results As ElResult = Main.ActiveMdiChild
         ' Two listed actuators: one matching the ideal inertia ratio at 50 % above the lowest price, one
         ' 10 % off it at the lowest price. 2 * 0.1 is less than 0.5, so the second ranks first.
