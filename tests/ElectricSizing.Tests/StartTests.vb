@@ -179,7 +179,6 @@ Public Class StartTests
         Main.ActiveMdiChild.Close()
     End Sub
 
-
     <Fact>
     Public Sub SizingResultsShownAgainFromTheMountLeaveTheMainWindowInUse()
         Dim Asked As New List(Of String), Answering As Timer
